@@ -1,0 +1,57 @@
+Partial Class 系統編碼規則_1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents 部件大項_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 部件大項分類修改_bt As System.Windows.Forms.Button
+    Friend WithEvents 部件大項分類大項_lb As System.Windows.Forms.Label
+    Friend WithEvents 部件大項分類新增_bt As System.Windows.Forms.Button
+    Friend WithEvents 部件大項分類刪除_bt As System.Windows.Forms.Button
+    Friend WithEvents 部件大項分類大項_tb As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents 貼標大項_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 貼標對應名稱修改_bt As System.Windows.Forms.Button
+    Friend WithEvents 貼標對應名稱大項_lb As System.Windows.Forms.Label
+    Friend WithEvents 貼標對應名稱新增_bt As System.Windows.Forms.Button
+    Friend WithEvents 貼標對應名稱刪除_bt As System.Windows.Forms.Button
+    Friend WithEvents 貼標對應名稱清單_tb As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents 報表及對帳單年份_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 報表及對帳單年份修改_bt As System.Windows.Forms.Button
+    Friend WithEvents 報表及對帳單年份_lb As System.Windows.Forms.Label
+    Friend WithEvents 報表及對帳單年份新增_bt As System.Windows.Forms.Button
+    Friend WithEvents 報表及對帳單年份刪除_bt As System.Windows.Forms.Button
+    Friend WithEvents 報表及對帳單年份_tb As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents 部門_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 部門清單管理修改_bt As System.Windows.Forms.Button
+    Friend WithEvents 部門清單管理_lb As System.Windows.Forms.Label
+    Friend WithEvents 部門清單管理新增_bt As System.Windows.Forms.Button
+    Friend WithEvents 部門清單管理刪除_bt As System.Windows.Forms.Button
+    Friend WithEvents 部門清單管理_tb As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents 職稱_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 職稱清單管理修改_bt As System.Windows.Forms.Button
+    Friend WithEvents 職稱清單管理_lb As System.Windows.Forms.Label
+    Friend WithEvents 職稱清單管理新增_bt As System.Windows.Forms.Button
+    Friend WithEvents 職稱清單管理刪除_bt As System.Windows.Forms.Button
+    Friend WithEvents 職稱清單管理_tb As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents 請假類別_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 請假類別管理修改_bt As System.Windows.Forms.Button
+    Friend WithEvents 請假類別管理_lb As System.Windows.Forms.Label
+    Friend WithEvents 請假類別管理新增_bt As System.Windows.Forms.Button
+    Friend WithEvents 請假類別管理刪除_bt As System.Windows.Forms.Button
+    Friend WithEvents 請假類別管理_tb As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents 廠商類別管理_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 廠商類別管理修改_bt As System.Windows.Forms.Button
+    Friend WithEvents 廠商類別管理類別_lb As System.Windows.Forms.Label
+    Friend WithEvents 廠商類別管理新增_bt As System.Windows.Forms.Button
+    Friend WithEvents 廠商類別管理刪除_bt As System.Windows.Forms.Button
+    Friend WithEvents 廠商類別管理類別_tb As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents 模具結構_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 模具開發用結構修改_bt As System.Windows.Forms.Button
+    Friend WithEvents 模具開發用結構_lb As System.Windows.Forms.Label
+End Class

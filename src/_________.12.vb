@@ -1,0 +1,34 @@
+Partial Public Class 訂單價格利潤明細表
+    Inherits System.Windows.Forms.Form
+
+    Private Sub 清單1_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 清單1_dgv.MouseUp
+
+
+        ' Only a single-cell selection clears this flag, so once set, later multi-cell selections
+        ' show zero.
+        If 清單1_dgv.SelectedCells.Count = 1 Then
+            已超出 = False
+        End If
+
+        If 清單1_dgv.SelectedCells.Count > 0 Then
+            ' Only the first selected cell's column is checked; every other selected cell is
+            ' summed whatever its column.
+            If 清單1_dgv.SelectedCells(0).ColumnIndex = 12 Or 清單1_dgv.SelectedCells(0).ColumnIndex = 8 Then
+                If Not 已超出 Then
+                    Dim 合計 As Double = 0.0
+                    For i = 0 To 清單1_dgv.SelectedCells.Count - 1
+                        合計 += Val(清單1_dgv.Rows(清單1_dgv.SelectedCells(i).RowIndex).Cells(清單1_dgv.SelectedCells(i).ColumnIndex).Value)
+                    Next
+                    My.Forms.JALRORIA.合計_TSSL.Text = "合計 : " & Format(合計, "#,##0.00")
+                Else
+                    My.Forms.JALRORIA.合計_TSSL.Text = "合計 : " & Format(0, "#,##0.00")
+                End If
+            Else
+                已超出 = True
+                My.Forms.JALRORIA.合計_TSSL.Text = "合計 : " & Format(0, "#,##0.00")
+            End If
+
+        End If
+
+    End Sub
+End Class
