@@ -8,7 +8,6 @@ Public Class METOO專用PAGE導入
     Private ReadOnly ds5 As DataSet = New DataSet
     Private ReadOnly ds6 As DataSet = New DataSet
 
-    Dim file_name As String
     Dim 編號, 顏色編號, 雙數資料, 面料編號 As String
 
     Dim xlApp As Excel.Application

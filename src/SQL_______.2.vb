@@ -1,4 +1,4 @@
-Module SQL_基本資料管理
+Partial Module SQL_基本資料管理
     Private Function SqlText(ByVal value As String) As String
         Return Replace(value, "'", "''")
     End Function

@@ -14,7 +14,7 @@ Public Class 人員ID卡系統配置設定
         在職員工_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         在職員工_dgv.ColumnHeadersHeight = 25
         在職員工_dgv.AllowUserToAddRows = False
-        Call SQL_Module.SQL_使用者權限管理表()
+        Call SQL_人事系統管理.SQL_使用者權限管理表()
         ' Must follow the call above, which is the only step here before da is filled.
         da.Fill(ds1)
         在職員工_dgv.DataSource = ds1.Tables(0)

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class 樣品進度表
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly ds8 As DataSet ' 設定資料集
+    Private ReadOnly ds8 As New DataSet ' 設定資料集
     ' ***************************************************************************** 產生清單
     Private Sub Set_清單8()
         季節客戶_dgv.DataSource = Nothing ' 季節客戶_dgv等於nothing 空白

@@ -1,0 +1,2 @@
+Public Class 人員考勤明細表
+End Class

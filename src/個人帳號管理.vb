@@ -1,0 +1,2 @@
+Public Class 個人帳號管理
+End Class

@@ -1,0 +1,2 @@
+Public Class 共享文件夾_AD_PR
+End Class

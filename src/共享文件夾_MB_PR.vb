@@ -1,0 +1,2 @@
+Public Class 共享文件夾_MB_PR
+End Class

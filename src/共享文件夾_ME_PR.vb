@@ -1,0 +1,2 @@
+Public Class 共享文件夾_ME_PR
+End Class

@@ -1,0 +1,2 @@
+Public Class 樣品報價控制表
+End Class

@@ -1,0 +1,2 @@
+Public Class 樣品標籤批量列印
+End Class

@@ -1,0 +1,2 @@
+Public Class 清單修改2
+End Class

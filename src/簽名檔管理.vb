@@ -1,0 +1,2 @@
+Public Class 簽名檔管理
+End Class

@@ -1,0 +1,2 @@
+Public Class 考勤打卡資料補登
+End Class

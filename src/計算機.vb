@@ -1,0 +1,2 @@
+Public Class 計算機
+End Class

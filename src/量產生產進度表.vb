@@ -1,0 +1,2 @@
+Public Class 量產生產進度表
+End Class

@@ -1,0 +1,2 @@
+Public Class 量產訂單控制表
+End Class

@@ -1,0 +1,2 @@
+Public Class 量產訂單輸入
+End Class

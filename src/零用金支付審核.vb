@@ -1,0 +1,2 @@
+Public Class 零用金支付審核
+End Class

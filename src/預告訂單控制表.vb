@@ -1,0 +1,2 @@
+Public Class 預告訂單控制表
+End Class

@@ -1,0 +1,2 @@
+Public Class 預告訂單轉量產訂單
+End Class

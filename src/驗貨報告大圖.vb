@@ -1,0 +1,2 @@
+Public Class 驗貨報告大圖
+End Class
