@@ -117,7 +117,7 @@ Public Class Application
 
     Public Sub Quit()
         _visible = False
-        If _window IsNot Nothing Then _window.Close()
+        If _window IsNot Nothing AndAlso Not _window.IsDisposed Then _window.Close()
         _window = Nothing
     End Sub
 End Class

@@ -157,9 +157,10 @@ Public Class Worksheet
         Activate()
     End Sub
 
-    ''' <summary>Removes the sheet; when it was the active one, the next sheet (or the one before) becomes active.</summary>
+    ''' <summary>Removes the sheet (never the last one); when it was the active one, the next sheet (or the one before) becomes active.</summary>
     Public Sub Delete()
         Dim list = Book.Sheets.List
+        If list.Count = 1 Then Throw New COMException("活頁簿中至少要有一張工作表")
         Dim i = list.IndexOf(Me)
         list.RemoveAt(i)
         If Book.ActiveWs Is Me Then Book.ActiveWs = list(Math.Min(i, list.Count - 1))

@@ -1,0 +1,50 @@
+Imports System.Reflection
+
+''' <summary>
+''' 自動回答程式跳出的 MsgBox 與 InputBox：依序取用 回答 排入的答案（Yes、No、OK、Cancel 或 InputBox 要輸入的文字），
+''' 沒有排入答案時按確定／是；每個對話框的文字記在 訊息。
+''' </summary>
+Public Module 對話框
+    Public ReadOnly 訊息 As New List(Of String)
+    Private ReadOnly 答案 As New Queue(Of String)
+    Private WithEvents 計時器 As New Timer With {.Interval = 50}
+
+    Public Sub 回答(ParamArray 答案們() As String)
+        For Each 一個 In 答案們
+            答案.Enqueue(一個)
+        Next
+        計時器.Start()
+    End Sub
+
+    Public Sub 清除()
+        訊息.Clear()
+        答案.Clear()
+        計時器.Start()
+    End Sub
+
+    Private Sub 計時器_Tick(sender As Object, e As EventArgs) Handles 計時器.Tick
+        For Each 視窗 In Application.OpenForms.Cast(Of Form).ToList
+            If Not 視窗.Modal Then Continue For
+            Dim 回覆 = If(答案.Count > 0, 答案.Peek, Nothing)
+            If 視窗.GetType.Name = "MessageBoxForm" Then
+                訊息.Add(CStr(視窗.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(視窗)))
+                If 回覆 IsNot Nothing Then 答案.Dequeue()
+                Dim 按鈕 = 視窗.Controls.OfType(Of Button).ToList
+                Dim 結果 = If(回覆 Is Nothing, If(按鈕.Any(Function(b) b.DialogResult = DialogResult.OK), DialogResult.OK, DialogResult.Yes),
+                              CType([Enum].Parse(GetType(DialogResult), 回覆), DialogResult))
+                視窗.DialogResult = 結果
+            ElseIf 視窗.GetType Is GetType(Form) AndAlso 視窗.AcceptButton IsNot Nothing Then
+                訊息.Add(String.Join(" ", 視窗.Controls.OfType(Of Label).Select(Function(l) l.Text)))
+                If 回覆 IsNot Nothing Then
+                    答案.Dequeue()
+                    If 回覆 = "Cancel" Then
+                        CType(視窗.CancelButton, Button).PerformClick()
+                        Continue For
+                    End If
+                    視窗.Controls.OfType(Of TextBox).First.Text = 回覆
+                End If
+                CType(視窗.AcceptButton, Button).PerformClick()
+            End If
+        Next
+    End Sub
+End Module
