@@ -31,9 +31,10 @@ Public Class 測試環境
             Directory.CreateDirectory(Path.Combine(FTP資料夾, 列(0).ToString))
         Next
         Dim FTP埠 = 空閒連接埠()
-        FTP程序 = 啟動程序("python3", $"-m pyftpdlib -i 127.0.0.1 -p {FTP埠} -d ""{FTP資料夾}"" -u jalroria -P jalroria -w", FTP埠)
+        FTP程序 = 啟動程序("/usr/bin/python3", $"-m pyftpdlib -i 127.0.0.1 -p {FTP埠} -d ""{FTP資料夾}"" -u jalroria -P jalroria -w", FTP埠)
         執行("UPDATE FTP資料庫管理 SET FTP地址 = @P1", $"ftp://127.0.0.1:{FTP埠}/")
         Global.JALRORIA.My.MySettings.Default.伺服器IP = "127.0.0.1," & 連接埠
+        對話框.清除()
     End Sub
 
     <OneTimeTearDown>
