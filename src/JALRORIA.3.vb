@@ -7,7 +7,7 @@ Partial Public Class JALRORIA
     ''' English versions of each progress table both read 67 to 70, so changing one right changes
     ''' both entries.
     ''' </summary>
-    Private Sub OBNETEC_MES_SYS_Load(sender As Object, e As EventArgs)
+    Private Sub OBNETEC_MES_SYS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The title keeps its designer text and adds the connection, user and version. For
         ' example, "X" becomes "X  --  conn  --  user  --  系統版本  :ver".
@@ -188,7 +188,7 @@ Partial Public Class JALRORIA
     ''' <summary>
     ''' Closes LoginForm1 when this window unloads.
     ''' </summary>
-    Private Sub OBNETEC_MES_SYS_Unload(sender As Object, e As EventArgs)
+    Private Sub OBNETEC_MES_SYS_Unload(sender As Object, e As EventArgs) Handles MyBase.FormClosed
 
         LoginForm1.Close()
 

@@ -131,7 +131,7 @@ Module SQL_成本管理系統
         ConnOpen()
         SQL1 = "INSERT INTO 訂單價格利潤明細表 (資料流水號, 訂單流水號, 客戶訂單號, 利潤表流水號, 年份, Quantity, Exchange, 審核, 類型, Price, 
                             Discount_price, Commercial_invoice, Overage_invoice, Selling_price, HTS_code, Remark1, Fty_price, Mold_cost, 
-                            Collected_mold_cost, Amortization_qty, Profit, Commission, Remark2, Currency) VALUES ('" & SqlText(訂單價格利潤明細表.資料流水號_tb.Text) & "', '" & SqlText(訂單價格利潤明細表.訂單流水號_tb.Text) & "', '" & SqlText(訂單價格利潤明細表.客戶訂單號_tb.Text) & "', '" & SqlText(WW) & "', '" & SqlText(訂單價格利潤明細表.年份_cb.Text) & "', N'0', N'0', N'0', N'0', '" & SqlText(訂單價格利潤明細表.訂單屬性_cb.Text) & "', N'0', N'0', N'0', N'0', N'0', N'', N'', N'0', N'0', N'0', N'0', N'0', N'0', N'', '" & SqlText(訂單價格利潤明細表.Currency_cb.Text) & "')"
+                            Collected_mold_cost, Amortization_qty, Profit, Commission, Remark2, Currency) VALUES ('" & SqlText(訂單價格利潤明細表.資料流水號_tb.Text) & "', '" & SqlText(訂單價格利潤明細表.訂單流水號_tb.Text) & "', '" & SqlText(訂單價格利潤明細表.客戶訂單號_tb.Text) & "', '" & SqlText(WW) & "', '" & SqlText(訂單價格利潤明細表.年份_cb.Text) & "', N'0', N'0', N'0', '" & SqlText(訂單價格利潤明細表.訂單屬性_cb.Text) & "', N'0', N'0', N'0', N'0', N'0', N'', N'', N'0', N'0', N'0', N'0', N'0', N'0', N'', '" & SqlText(訂單價格利潤明細表.Currency_cb.Text) & "')"
         CmdSet_For_dr()
     End Sub
 

@@ -259,6 +259,7 @@ Partial Public Class 楦頭規格表
             MsgBox("級放範圍沒有選擇")
 
         Else
+            級放計算()
 
         End If
 
@@ -268,7 +269,7 @@ Partial Public Class 楦頭規格表
     ''' e.X and e.Y are relative to the group box, and they are used as its new location in the
     ''' parent.
     ''' </summary>
-    Private Sub GroupBox1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub GroupBox1_MouseDown(sender As Object, e As MouseEventArgs) Handles GroupBox1.MouseDown
         If GroupBox1.Visible = True Then
             m_MousePosX = e.X
             m_MousePosY = e.Y
@@ -290,7 +291,7 @@ Partial Public Class 楦頭規格表
     ''' The serial number box can be edited only while manual entry is ticked. Writing back the same
     ''' Checked value raises no further CheckedChanged.
     ''' </summary>
-    Private Sub CheckBox23_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox23_CheckedChanged(sender As Object, e As EventArgs) Handles 手動輸入_cb.CheckedChanged
         If 手動輸入_cb.Checked = False Then
             手動輸入_cb.Checked = False
             楦頭流水_tb.Enabled = False
@@ -305,7 +306,7 @@ Partial Public Class 楦頭規格表
     ''' This leaves edit mode. The edit inputs and both panels are shut off, and the grid and the
     ''' add, modify and delete buttons are enabled again.
     ''' </summary>
-    Private Sub Button5_Click(sender As Object, e As EventArgs)
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles 編碼取消_bt.Click
         GroupBox2.Visible = False
         男鞋_rb.Enabled = False
         女鞋_rb.Enabled = False
@@ -327,7 +328,7 @@ Partial Public Class 楦頭規格表
     ''' The form is closed first because ShowDialog on a form that is already shown throws. The flag
     ''' is true only while the dialog is open and while the list is reloaded after it.
     ''' </summary>
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles 編號新增_bt.Click
         My.Forms.清單修改.Close()
         全域變數.楦頭編碼修改 = True
         My.Forms.清單修改.ShowDialog()

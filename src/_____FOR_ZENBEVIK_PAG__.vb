@@ -108,4 +108,8 @@ Public Class 樣品進度表FOR_ZENBEVIK_PAG導入
         Set_清單()
     End Sub
 
+    Private Sub 重新讀取_bt_Click(sender As Object, e As EventArgs) Handles 重新讀取_bt.Click
+        If SEASON_cb.Text = "" Or CUST_cb.Text = "" Then Exit Sub
+        Set_清單()
+    End Sub
 End Class

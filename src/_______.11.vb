@@ -1,6 +1,6 @@
 Public Class 歷史單價紀錄表
     ReadOnly ds As New DataSet
-    Dim 新流水號 As String
+    Dim 新流水號 As String = "PR000000"
     Dim 已超出 As Boolean
 
     Private Sub Set_清單()

@@ -56,9 +56,9 @@ Partial Public Class 量產訂單明細表
     ''' ReadOnly lets these DataSet references be assigned only here or in a constructor of this
     ''' class. The contents of each DataSet can still be changed from anywhere.
     ''' </summary>
-    ReadOnly ds As DataSet
-    ReadOnly ds2 As DataSet
-    ReadOnly ds3 As DataSet
+    ReadOnly ds As New DataSet
+    ReadOnly ds2 As New DataSet
+    ReadOnly ds3 As New DataSet
     ''' <summary>
     ''' A class-level Dim is Private. This flag starts as False until code sets it.
     ''' </summary>

@@ -32,12 +32,12 @@ Partial Public Class 量產訂單明細表
         End If
         Dim k As Integer = 0
         ' Reduces the dropped path to its bare file name by trimming characters off the end until
-        ' a backslash remains; i counts the trimmed characters. Example: "C:\a\pic.jpg" trims 7
+        ' a backslash or slash remains; i counts the trimmed characters. Example: "C:\a\pic.jpg" trims 7
         ' characters, so the name becomes "pic.jpg". With no backslash, both boxes are cleared.
         ' Setting k to 9999 ends the loop on the next step.
         Do While k <= 9999
             Dim ｂ1 As Integer = Len(TextBox7.Text)
-            If Microsoft.VisualBasic.Right(TextBox7.Text, 1) <> "\" Then
+            If Microsoft.VisualBasic.Right(TextBox7.Text, 1) <> "\" And Microsoft.VisualBasic.Right(TextBox7.Text, 1) <> "/" Then
                 ｂ1 = ｂ1 - 1
                 i = i + 1
                 If ｂ1 = 0 Then

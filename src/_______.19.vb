@@ -189,7 +189,7 @@ Partial Public Class 鞋型圖片資料庫
             Try
                 Dim ss() As String
                 ss = e.Data.GetData(DataFormats.FileDrop)
-                檔案名稱_tb.Text = ss(ss.Length - 1)
+                檔案名稱_tb.Text = ss(ss.Length - 1).Replace("/", "\")
             Catch eee As Exception
                 MessageBox.Show(eee.Message)
                 Exit Sub

@@ -478,7 +478,7 @@ Public Class 鞋樣素描控制表
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Try
                 Dim str As String() = CType(e.Data.GetData(DataFormats.FileDrop), String())
-                檔案名稱_tb.Text = str(str.Length - 1)
+                檔案名稱_tb.Text = str(str.Length - 1).Replace("/", "\")
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)

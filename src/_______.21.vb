@@ -283,7 +283,7 @@ Public Class 驗貨報告資料庫
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Try
                 filenames = e.Data.GetData(DataFormats.FileDrop)
-                檔案名稱_tb.Text = filenames(filenames.Length - 1)
+                檔案名稱_tb.Text = filenames(filenames.Length - 1).Replace("/", "\")
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 Exit Sub

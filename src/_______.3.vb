@@ -447,7 +447,7 @@ Public Class 模具開發控制表
             Try
                 Dim astrFile() As String = e.Data.GetData(DataFormats.FileDrop)
                 '--取得檔案路徑檔名，用 Foreach 可取得多個檔案
-                檔案名稱_tb.Text = astrFile(astrFile.Length - 1)
+                檔案名稱_tb.Text = astrFile(astrFile.Length - 1).Replace("/", "\")
             Catch ex As Exception
                 System.Windows.Forms.MessageBox.Show(ex.Message)
                 Exit Sub

@@ -119,7 +119,7 @@ Public Class 人員入職資料表
             Try
                 ' When several files are dropped, only the last one is kept.
                 Dim aryFiles() As String = DirectCast(e.Data.GetData(DataFormats.FileDrop), String())
-                檔案名稱_tb.Text = aryFiles(aryFiles.Length - 1)
+                檔案名稱_tb.Text = aryFiles(aryFiles.Length - 1).Replace("/", "\")
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 Exit Sub

@@ -239,7 +239,7 @@ Public Class 楦頭圖片資料庫
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Try
                 Dim file As String() = DirectCast(e.Data.GetData(DataFormats.FileDrop), String())
-                檔案名稱_tb.Text = file(file.Length - 1)
+                檔案名稱_tb.Text = file(file.Length - 1).Replace("/", "\")
 
             Catch ee As Exception
                 MessageBox.Show(ee.Message)

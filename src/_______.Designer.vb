@@ -198,7 +198,7 @@ Partial Class 成本資料庫管理
         '
         Me.年份_cb.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.年份_cb.FormattingEnabled = True
-        Me.年份_cb.Items.AddRange(New Object() {"2023", "2022", "2021", "2020", "2019", "2018"})
+        Me.年份_cb.Items.AddRange(New Object() {"2030", "2029", "2028", "2027", "2026", "2025", "2024", "2023", "2022", "2021", "2020", "2019", "2018"})
         Me.年份_cb.Location = New System.Drawing.Point(1187, 3)
         Me.年份_cb.Name = "年份_cb"
         Me.年份_cb.Size = New System.Drawing.Size(134, 24)

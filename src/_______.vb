@@ -81,11 +81,11 @@ Public Class 成本資料庫管理
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 表單1_dgv.CellClick
-        ' A header click gives RowIndex -1, which would make Item(33, e.RowIndex) throw.
+        ' A header click gives RowIndex -1, which would make Item(40, e.RowIndex) throw.
         If e.RowIndex = -1 Then
             Exit Sub
         End If
-        利潤表流水號_tb.Text = 表單1_dgv.Item(33, e.RowIndex).Value.ToString()
+        利潤表流水號_tb.Text = 表單1_dgv.Item(40, e.RowIndex).Value.ToString()
         表單2_dgv.DataSource = Nothing '清空資料
         ds1.Clear()
         表單2_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing

@@ -202,10 +202,9 @@ Partial Class 系統編碼規則_1
         SET_刪除按鈕程式共用1()
     End Sub
 
-    Private Sub 帳本_新增_bt_Click(sender As Object, e As EventArgs) Handles 貼標對應名稱新增_bt.Click, 帳本_新增_bt.Click
-        ' Both the ledger add button and 貼標對應名稱新增_bt run this handler. The reply to the prompt is
-        ' used as the ledger name, and the duplicate lookup runs on it before anything is
-        ' numbered.
+    Private Sub 帳本_新增_bt_Click(sender As Object, e As EventArgs) Handles 帳本_新增_bt.Click
+        ' The reply to the prompt is used as the ledger name, and the duplicate lookup runs on it
+        ' before anything is numbered.
         PA = InputBox("請輸入要新增的帳本名稱")
         SQL_帳本查詢()
         If dr.Read Then

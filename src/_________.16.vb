@@ -201,7 +201,7 @@ Public Class 楦頭圖片導入資料庫
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Try
                 Dim Files As String() = CType(e.Data.GetData(DataFormats.FileDrop), String())
-                檔案名稱_tb.Text = Files(Files.Length - 1)
+                檔案名稱_tb.Text = Files(Files.Length - 1).Replace("/", "\")
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 Return

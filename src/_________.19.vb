@@ -116,7 +116,7 @@ Public Class 鞋型圖片導入資料庫
             ' Assign the files to an array.
             Try
                 MyFiles = e.Data.GetData(DataFormats.FileDrop)
-                檔案名稱_tb.Text = MyFiles(MyFiles.Length - 1)
+                檔案名稱_tb.Text = MyFiles(MyFiles.Length - 1).Replace("/", "\")
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 Exit Sub

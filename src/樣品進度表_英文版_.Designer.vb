@@ -17,10 +17,18 @@ Partial Class 樣品進度表_英文版_
     '為 Windows Form 設計工具的必要項
     Private components As System.ComponentModel.IContainer
 
+    '注意: 以下為 Windows Form 設計工具所需的程序
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.SEASON_lb = New System.Windows.Forms.Label()
         Me.SEASON_cb = New System.Windows.Forms.ComboBox()
+        Me.CUST_lb = New System.Windows.Forms.Label()
         Me.CUST_cb = New System.Windows.Forms.ComboBox()
+        Me.重新讀取_bt = New System.Windows.Forms.Button()
+        Me.關閉_bt = New System.Windows.Forms.Button()
+        Me.季節客戶_dgv = New System.Windows.Forms.DataGridView()
+        Me.版本_dgv = New System.Windows.Forms.DataGridView()
         Me.進度表_dgv = New System.Windows.Forms.DataGridView()
         Me.部件A_dgv = New System.Windows.Forms.DataGridView()
         Me.部件B_dgv = New System.Windows.Forms.DataGridView()
@@ -28,78 +36,180 @@ Partial Class 樣品進度表_英文版_
         Me.部件D_dgv = New System.Windows.Forms.DataGridView()
         Me.部件E_dgv = New System.Windows.Forms.DataGridView()
         Me.部件F_dgv = New System.Windows.Forms.DataGridView()
+        CType(Me.季節客戶_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.版本_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.進度表_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.部件A_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.部件B_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.部件C_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.部件D_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.部件E_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.部件F_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
+        '
+        'SEASON_lb
+        '
+        Me.SEASON_lb.AutoSize = True
+        Me.SEASON_lb.ForeColor = System.Drawing.Color.Red
+        Me.SEASON_lb.Location = New System.Drawing.Point(12, 12)
+        Me.SEASON_lb.Name = "SEASON_lb"
+        Me.SEASON_lb.TabIndex = 0
+        Me.SEASON_lb.Text = "SEASON"
         '
         'SEASON_cb
         '
-        Me.SEASON_cb.Location = New System.Drawing.Point(12, 12)
+        Me.SEASON_cb.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.SEASON_cb.FormattingEnabled = True
+        Me.SEASON_cb.Location = New System.Drawing.Point(75, 8)
         Me.SEASON_cb.Name = "SEASON_cb"
-        Me.SEASON_cb.Size = New System.Drawing.Size(150, 23)
-        Me.SEASON_cb.TabIndex = 0
+        Me.SEASON_cb.Size = New System.Drawing.Size(130, 24)
+        Me.SEASON_cb.TabIndex = 1
+        '
+        'CUST_lb
+        '
+        Me.CUST_lb.AutoSize = True
+        Me.CUST_lb.ForeColor = System.Drawing.Color.Red
+        Me.CUST_lb.Location = New System.Drawing.Point(215, 12)
+        Me.CUST_lb.Name = "CUST_lb"
+        Me.CUST_lb.TabIndex = 2
+        Me.CUST_lb.Text = "CUST"
         '
         'CUST_cb
         '
-        Me.CUST_cb.Location = New System.Drawing.Point(12, 43)
+        Me.CUST_cb.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CUST_cb.FormattingEnabled = True
+        Me.CUST_cb.Location = New System.Drawing.Point(256, 8)
         Me.CUST_cb.Name = "CUST_cb"
-        Me.CUST_cb.Size = New System.Drawing.Size(150, 23)
-        Me.CUST_cb.TabIndex = 1
+        Me.CUST_cb.Size = New System.Drawing.Size(200, 24)
+        Me.CUST_cb.TabIndex = 3
+        '
+        '重新讀取_bt
+        '
+        Me.重新讀取_bt.Location = New System.Drawing.Point(470, 6)
+        Me.重新讀取_bt.Name = "重新讀取_bt"
+        Me.重新讀取_bt.Size = New System.Drawing.Size(100, 28)
+        Me.重新讀取_bt.TabIndex = 4
+        Me.重新讀取_bt.Text = "重新讀取"
+        Me.重新讀取_bt.UseVisualStyleBackColor = True
+        '
+        '關閉_bt
+        '
+        Me.關閉_bt.Location = New System.Drawing.Point(576, 6)
+        Me.關閉_bt.Name = "關閉_bt"
+        Me.關閉_bt.Size = New System.Drawing.Size(90, 28)
+        Me.關閉_bt.TabIndex = 5
+        Me.關閉_bt.Text = "關閉"
+        Me.關閉_bt.UseVisualStyleBackColor = True
+        '
+        '季節客戶_dgv
+        '
+        Me.季節客戶_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.季節客戶_dgv.Location = New System.Drawing.Point(12, 46)
+        Me.季節客戶_dgv.Name = "季節客戶_dgv"
+        Me.季節客戶_dgv.RowHeadersWidth = 5
+        Me.季節客戶_dgv.Size = New System.Drawing.Size(250, 420)
+        Me.季節客戶_dgv.TabIndex = 6
+        Me.季節客戶_dgv.AllowUserToAddRows = False
+        '
+        '版本_dgv
+        '
+        Me.版本_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.版本_dgv.Location = New System.Drawing.Point(12, 472)
+        Me.版本_dgv.Name = "版本_dgv"
+        Me.版本_dgv.RowHeadersWidth = 5
+        Me.版本_dgv.Size = New System.Drawing.Size(250, 200)
+        Me.版本_dgv.TabIndex = 7
+        Me.版本_dgv.AllowUserToAddRows = False
         '
         '進度表_dgv
         '
-        Me.進度表_dgv.Location = New System.Drawing.Point(12, 74)
+        Me.進度表_dgv.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.進度表_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.進度表_dgv.Location = New System.Drawing.Point(268, 46)
         Me.進度表_dgv.Name = "進度表_dgv"
-        Me.進度表_dgv.Size = New System.Drawing.Size(360, 200)
-        Me.進度表_dgv.TabIndex = 2
+        Me.進度表_dgv.RowHeadersWidth = 5
+        Me.進度表_dgv.Size = New System.Drawing.Size(1300, 560)
+        Me.進度表_dgv.TabIndex = 8
+        Me.進度表_dgv.AllowUserToAddRows = False
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.進度表_dgv.RowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.進度表_dgv.RowTemplate.Height = 100
         '
         '部件A_dgv
         '
-        Me.部件A_dgv.Location = New System.Drawing.Point(12, 282)
+        Me.部件A_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.部件A_dgv.Location = New System.Drawing.Point(268, 612)
         Me.部件A_dgv.Name = "部件A_dgv"
-        Me.部件A_dgv.Size = New System.Drawing.Size(360, 200)
-        Me.部件A_dgv.TabIndex = 3
+        Me.部件A_dgv.RowHeadersWidth = 5
+        Me.部件A_dgv.Size = New System.Drawing.Size(212, 250)
+        Me.部件A_dgv.TabIndex = 9
+        Me.部件A_dgv.AllowUserToAddRows = False
         '
         '部件B_dgv
         '
-        Me.部件B_dgv.Location = New System.Drawing.Point(12, 490)
+        Me.部件B_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.部件B_dgv.Location = New System.Drawing.Point(486, 612)
         Me.部件B_dgv.Name = "部件B_dgv"
-        Me.部件B_dgv.Size = New System.Drawing.Size(360, 200)
-        Me.部件B_dgv.TabIndex = 4
+        Me.部件B_dgv.RowHeadersWidth = 5
+        Me.部件B_dgv.Size = New System.Drawing.Size(212, 250)
+        Me.部件B_dgv.TabIndex = 10
+        Me.部件B_dgv.AllowUserToAddRows = False
         '
         '部件C_dgv
         '
-        Me.部件C_dgv.Location = New System.Drawing.Point(392, 12)
+        Me.部件C_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.部件C_dgv.Location = New System.Drawing.Point(704, 612)
         Me.部件C_dgv.Name = "部件C_dgv"
-        Me.部件C_dgv.Size = New System.Drawing.Size(360, 200)
-        Me.部件C_dgv.TabIndex = 5
+        Me.部件C_dgv.RowHeadersWidth = 5
+        Me.部件C_dgv.Size = New System.Drawing.Size(212, 250)
+        Me.部件C_dgv.TabIndex = 11
+        Me.部件C_dgv.AllowUserToAddRows = False
         '
         '部件D_dgv
         '
-        Me.部件D_dgv.Location = New System.Drawing.Point(392, 220)
+        Me.部件D_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.部件D_dgv.Location = New System.Drawing.Point(922, 612)
         Me.部件D_dgv.Name = "部件D_dgv"
-        Me.部件D_dgv.Size = New System.Drawing.Size(360, 200)
-        Me.部件D_dgv.TabIndex = 6
+        Me.部件D_dgv.RowHeadersWidth = 5
+        Me.部件D_dgv.Size = New System.Drawing.Size(212, 250)
+        Me.部件D_dgv.TabIndex = 12
+        Me.部件D_dgv.AllowUserToAddRows = False
         '
         '部件E_dgv
         '
-        Me.部件E_dgv.Location = New System.Drawing.Point(392, 428)
+        Me.部件E_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.部件E_dgv.Location = New System.Drawing.Point(1140, 612)
         Me.部件E_dgv.Name = "部件E_dgv"
-        Me.部件E_dgv.Size = New System.Drawing.Size(360, 200)
-        Me.部件E_dgv.TabIndex = 7
+        Me.部件E_dgv.RowHeadersWidth = 5
+        Me.部件E_dgv.Size = New System.Drawing.Size(212, 250)
+        Me.部件E_dgv.TabIndex = 13
+        Me.部件E_dgv.AllowUserToAddRows = False
         '
         '部件F_dgv
         '
-        Me.部件F_dgv.Location = New System.Drawing.Point(772, 12)
+        Me.部件F_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.部件F_dgv.Location = New System.Drawing.Point(1358, 612)
         Me.部件F_dgv.Name = "部件F_dgv"
-        Me.部件F_dgv.Size = New System.Drawing.Size(360, 200)
-        Me.部件F_dgv.TabIndex = 8
+        Me.部件F_dgv.RowHeadersWidth = 5
+        Me.部件F_dgv.Size = New System.Drawing.Size(212, 250)
+        Me.部件F_dgv.TabIndex = 14
+        Me.部件F_dgv.AllowUserToAddRows = False
         '
         '樣品進度表_英文版_
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1360, 681)
+        Me.ClientSize = New System.Drawing.Size(1580, 870)
+        Me.Controls.Add(Me.SEASON_lb)
         Me.Controls.Add(Me.SEASON_cb)
+        Me.Controls.Add(Me.CUST_lb)
         Me.Controls.Add(Me.CUST_cb)
+        Me.Controls.Add(Me.重新讀取_bt)
+        Me.Controls.Add(Me.關閉_bt)
+        Me.Controls.Add(Me.季節客戶_dgv)
+        Me.Controls.Add(Me.版本_dgv)
         Me.Controls.Add(Me.進度表_dgv)
         Me.Controls.Add(Me.部件A_dgv)
         Me.Controls.Add(Me.部件B_dgv)
@@ -107,14 +217,31 @@ Partial Class 樣品進度表_英文版_
         Me.Controls.Add(Me.部件D_dgv)
         Me.Controls.Add(Me.部件E_dgv)
         Me.Controls.Add(Me.部件F_dgv)
+        Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Name = "樣品進度表_英文版_"
-        Me.Text = "樣品進度表_英文版_"
+        Me.Text = "樣品進度表(英文版)"
+        CType(Me.季節客戶_dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.版本_dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.進度表_dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.部件A_dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.部件B_dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.部件C_dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.部件D_dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.部件E_dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.部件F_dgv, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
+
     End Sub
 
+    Friend WithEvents SEASON_lb As Label
     Friend WithEvents SEASON_cb As ComboBox
+    Friend WithEvents CUST_lb As Label
     Friend WithEvents CUST_cb As ComboBox
+    Friend WithEvents 重新讀取_bt As Button
+    Friend WithEvents 關閉_bt As Button
+    Friend WithEvents 季節客戶_dgv As DataGridView
+    Friend WithEvents 版本_dgv As DataGridView
     Friend WithEvents 進度表_dgv As DataGridView
     Friend WithEvents 部件A_dgv As DataGridView
     Friend WithEvents 部件B_dgv As DataGridView

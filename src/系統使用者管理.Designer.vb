@@ -19,11 +19,23 @@ Partial Class 系統使用者管理
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.搜尋_lb = New System.Windows.Forms.Label()
+        Me.搜尋_tb = New System.Windows.Forms.TextBox()
+        Me.搜尋_bt = New System.Windows.Forms.Button()
+        Me.姓名_lb = New System.Windows.Forms.Label()
         Me.姓名_tb = New System.Windows.Forms.TextBox()
+        Me.帳號_lb = New System.Windows.Forms.Label()
         Me.帳號_tb = New System.Windows.Forms.TextBox()
+        Me.密碼_lb = New System.Windows.Forms.Label()
         Me.密碼_tb = New System.Windows.Forms.TextBox()
+        Me.部門_lb = New System.Windows.Forms.Label()
         Me.部門_cb = New System.Windows.Forms.ComboBox()
+        Me.職稱_lb = New System.Windows.Forms.Label()
         Me.職稱_cb = New System.Windows.Forms.ComboBox()
+        Me.新增_bt = New System.Windows.Forms.Button()
+        Me.修改_bt = New System.Windows.Forms.Button()
+        Me.刪除_bt = New System.Windows.Forms.Button()
+        Me.主表單_dgv = New System.Windows.Forms.DataGridView()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.CheckBox3 = New System.Windows.Forms.CheckBox()
@@ -120,725 +132,942 @@ Partial Class 系統使用者管理
         Me.CheckBox94 = New System.Windows.Forms.CheckBox()
         Me.CheckBox95 = New System.Windows.Forms.CheckBox()
         Me.CheckBox96 = New System.Windows.Forms.CheckBox()
+        CType(Me.主表單_dgv, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
+        '
+        '搜尋_lb
+        '
+        Me.搜尋_lb.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.搜尋_lb.Location = New System.Drawing.Point(12, 12)
+        Me.搜尋_lb.Name = "搜尋_lb"
+        Me.搜尋_lb.Size = New System.Drawing.Size(50, 23)
+        Me.搜尋_lb.TabIndex = 0
+        Me.搜尋_lb.Text = "搜尋"
+        '
+        '搜尋_tb
+        '
+        Me.搜尋_tb.Location = New System.Drawing.Point(66, 12)
+        Me.搜尋_tb.Name = "搜尋_tb"
+        Me.搜尋_tb.Size = New System.Drawing.Size(200, 23)
+        Me.搜尋_tb.TabIndex = 1
+        '
+        '搜尋_bt
+        '
+        Me.搜尋_bt.Location = New System.Drawing.Point(272, 9)
+        Me.搜尋_bt.Name = "搜尋_bt"
+        Me.搜尋_bt.Size = New System.Drawing.Size(80, 30)
+        Me.搜尋_bt.TabIndex = 2
+        Me.搜尋_bt.Text = "搜尋"
+        Me.搜尋_bt.UseVisualStyleBackColor = True
+        '
+        '姓名_lb
+        '
+        Me.姓名_lb.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.姓名_lb.Location = New System.Drawing.Point(12, 50)
+        Me.姓名_lb.Name = "姓名_lb"
+        Me.姓名_lb.Size = New System.Drawing.Size(50, 23)
+        Me.姓名_lb.TabIndex = 3
+        Me.姓名_lb.Text = "姓名"
         '
         '姓名_tb
         '
-        Me.姓名_tb.Location = New System.Drawing.Point(12, 12)
+        Me.姓名_tb.Location = New System.Drawing.Point(66, 50)
         Me.姓名_tb.Name = "姓名_tb"
         Me.姓名_tb.Size = New System.Drawing.Size(150, 23)
-        Me.姓名_tb.TabIndex = 0
+        Me.姓名_tb.TabIndex = 4
+        '
+        '帳號_lb
+        '
+        Me.帳號_lb.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.帳號_lb.Location = New System.Drawing.Point(222, 50)
+        Me.帳號_lb.Name = "帳號_lb"
+        Me.帳號_lb.Size = New System.Drawing.Size(50, 23)
+        Me.帳號_lb.TabIndex = 5
+        Me.帳號_lb.Text = "帳號"
         '
         '帳號_tb
         '
-        Me.帳號_tb.Location = New System.Drawing.Point(12, 43)
+        Me.帳號_tb.Location = New System.Drawing.Point(276, 50)
         Me.帳號_tb.Name = "帳號_tb"
         Me.帳號_tb.Size = New System.Drawing.Size(150, 23)
-        Me.帳號_tb.TabIndex = 1
+        Me.帳號_tb.TabIndex = 6
+        '
+        '密碼_lb
+        '
+        Me.密碼_lb.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.密碼_lb.Location = New System.Drawing.Point(432, 50)
+        Me.密碼_lb.Name = "密碼_lb"
+        Me.密碼_lb.Size = New System.Drawing.Size(50, 23)
+        Me.密碼_lb.TabIndex = 7
+        Me.密碼_lb.Text = "密碼"
         '
         '密碼_tb
         '
-        Me.密碼_tb.Location = New System.Drawing.Point(12, 74)
+        Me.密碼_tb.Location = New System.Drawing.Point(486, 50)
         Me.密碼_tb.Name = "密碼_tb"
         Me.密碼_tb.Size = New System.Drawing.Size(150, 23)
-        Me.密碼_tb.TabIndex = 2
+        Me.密碼_tb.TabIndex = 8
+        '
+        '部門_lb
+        '
+        Me.部門_lb.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.部門_lb.Location = New System.Drawing.Point(642, 50)
+        Me.部門_lb.Name = "部門_lb"
+        Me.部門_lb.Size = New System.Drawing.Size(50, 23)
+        Me.部門_lb.TabIndex = 9
+        Me.部門_lb.Text = "部門"
         '
         '部門_cb
         '
-        Me.部門_cb.Location = New System.Drawing.Point(12, 105)
+        Me.部門_cb.Location = New System.Drawing.Point(696, 50)
         Me.部門_cb.Name = "部門_cb"
-        Me.部門_cb.Size = New System.Drawing.Size(150, 23)
-        Me.部門_cb.TabIndex = 3
+        Me.部門_cb.Size = New System.Drawing.Size(150, 24)
+        Me.部門_cb.TabIndex = 10
+        '
+        '職稱_lb
+        '
+        Me.職稱_lb.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.職稱_lb.Location = New System.Drawing.Point(852, 50)
+        Me.職稱_lb.Name = "職稱_lb"
+        Me.職稱_lb.Size = New System.Drawing.Size(50, 23)
+        Me.職稱_lb.TabIndex = 11
+        Me.職稱_lb.Text = "職稱"
         '
         '職稱_cb
         '
-        Me.職稱_cb.Location = New System.Drawing.Point(12, 136)
+        Me.職稱_cb.Location = New System.Drawing.Point(906, 50)
         Me.職稱_cb.Name = "職稱_cb"
-        Me.職稱_cb.Size = New System.Drawing.Size(150, 23)
-        Me.職稱_cb.TabIndex = 4
+        Me.職稱_cb.Size = New System.Drawing.Size(150, 24)
+        Me.職稱_cb.TabIndex = 12
+        '
+        '新增_bt
+        '
+        Me.新增_bt.Location = New System.Drawing.Point(1070, 46)
+        Me.新增_bt.Name = "新增_bt"
+        Me.新增_bt.Size = New System.Drawing.Size(80, 30)
+        Me.新增_bt.TabIndex = 13
+        Me.新增_bt.Text = "新增"
+        Me.新增_bt.UseVisualStyleBackColor = True
+        '
+        '修改_bt
+        '
+        Me.修改_bt.Location = New System.Drawing.Point(1156, 46)
+        Me.修改_bt.Name = "修改_bt"
+        Me.修改_bt.Size = New System.Drawing.Size(80, 30)
+        Me.修改_bt.TabIndex = 14
+        Me.修改_bt.Text = "修改"
+        Me.修改_bt.UseVisualStyleBackColor = True
+        '
+        '刪除_bt
+        '
+        Me.刪除_bt.Location = New System.Drawing.Point(1242, 46)
+        Me.刪除_bt.Name = "刪除_bt"
+        Me.刪除_bt.Size = New System.Drawing.Size(80, 30)
+        Me.刪除_bt.TabIndex = 15
+        Me.刪除_bt.Text = "刪除"
+        Me.刪除_bt.UseVisualStyleBackColor = True
+        '
+        '主表單_dgv
+        '
+        Me.主表單_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.主表單_dgv.ReadOnly = True
+        Me.主表單_dgv.RowHeadersVisible = False
+        Me.主表單_dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.主表單_dgv.Location = New System.Drawing.Point(12, 88)
+        Me.主表單_dgv.Name = "主表單_dgv"
+        Me.主表單_dgv.Size = New System.Drawing.Size(470, 580)
+        Me.主表單_dgv.TabIndex = 16
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(12, 167)
+        Me.CheckBox1.Location = New System.Drawing.Point(492, 88)
         Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox1.TabIndex = 5
+        Me.CheckBox1.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox1.TabIndex = 17
+        Me.CheckBox1.Text = "資料庫系統管理"
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(12, 198)
+        Me.CheckBox2.Location = New System.Drawing.Point(492, 112)
         Me.CheckBox2.Name = "CheckBox2"
-        Me.CheckBox2.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox2.TabIndex = 6
+        Me.CheckBox2.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox2.TabIndex = 18
+        Me.CheckBox2.Text = "系統使用者管理"
         '
         'CheckBox3
         '
-        Me.CheckBox3.Location = New System.Drawing.Point(12, 229)
+        Me.CheckBox3.Location = New System.Drawing.Point(492, 136)
         Me.CheckBox3.Name = "CheckBox3"
-        Me.CheckBox3.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox3.TabIndex = 7
+        Me.CheckBox3.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox3.TabIndex = 19
+        Me.CheckBox3.Text = "FTP資料夾管理"
         '
         'CheckBox4
         '
-        Me.CheckBox4.Location = New System.Drawing.Point(12, 260)
+        Me.CheckBox4.Location = New System.Drawing.Point(492, 160)
         Me.CheckBox4.Name = "CheckBox4"
-        Me.CheckBox4.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox4.TabIndex = 8
+        Me.CheckBox4.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox4.TabIndex = 20
+        Me.CheckBox4.Text = "CC03 預留"
         '
         'CheckBox5
         '
-        Me.CheckBox5.Location = New System.Drawing.Point(12, 291)
+        Me.CheckBox5.Location = New System.Drawing.Point(492, 184)
         Me.CheckBox5.Name = "CheckBox5"
-        Me.CheckBox5.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox5.TabIndex = 9
+        Me.CheckBox5.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox5.TabIndex = 21
+        Me.CheckBox5.Text = "成本系統管理"
         '
         'CheckBox6
         '
-        Me.CheckBox6.Location = New System.Drawing.Point(12, 322)
+        Me.CheckBox6.Location = New System.Drawing.Point(492, 208)
         Me.CheckBox6.Name = "CheckBox6"
-        Me.CheckBox6.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox6.TabIndex = 10
+        Me.CheckBox6.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox6.TabIndex = 22
+        Me.CheckBox6.Text = "歷史單價紀錄表"
         '
         'CheckBox7
         '
-        Me.CheckBox7.Location = New System.Drawing.Point(12, 353)
+        Me.CheckBox7.Location = New System.Drawing.Point(492, 232)
         Me.CheckBox7.Name = "CheckBox7"
-        Me.CheckBox7.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox7.TabIndex = 11
+        Me.CheckBox7.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox7.TabIndex = 23
+        Me.CheckBox7.Text = "歷史單價新增修改"
         '
         'CheckBox8
         '
-        Me.CheckBox8.Location = New System.Drawing.Point(12, 384)
+        Me.CheckBox8.Location = New System.Drawing.Point(492, 256)
         Me.CheckBox8.Name = "CheckBox8"
-        Me.CheckBox8.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox8.TabIndex = 12
+        Me.CheckBox8.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox8.TabIndex = 24
+        Me.CheckBox8.Text = "歷史單價刪除"
         '
         'CheckBox9
         '
-        Me.CheckBox9.Location = New System.Drawing.Point(12, 415)
+        Me.CheckBox9.Location = New System.Drawing.Point(492, 280)
         Me.CheckBox9.Name = "CheckBox9"
-        Me.CheckBox9.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox9.TabIndex = 13
+        Me.CheckBox9.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox9.TabIndex = 25
+        Me.CheckBox9.Text = "歷史單價工廠顏色"
         '
         'CheckBox10
         '
-        Me.CheckBox10.Location = New System.Drawing.Point(12, 446)
+        Me.CheckBox10.Location = New System.Drawing.Point(492, 304)
         Me.CheckBox10.Name = "CheckBox10"
-        Me.CheckBox10.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox10.TabIndex = 14
+        Me.CheckBox10.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox10.TabIndex = 26
+        Me.CheckBox10.Text = "圖片資料庫管理"
         '
         'CheckBox11
         '
-        Me.CheckBox11.Location = New System.Drawing.Point(12, 477)
+        Me.CheckBox11.Location = New System.Drawing.Point(492, 328)
         Me.CheckBox11.Name = "CheckBox11"
-        Me.CheckBox11.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox11.TabIndex = 15
+        Me.CheckBox11.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox11.TabIndex = 27
+        Me.CheckBox11.Text = "鞋型圖片導入資料庫"
         '
         'CheckBox12
         '
-        Me.CheckBox12.Location = New System.Drawing.Point(12, 508)
+        Me.CheckBox12.Location = New System.Drawing.Point(492, 352)
         Me.CheckBox12.Name = "CheckBox12"
-        Me.CheckBox12.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox12.TabIndex = 16
+        Me.CheckBox12.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox12.TabIndex = 28
+        Me.CheckBox12.Text = "鞋型圖片資料庫"
         '
         'CheckBox13
         '
-        Me.CheckBox13.Location = New System.Drawing.Point(12, 539)
+        Me.CheckBox13.Location = New System.Drawing.Point(492, 376)
         Me.CheckBox13.Name = "CheckBox13"
-        Me.CheckBox13.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox13.TabIndex = 17
+        Me.CheckBox13.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox13.TabIndex = 29
+        Me.CheckBox13.Text = "鞋型圖片刪除"
         '
         'CheckBox14
         '
-        Me.CheckBox14.Location = New System.Drawing.Point(12, 570)
+        Me.CheckBox14.Location = New System.Drawing.Point(492, 400)
         Me.CheckBox14.Name = "CheckBox14"
-        Me.CheckBox14.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox14.TabIndex = 18
+        Me.CheckBox14.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox14.TabIndex = 30
+        Me.CheckBox14.Text = "樣品訂單管理"
         '
         'CheckBox15
         '
-        Me.CheckBox15.Location = New System.Drawing.Point(392, 12)
+        Me.CheckBox15.Location = New System.Drawing.Point(492, 424)
         Me.CheckBox15.Name = "CheckBox15"
-        Me.CheckBox15.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox15.TabIndex = 19
+        Me.CheckBox15.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox15.TabIndex = 31
+        Me.CheckBox15.Text = "型體控制表"
         '
         'CheckBox16
         '
-        Me.CheckBox16.Location = New System.Drawing.Point(392, 43)
+        Me.CheckBox16.Location = New System.Drawing.Point(492, 448)
         Me.CheckBox16.Name = "CheckBox16"
-        Me.CheckBox16.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox16.TabIndex = 20
+        Me.CheckBox16.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox16.TabIndex = 32
+        Me.CheckBox16.Text = "型體新增修改"
         '
         'CheckBox17
         '
-        Me.CheckBox17.Location = New System.Drawing.Point(392, 74)
+        Me.CheckBox17.Location = New System.Drawing.Point(492, 472)
         Me.CheckBox17.Name = "CheckBox17"
-        Me.CheckBox17.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox17.TabIndex = 21
+        Me.CheckBox17.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox17.TabIndex = 33
+        Me.CheckBox17.Text = "型體刪除"
         '
         'CheckBox18
         '
-        Me.CheckBox18.Location = New System.Drawing.Point(392, 105)
+        Me.CheckBox18.Location = New System.Drawing.Point(492, 496)
         Me.CheckBox18.Name = "CheckBox18"
-        Me.CheckBox18.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox18.TabIndex = 22
+        Me.CheckBox18.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox18.TabIndex = 34
+        Me.CheckBox18.Text = "預告訂單控制表"
         '
         'CheckBox19
         '
-        Me.CheckBox19.Location = New System.Drawing.Point(392, 136)
+        Me.CheckBox19.Location = New System.Drawing.Point(492, 520)
         Me.CheckBox19.Name = "CheckBox19"
-        Me.CheckBox19.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox19.TabIndex = 23
+        Me.CheckBox19.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox19.TabIndex = 35
+        Me.CheckBox19.Text = "CC18 預留"
         '
         'CheckBox20
         '
-        Me.CheckBox20.Location = New System.Drawing.Point(392, 167)
+        Me.CheckBox20.Location = New System.Drawing.Point(492, 544)
         Me.CheckBox20.Name = "CheckBox20"
-        Me.CheckBox20.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox20.TabIndex = 24
+        Me.CheckBox20.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox20.TabIndex = 36
+        Me.CheckBox20.Text = "CC19 預留"
         '
         'CheckBox21
         '
-        Me.CheckBox21.Location = New System.Drawing.Point(392, 198)
+        Me.CheckBox21.Location = New System.Drawing.Point(492, 568)
         Me.CheckBox21.Name = "CheckBox21"
-        Me.CheckBox21.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox21.TabIndex = 25
+        Me.CheckBox21.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox21.TabIndex = 37
+        Me.CheckBox21.Text = "CC20 預留"
         '
         'CheckBox22
         '
-        Me.CheckBox22.Location = New System.Drawing.Point(392, 229)
+        Me.CheckBox22.Location = New System.Drawing.Point(492, 592)
         Me.CheckBox22.Name = "CheckBox22"
-        Me.CheckBox22.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox22.TabIndex = 26
+        Me.CheckBox22.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox22.TabIndex = 38
+        Me.CheckBox22.Text = "量產訂單管理"
         '
         'CheckBox23
         '
-        Me.CheckBox23.Location = New System.Drawing.Point(392, 260)
+        Me.CheckBox23.Location = New System.Drawing.Point(492, 616)
         Me.CheckBox23.Name = "CheckBox23"
-        Me.CheckBox23.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox23.TabIndex = 27
+        Me.CheckBox23.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox23.TabIndex = 39
+        Me.CheckBox23.Text = "樣品單控制表"
         '
         'CheckBox24
         '
-        Me.CheckBox24.Location = New System.Drawing.Point(392, 291)
+        Me.CheckBox24.Location = New System.Drawing.Point(492, 640)
         Me.CheckBox24.Name = "CheckBox24"
-        Me.CheckBox24.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox24.TabIndex = 28
+        Me.CheckBox24.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox24.TabIndex = 40
+        Me.CheckBox24.Text = "CC23 預留"
         '
         'CheckBox25
         '
-        Me.CheckBox25.Location = New System.Drawing.Point(392, 322)
+        Me.CheckBox25.Location = New System.Drawing.Point(702, 88)
         Me.CheckBox25.Name = "CheckBox25"
-        Me.CheckBox25.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox25.TabIndex = 29
+        Me.CheckBox25.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox25.TabIndex = 41
+        Me.CheckBox25.Text = "CC24 預留"
         '
         'CheckBox26
         '
-        Me.CheckBox26.Location = New System.Drawing.Point(392, 353)
+        Me.CheckBox26.Location = New System.Drawing.Point(702, 112)
         Me.CheckBox26.Name = "CheckBox26"
-        Me.CheckBox26.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox26.TabIndex = 30
+        Me.CheckBox26.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox26.TabIndex = 42
+        Me.CheckBox26.Text = "CC25 預留"
         '
         'CheckBox27
         '
-        Me.CheckBox27.Location = New System.Drawing.Point(392, 384)
+        Me.CheckBox27.Location = New System.Drawing.Point(702, 136)
         Me.CheckBox27.Name = "CheckBox27"
-        Me.CheckBox27.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox27.TabIndex = 31
+        Me.CheckBox27.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox27.TabIndex = 43
+        Me.CheckBox27.Text = "系統編碼規則"
         '
         'CheckBox28
         '
-        Me.CheckBox28.Location = New System.Drawing.Point(392, 415)
+        Me.CheckBox28.Location = New System.Drawing.Point(702, 160)
         Me.CheckBox28.Name = "CheckBox28"
-        Me.CheckBox28.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox28.TabIndex = 32
+        Me.CheckBox28.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox28.TabIndex = 44
+        Me.CheckBox28.Text = "財務系統管理"
         '
         'CheckBox29
         '
-        Me.CheckBox29.Location = New System.Drawing.Point(392, 446)
+        Me.CheckBox29.Location = New System.Drawing.Point(702, 184)
         Me.CheckBox29.Name = "CheckBox29"
-        Me.CheckBox29.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox29.TabIndex = 33
+        Me.CheckBox29.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox29.TabIndex = 45
+        Me.CheckBox29.Text = "零用金支付申請"
         '
         'CheckBox30
         '
-        Me.CheckBox30.Location = New System.Drawing.Point(392, 477)
+        Me.CheckBox30.Location = New System.Drawing.Point(702, 208)
         Me.CheckBox30.Name = "CheckBox30"
-        Me.CheckBox30.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox30.TabIndex = 34
+        Me.CheckBox30.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox30.TabIndex = 46
+        Me.CheckBox30.Text = "零用金支付審核"
         '
         'CheckBox31
         '
-        Me.CheckBox31.Location = New System.Drawing.Point(392, 508)
+        Me.CheckBox31.Location = New System.Drawing.Point(702, 232)
         Me.CheckBox31.Name = "CheckBox31"
-        Me.CheckBox31.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox31.TabIndex = 35
+        Me.CheckBox31.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox31.TabIndex = 47
+        Me.CheckBox31.Text = "零用金支付核准"
         '
         'CheckBox32
         '
-        Me.CheckBox32.Location = New System.Drawing.Point(392, 539)
+        Me.CheckBox32.Location = New System.Drawing.Point(702, 256)
         Me.CheckBox32.Name = "CheckBox32"
-        Me.CheckBox32.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox32.TabIndex = 36
+        Me.CheckBox32.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox32.TabIndex = 48
+        Me.CheckBox32.Text = "零用金支付單列印"
         '
         'CheckBox33
         '
-        Me.CheckBox33.Location = New System.Drawing.Point(392, 570)
+        Me.CheckBox33.Location = New System.Drawing.Point(702, 280)
         Me.CheckBox33.Name = "CheckBox33"
-        Me.CheckBox33.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox33.TabIndex = 37
+        Me.CheckBox33.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox33.TabIndex = 49
+        Me.CheckBox33.Text = "簽名檔管理"
         '
         'CheckBox34
         '
-        Me.CheckBox34.Location = New System.Drawing.Point(772, 12)
+        Me.CheckBox34.Location = New System.Drawing.Point(702, 304)
         Me.CheckBox34.Name = "CheckBox34"
-        Me.CheckBox34.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox34.TabIndex = 38
+        Me.CheckBox34.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox34.TabIndex = 50
+        Me.CheckBox34.Text = "樣品報價控制表"
         '
         'CheckBox35
         '
-        Me.CheckBox35.Location = New System.Drawing.Point(772, 43)
+        Me.CheckBox35.Location = New System.Drawing.Point(702, 328)
         Me.CheckBox35.Name = "CheckBox35"
-        Me.CheckBox35.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox35.TabIndex = 39
+        Me.CheckBox35.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox35.TabIndex = 51
+        Me.CheckBox35.Text = "採購系統管理"
         '
         'CheckBox36
         '
-        Me.CheckBox36.Location = New System.Drawing.Point(772, 74)
+        Me.CheckBox36.Location = New System.Drawing.Point(702, 352)
         Me.CheckBox36.Name = "CheckBox36"
-        Me.CheckBox36.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox36.TabIndex = 40
+        Me.CheckBox36.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox36.TabIndex = 52
+        Me.CheckBox36.Text = "供應商管理"
         '
         'CheckBox37
         '
-        Me.CheckBox37.Location = New System.Drawing.Point(772, 105)
+        Me.CheckBox37.Location = New System.Drawing.Point(702, 376)
         Me.CheckBox37.Name = "CheckBox37"
-        Me.CheckBox37.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox37.TabIndex = 41
+        Me.CheckBox37.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox37.TabIndex = 53
+        Me.CheckBox37.Text = "楦頭圖片導入資料庫"
         '
         'CheckBox38
         '
-        Me.CheckBox38.Location = New System.Drawing.Point(772, 136)
+        Me.CheckBox38.Location = New System.Drawing.Point(702, 400)
         Me.CheckBox38.Name = "CheckBox38"
-        Me.CheckBox38.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox38.TabIndex = 42
+        Me.CheckBox38.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox38.TabIndex = 54
+        Me.CheckBox38.Text = "楦頭圖片資料庫"
         '
         'CheckBox39
         '
-        Me.CheckBox39.Location = New System.Drawing.Point(772, 167)
+        Me.CheckBox39.Location = New System.Drawing.Point(702, 424)
         Me.CheckBox39.Name = "CheckBox39"
-        Me.CheckBox39.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox39.TabIndex = 43
+        Me.CheckBox39.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox39.TabIndex = 55
+        Me.CheckBox39.Text = "製鞋技術資料管理"
         '
         'CheckBox40
         '
-        Me.CheckBox40.Location = New System.Drawing.Point(772, 198)
+        Me.CheckBox40.Location = New System.Drawing.Point(702, 448)
         Me.CheckBox40.Name = "CheckBox40"
-        Me.CheckBox40.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox40.TabIndex = 44
+        Me.CheckBox40.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox40.TabIndex = 56
+        Me.CheckBox40.Text = "部件清單控制表"
         '
         'CheckBox41
         '
-        Me.CheckBox41.Location = New System.Drawing.Point(772, 229)
+        Me.CheckBox41.Location = New System.Drawing.Point(702, 472)
         Me.CheckBox41.Name = "CheckBox41"
-        Me.CheckBox41.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox41.TabIndex = 45
+        Me.CheckBox41.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox41.TabIndex = 57
+        Me.CheckBox41.Text = "楦頭規格表"
         '
         'CheckBox42
         '
-        Me.CheckBox42.Location = New System.Drawing.Point(772, 260)
+        Me.CheckBox42.Location = New System.Drawing.Point(702, 496)
         Me.CheckBox42.Name = "CheckBox42"
-        Me.CheckBox42.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox42.TabIndex = 46
+        Me.CheckBox42.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox42.TabIndex = 58
+        Me.CheckBox42.Text = "CC41 預留"
         '
         'CheckBox43
         '
-        Me.CheckBox43.Location = New System.Drawing.Point(772, 291)
+        Me.CheckBox43.Location = New System.Drawing.Point(702, 520)
         Me.CheckBox43.Name = "CheckBox43"
-        Me.CheckBox43.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox43.TabIndex = 47
+        Me.CheckBox43.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox43.TabIndex = 59
+        Me.CheckBox43.Text = "一般物料供應商管理"
         '
         'CheckBox44
         '
-        Me.CheckBox44.Location = New System.Drawing.Point(772, 322)
+        Me.CheckBox44.Location = New System.Drawing.Point(702, 544)
         Me.CheckBox44.Name = "CheckBox44"
-        Me.CheckBox44.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox44.TabIndex = 48
+        Me.CheckBox44.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox44.TabIndex = 60
+        Me.CheckBox44.Text = "零用金支付對帳表"
         '
         'CheckBox45
         '
-        Me.CheckBox45.Location = New System.Drawing.Point(772, 353)
+        Me.CheckBox45.Location = New System.Drawing.Point(702, 568)
         Me.CheckBox45.Name = "CheckBox45"
-        Me.CheckBox45.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox45.TabIndex = 49
+        Me.CheckBox45.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox45.TabIndex = 61
+        Me.CheckBox45.Text = "一般物料請購單申請"
         '
         'CheckBox46
         '
-        Me.CheckBox46.Location = New System.Drawing.Point(772, 384)
+        Me.CheckBox46.Location = New System.Drawing.Point(702, 592)
         Me.CheckBox46.Name = "CheckBox46"
-        Me.CheckBox46.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox46.TabIndex = 50
+        Me.CheckBox46.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox46.TabIndex = 62
+        Me.CheckBox46.Text = "一般物料請購單核准"
         '
         'CheckBox47
         '
-        Me.CheckBox47.Location = New System.Drawing.Point(772, 415)
+        Me.CheckBox47.Location = New System.Drawing.Point(702, 616)
         Me.CheckBox47.Name = "CheckBox47"
-        Me.CheckBox47.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox47.TabIndex = 51
+        Me.CheckBox47.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox47.TabIndex = 63
+        Me.CheckBox47.Text = "一般物料請購單一覽表"
         '
         'CheckBox48
         '
-        Me.CheckBox48.Location = New System.Drawing.Point(772, 446)
+        Me.CheckBox48.Location = New System.Drawing.Point(702, 640)
         Me.CheckBox48.Name = "CheckBox48"
-        Me.CheckBox48.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox48.TabIndex = 52
+        Me.CheckBox48.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox48.TabIndex = 64
+        Me.CheckBox48.Text = "人事系統管理"
         '
         'CheckBox49
         '
-        Me.CheckBox49.Location = New System.Drawing.Point(772, 477)
+        Me.CheckBox49.Location = New System.Drawing.Point(912, 88)
         Me.CheckBox49.Name = "CheckBox49"
-        Me.CheckBox49.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox49.TabIndex = 53
+        Me.CheckBox49.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox49.TabIndex = 65
+        Me.CheckBox49.Text = "人員入職資料表"
         '
         'CheckBox50
         '
-        Me.CheckBox50.Location = New System.Drawing.Point(772, 508)
+        Me.CheckBox50.Location = New System.Drawing.Point(912, 112)
         Me.CheckBox50.Name = "CheckBox50"
-        Me.CheckBox50.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox50.TabIndex = 54
+        Me.CheckBox50.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox50.TabIndex = 66
+        Me.CheckBox50.Text = "查看全部員工考勤"
         '
         'CheckBox51
         '
-        Me.CheckBox51.Location = New System.Drawing.Point(772, 539)
+        Me.CheckBox51.Location = New System.Drawing.Point(912, 136)
         Me.CheckBox51.Name = "CheckBox51"
-        Me.CheckBox51.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox51.TabIndex = 55
+        Me.CheckBox51.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox51.TabIndex = 67
+        Me.CheckBox51.Text = "請假核准"
         '
         'CheckBox52
         '
-        Me.CheckBox52.Location = New System.Drawing.Point(772, 570)
+        Me.CheckBox52.Location = New System.Drawing.Point(912, 160)
         Me.CheckBox52.Name = "CheckBox52"
-        Me.CheckBox52.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox52.TabIndex = 56
+        Me.CheckBox52.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox52.TabIndex = 68
+        Me.CheckBox52.Text = "考勤打卡資料補登"
         '
         'CheckBox53
         '
-        Me.CheckBox53.Location = New System.Drawing.Point(1152, 12)
+        Me.CheckBox53.Location = New System.Drawing.Point(912, 184)
         Me.CheckBox53.Name = "CheckBox53"
-        Me.CheckBox53.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox53.TabIndex = 57
+        Me.CheckBox53.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox53.TabIndex = 69
+        Me.CheckBox53.Text = "人員ID卡系統配置"
         '
         'CheckBox54
         '
-        Me.CheckBox54.Location = New System.Drawing.Point(1152, 43)
+        Me.CheckBox54.Location = New System.Drawing.Point(912, 208)
         Me.CheckBox54.Name = "CheckBox54"
-        Me.CheckBox54.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox54.TabIndex = 58
+        Me.CheckBox54.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox54.TabIndex = 70
+        Me.CheckBox54.Text = "試穿訂料授權書"
         '
         'CheckBox55
         '
-        Me.CheckBox55.Location = New System.Drawing.Point(1152, 74)
+        Me.CheckBox55.Location = New System.Drawing.Point(912, 232)
         Me.CheckBox55.Name = "CheckBox55"
-        Me.CheckBox55.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox55.TabIndex = 59
+        Me.CheckBox55.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox55.TabIndex = 71
+        Me.CheckBox55.Text = "樣品物料調料單申請"
         '
         'CheckBox56
         '
-        Me.CheckBox56.Location = New System.Drawing.Point(1152, 105)
+        Me.CheckBox56.Location = New System.Drawing.Point(912, 256)
         Me.CheckBox56.Name = "CheckBox56"
-        Me.CheckBox56.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox56.TabIndex = 60
+        Me.CheckBox56.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox56.TabIndex = 72
+        Me.CheckBox56.Text = "樣品物料調料單核準"
         '
         'CheckBox57
         '
-        Me.CheckBox57.Location = New System.Drawing.Point(1152, 136)
+        Me.CheckBox57.Location = New System.Drawing.Point(912, 280)
         Me.CheckBox57.Name = "CheckBox57"
-        Me.CheckBox57.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox57.TabIndex = 61
+        Me.CheckBox57.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox57.TabIndex = 73
+        Me.CheckBox57.Text = "樣品物料調料單一覽表"
         '
         'CheckBox58
         '
-        Me.CheckBox58.Location = New System.Drawing.Point(1152, 167)
+        Me.CheckBox58.Location = New System.Drawing.Point(912, 304)
         Me.CheckBox58.Name = "CheckBox58"
-        Me.CheckBox58.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox58.TabIndex = 62
+        Me.CheckBox58.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox58.TabIndex = 74
+        Me.CheckBox58.Text = "預告訂單轉量產訂單"
         '
         'CheckBox59
         '
-        Me.CheckBox59.Location = New System.Drawing.Point(1152, 198)
+        Me.CheckBox59.Location = New System.Drawing.Point(912, 328)
         Me.CheckBox59.Name = "CheckBox59"
-        Me.CheckBox59.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox59.TabIndex = 63
+        Me.CheckBox59.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox59.TabIndex = 75
+        Me.CheckBox59.Text = "量產訂單控制表"
         '
         'CheckBox60
         '
-        Me.CheckBox60.Location = New System.Drawing.Point(1152, 229)
+        Me.CheckBox60.Location = New System.Drawing.Point(912, 352)
         Me.CheckBox60.Name = "CheckBox60"
-        Me.CheckBox60.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox60.TabIndex = 64
+        Me.CheckBox60.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox60.TabIndex = 76
+        Me.CheckBox60.Text = "FACTORY資料管理"
         '
         'CheckBox61
         '
-        Me.CheckBox61.Location = New System.Drawing.Point(1152, 260)
+        Me.CheckBox61.Location = New System.Drawing.Point(912, 376)
         Me.CheckBox61.Name = "CheckBox61"
-        Me.CheckBox61.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox61.TabIndex = 65
+        Me.CheckBox61.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox61.TabIndex = 77
+        Me.CheckBox61.Text = "DELIVERY ADDRESS"
         '
         'CheckBox62
         '
-        Me.CheckBox62.Location = New System.Drawing.Point(1152, 291)
+        Me.CheckBox62.Location = New System.Drawing.Point(912, 400)
         Me.CheckBox62.Name = "CheckBox62"
-        Me.CheckBox62.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox62.TabIndex = 66
+        Me.CheckBox62.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox62.TabIndex = 78
+        Me.CheckBox62.Text = "品保系統管理"
         '
         'CheckBox63
         '
-        Me.CheckBox63.Location = New System.Drawing.Point(1152, 322)
+        Me.CheckBox63.Location = New System.Drawing.Point(912, 424)
         Me.CheckBox63.Name = "CheckBox63"
-        Me.CheckBox63.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox63.TabIndex = 67
+        Me.CheckBox63.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox63.TabIndex = 79
+        Me.CheckBox63.Text = "模具開發控制表"
         '
         'CheckBox64
         '
-        Me.CheckBox64.Location = New System.Drawing.Point(1152, 353)
+        Me.CheckBox64.Location = New System.Drawing.Point(912, 448)
         Me.CheckBox64.Name = "CheckBox64"
-        Me.CheckBox64.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox64.TabIndex = 68
+        Me.CheckBox64.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox64.TabIndex = 80
+        Me.CheckBox64.Text = "樣品單控制表 SHOW"
         '
         'CheckBox65
         '
-        Me.CheckBox65.Location = New System.Drawing.Point(1152, 384)
+        Me.CheckBox65.Location = New System.Drawing.Point(912, 472)
         Me.CheckBox65.Name = "CheckBox65"
-        Me.CheckBox65.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox65.TabIndex = 69
+        Me.CheckBox65.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox65.TabIndex = 81
+        Me.CheckBox65.Text = "樣品單控制表 SALES"
         '
         'CheckBox66
         '
-        Me.CheckBox66.Location = New System.Drawing.Point(1152, 415)
+        Me.CheckBox66.Location = New System.Drawing.Point(912, 496)
         Me.CheckBox66.Name = "CheckBox66"
-        Me.CheckBox66.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox66.TabIndex = 70
+        Me.CheckBox66.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox66.TabIndex = 82
+        Me.CheckBox66.Text = "樣品單控制表 CONFIRM"
         '
         'CheckBox67
         '
-        Me.CheckBox67.Location = New System.Drawing.Point(1152, 446)
+        Me.CheckBox67.Location = New System.Drawing.Point(912, 520)
         Me.CheckBox67.Name = "CheckBox67"
-        Me.CheckBox67.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox67.TabIndex = 71
+        Me.CheckBox67.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox67.TabIndex = 83
+        Me.CheckBox67.Text = "樣品單控制表 FITTING"
         '
         'CheckBox68
         '
-        Me.CheckBox68.Location = New System.Drawing.Point(1152, 477)
+        Me.CheckBox68.Location = New System.Drawing.Point(912, 544)
         Me.CheckBox68.Name = "CheckBox68"
-        Me.CheckBox68.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox68.TabIndex = 72
+        Me.CheckBox68.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox68.TabIndex = 84
+        Me.CheckBox68.Text = "樣品進度表 DEVELOP"
         '
         'CheckBox69
         '
-        Me.CheckBox69.Location = New System.Drawing.Point(1152, 508)
+        Me.CheckBox69.Location = New System.Drawing.Point(912, 568)
         Me.CheckBox69.Name = "CheckBox69"
-        Me.CheckBox69.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox69.TabIndex = 73
+        Me.CheckBox69.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox69.TabIndex = 85
+        Me.CheckBox69.Text = "樣品進度表 SHOW"
         '
         'CheckBox70
         '
-        Me.CheckBox70.Location = New System.Drawing.Point(1152, 539)
+        Me.CheckBox70.Location = New System.Drawing.Point(912, 592)
         Me.CheckBox70.Name = "CheckBox70"
-        Me.CheckBox70.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox70.TabIndex = 74
+        Me.CheckBox70.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox70.TabIndex = 86
+        Me.CheckBox70.Text = "樣品進度表 SALES"
         '
         'CheckBox71
         '
-        Me.CheckBox71.Location = New System.Drawing.Point(1152, 570)
+        Me.CheckBox71.Location = New System.Drawing.Point(912, 616)
         Me.CheckBox71.Name = "CheckBox71"
-        Me.CheckBox71.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox71.TabIndex = 75
+        Me.CheckBox71.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox71.TabIndex = 87
+        Me.CheckBox71.Text = "樣品進度表 CONFIRM"
         '
         'CheckBox72
         '
-        Me.CheckBox72.Location = New System.Drawing.Point(1532, 12)
+        Me.CheckBox72.Location = New System.Drawing.Point(912, 640)
         Me.CheckBox72.Name = "CheckBox72"
-        Me.CheckBox72.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox72.TabIndex = 76
+        Me.CheckBox72.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox72.TabIndex = 88
+        Me.CheckBox72.Text = "樣品進度表 FITTING"
         '
         'CheckBox73
         '
-        Me.CheckBox73.Location = New System.Drawing.Point(1532, 43)
+        Me.CheckBox73.Location = New System.Drawing.Point(1122, 88)
         Me.CheckBox73.Name = "CheckBox73"
-        Me.CheckBox73.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox73.TabIndex = 77
+        Me.CheckBox73.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox73.TabIndex = 89
+        Me.CheckBox73.Text = "樣品INVOICE DEVELOP"
         '
         'CheckBox74
         '
-        Me.CheckBox74.Location = New System.Drawing.Point(1532, 74)
+        Me.CheckBox74.Location = New System.Drawing.Point(1122, 112)
         Me.CheckBox74.Name = "CheckBox74"
-        Me.CheckBox74.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox74.TabIndex = 78
+        Me.CheckBox74.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox74.TabIndex = 90
+        Me.CheckBox74.Text = "樣品INVOICE SHOW"
         '
         'CheckBox75
         '
-        Me.CheckBox75.Location = New System.Drawing.Point(1532, 105)
+        Me.CheckBox75.Location = New System.Drawing.Point(1122, 136)
         Me.CheckBox75.Name = "CheckBox75"
-        Me.CheckBox75.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox75.TabIndex = 79
+        Me.CheckBox75.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox75.TabIndex = 91
+        Me.CheckBox75.Text = "樣品INVOICE SALES"
         '
         'CheckBox76
         '
-        Me.CheckBox76.Location = New System.Drawing.Point(1532, 136)
+        Me.CheckBox76.Location = New System.Drawing.Point(1122, 160)
         Me.CheckBox76.Name = "CheckBox76"
-        Me.CheckBox76.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox76.TabIndex = 80
+        Me.CheckBox76.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox76.TabIndex = 92
+        Me.CheckBox76.Text = "樣品INVOICE CONFIRM"
         '
         'CheckBox77
         '
-        Me.CheckBox77.Location = New System.Drawing.Point(1532, 167)
+        Me.CheckBox77.Location = New System.Drawing.Point(1122, 184)
         Me.CheckBox77.Name = "CheckBox77"
-        Me.CheckBox77.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox77.TabIndex = 81
+        Me.CheckBox77.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox77.TabIndex = 93
+        Me.CheckBox77.Text = "樣品標籤列印 DEVELOP"
         '
         'CheckBox78
         '
-        Me.CheckBox78.Location = New System.Drawing.Point(1532, 198)
+        Me.CheckBox78.Location = New System.Drawing.Point(1122, 208)
         Me.CheckBox78.Name = "CheckBox78"
-        Me.CheckBox78.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox78.TabIndex = 82
+        Me.CheckBox78.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox78.TabIndex = 94
+        Me.CheckBox78.Text = "樣品標籤列印 SHOW"
         '
         'CheckBox79
         '
-        Me.CheckBox79.Location = New System.Drawing.Point(1532, 229)
+        Me.CheckBox79.Location = New System.Drawing.Point(1122, 232)
         Me.CheckBox79.Name = "CheckBox79"
-        Me.CheckBox79.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox79.TabIndex = 83
+        Me.CheckBox79.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox79.TabIndex = 95
+        Me.CheckBox79.Text = "樣品標籤列印 SALES"
         '
         'CheckBox80
         '
-        Me.CheckBox80.Location = New System.Drawing.Point(1532, 260)
+        Me.CheckBox80.Location = New System.Drawing.Point(1122, 256)
         Me.CheckBox80.Name = "CheckBox80"
-        Me.CheckBox80.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox80.TabIndex = 84
+        Me.CheckBox80.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox80.TabIndex = 96
+        Me.CheckBox80.Text = "樣品標籤列印 CONFIRM"
         '
         'CheckBox81
         '
-        Me.CheckBox81.Location = New System.Drawing.Point(1532, 291)
+        Me.CheckBox81.Location = New System.Drawing.Point(1122, 280)
         Me.CheckBox81.Name = "CheckBox81"
-        Me.CheckBox81.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox81.TabIndex = 85
+        Me.CheckBox81.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox81.TabIndex = 97
+        Me.CheckBox81.Text = "人員考勤明細表"
         '
         'CheckBox82
         '
-        Me.CheckBox82.Location = New System.Drawing.Point(1532, 322)
+        Me.CheckBox82.Location = New System.Drawing.Point(1122, 304)
         Me.CheckBox82.Name = "CheckBox82"
-        Me.CheckBox82.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox82.TabIndex = 86
+        Me.CheckBox82.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox82.TabIndex = 98
+        Me.CheckBox82.Text = "行政物料領用記錄表"
         '
         'CheckBox83
         '
-        Me.CheckBox83.Location = New System.Drawing.Point(1532, 353)
+        Me.CheckBox83.Location = New System.Drawing.Point(1122, 328)
         Me.CheckBox83.Name = "CheckBox83"
-        Me.CheckBox83.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox83.TabIndex = 87
+        Me.CheckBox83.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox83.TabIndex = 99
+        Me.CheckBox83.Text = "CC82 預留"
         '
         'CheckBox84
         '
-        Me.CheckBox84.Location = New System.Drawing.Point(1532, 384)
+        Me.CheckBox84.Location = New System.Drawing.Point(1122, 352)
         Me.CheckBox84.Name = "CheckBox84"
-        Me.CheckBox84.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox84.TabIndex = 88
+        Me.CheckBox84.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox84.TabIndex = 100
+        Me.CheckBox84.Text = "製鞋技術資料庫除錯"
         '
         'CheckBox85
         '
-        Me.CheckBox85.Location = New System.Drawing.Point(1532, 415)
+        Me.CheckBox85.Location = New System.Drawing.Point(1122, 376)
         Me.CheckBox85.Name = "CheckBox85"
-        Me.CheckBox85.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox85.TabIndex = 89
+        Me.CheckBox85.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox85.TabIndex = 101
+        Me.CheckBox85.Text = "鞋樣素描控制表"
         '
         'CheckBox86
         '
-        Me.CheckBox86.Location = New System.Drawing.Point(1532, 446)
+        Me.CheckBox86.Location = New System.Drawing.Point(1122, 400)
         Me.CheckBox86.Name = "CheckBox86"
-        Me.CheckBox86.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox86.TabIndex = 90
+        Me.CheckBox86.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox86.TabIndex = 102
+        Me.CheckBox86.Text = "形體總表MINI WALL"
         '
         'CheckBox87
         '
-        Me.CheckBox87.Location = New System.Drawing.Point(1532, 477)
+        Me.CheckBox87.Location = New System.Drawing.Point(1122, 424)
         Me.CheckBox87.Name = "CheckBox87"
-        Me.CheckBox87.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox87.TabIndex = 91
+        Me.CheckBox87.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox87.TabIndex = 103
+        Me.CheckBox87.Text = "底台中皮結構"
         '
         'CheckBox88
         '
-        Me.CheckBox88.Location = New System.Drawing.Point(1532, 508)
+        Me.CheckBox88.Location = New System.Drawing.Point(1122, 448)
         Me.CheckBox88.Name = "CheckBox88"
-        Me.CheckBox88.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox88.TabIndex = 92
+        Me.CheckBox88.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox88.TabIndex = 104
+        Me.CheckBox88.Text = "樣品單資料庫除錯"
         '
         'CheckBox89
         '
-        Me.CheckBox89.Location = New System.Drawing.Point(1532, 539)
+        Me.CheckBox89.Location = New System.Drawing.Point(1122, 472)
         Me.CheckBox89.Name = "CheckBox89"
-        Me.CheckBox89.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox89.TabIndex = 93
+        Me.CheckBox89.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox89.TabIndex = 105
+        Me.CheckBox89.Text = "METOO專用PAGE導入"
         '
         'CheckBox90
         '
-        Me.CheckBox90.Location = New System.Drawing.Point(1532, 570)
+        Me.CheckBox90.Location = New System.Drawing.Point(1122, 496)
         Me.CheckBox90.Name = "CheckBox90"
-        Me.CheckBox90.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox90.TabIndex = 94
+        Me.CheckBox90.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox90.TabIndex = 106
+        Me.CheckBox90.Text = "樣品進度表FOR METOO"
         '
         'CheckBox91
         '
-        Me.CheckBox91.Location = New System.Drawing.Point(1912, 12)
+        Me.CheckBox91.Location = New System.Drawing.Point(1122, 520)
         Me.CheckBox91.Name = "CheckBox91"
-        Me.CheckBox91.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox91.TabIndex = 95
+        Me.CheckBox91.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox91.TabIndex = 107
+        Me.CheckBox91.Text = "量產訂單輸入"
         '
         'CheckBox92
         '
-        Me.CheckBox92.Location = New System.Drawing.Point(1912, 43)
+        Me.CheckBox92.Location = New System.Drawing.Point(1122, 544)
         Me.CheckBox92.Name = "CheckBox92"
-        Me.CheckBox92.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox92.TabIndex = 96
+        Me.CheckBox92.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox92.TabIndex = 108
+        Me.CheckBox92.Text = "量產進度表"
         '
         'CheckBox93
         '
-        Me.CheckBox93.Location = New System.Drawing.Point(1912, 74)
+        Me.CheckBox93.Location = New System.Drawing.Point(1122, 568)
         Me.CheckBox93.Name = "CheckBox93"
-        Me.CheckBox93.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox93.TabIndex = 97
+        Me.CheckBox93.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox93.TabIndex = 109
+        Me.CheckBox93.Text = "量產CXL訂單紀錄表"
         '
         'CheckBox94
         '
-        Me.CheckBox94.Location = New System.Drawing.Point(1912, 105)
+        Me.CheckBox94.Location = New System.Drawing.Point(1122, 592)
         Me.CheckBox94.Name = "CheckBox94"
-        Me.CheckBox94.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox94.TabIndex = 98
+        Me.CheckBox94.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox94.TabIndex = 110
+        Me.CheckBox94.Text = "量產出貨明細表"
         '
         'CheckBox95
         '
-        Me.CheckBox95.Location = New System.Drawing.Point(1912, 136)
+        Me.CheckBox95.Location = New System.Drawing.Point(1122, 616)
         Me.CheckBox95.Name = "CheckBox95"
-        Me.CheckBox95.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox95.TabIndex = 99
+        Me.CheckBox95.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox95.TabIndex = 111
+        Me.CheckBox95.Text = "驗貨報告圖片導入"
         '
         'CheckBox96
         '
-        Me.CheckBox96.Location = New System.Drawing.Point(1912, 167)
+        Me.CheckBox96.Location = New System.Drawing.Point(1122, 640)
         Me.CheckBox96.Name = "CheckBox96"
-        Me.CheckBox96.Size = New System.Drawing.Size(150, 23)
-        Me.CheckBox96.TabIndex = 100
+        Me.CheckBox96.Size = New System.Drawing.Size(205, 24)
+        Me.CheckBox96.TabIndex = 112
+        Me.CheckBox96.Text = "驗貨報告資料庫"
         '
         '系統使用者管理
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1360, 681)
+        Me.ClientSize = New System.Drawing.Size(1340, 680)
+        Me.Controls.Add(Me.搜尋_lb)
+        Me.Controls.Add(Me.搜尋_tb)
+        Me.Controls.Add(Me.搜尋_bt)
+        Me.Controls.Add(Me.姓名_lb)
         Me.Controls.Add(Me.姓名_tb)
+        Me.Controls.Add(Me.帳號_lb)
         Me.Controls.Add(Me.帳號_tb)
+        Me.Controls.Add(Me.密碼_lb)
         Me.Controls.Add(Me.密碼_tb)
+        Me.Controls.Add(Me.部門_lb)
         Me.Controls.Add(Me.部門_cb)
+        Me.Controls.Add(Me.職稱_lb)
         Me.Controls.Add(Me.職稱_cb)
+        Me.Controls.Add(Me.新增_bt)
+        Me.Controls.Add(Me.修改_bt)
+        Me.Controls.Add(Me.刪除_bt)
+        Me.Controls.Add(Me.主表單_dgv)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.CheckBox2)
         Me.Controls.Add(Me.CheckBox3)
@@ -937,10 +1166,23 @@ Partial Class 系統使用者管理
         Me.Controls.Add(Me.CheckBox96)
         Me.Name = "系統使用者管理"
         Me.Text = "系統使用者管理"
+        CType(Me.主表單_dgv, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
 
+    Friend WithEvents 搜尋_lb As Label
+    Friend WithEvents 搜尋_tb As TextBox
+    Friend WithEvents 搜尋_bt As Button
+    Friend WithEvents 姓名_lb As Label
+    Friend WithEvents 帳號_lb As Label
+    Friend WithEvents 密碼_lb As Label
+    Friend WithEvents 部門_lb As Label
+    Friend WithEvents 職稱_lb As Label
+    Friend WithEvents 新增_bt As Button
+    Friend WithEvents 修改_bt As Button
+    Friend WithEvents 刪除_bt As Button
+    Friend WithEvents 主表單_dgv As DataGridView
     Friend WithEvents 姓名_tb As TextBox
     Friend WithEvents 帳號_tb As TextBox
     Friend WithEvents 密碼_tb As TextBox

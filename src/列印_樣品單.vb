@@ -1,0 +1,29 @@
+Imports Excel = Microsoft.Office.Interop.Excel
+
+Partial Public Class 列印_樣品單
+
+    Private xlApp As Excel.Application
+    Private xlBook As Excel.Workbook
+    Private N1, N2, N3, N4, N5, N6, N7, N8, N10, Q1 As Integer
+    Private ww1, ww2 As Boolean
+    Private ReadOnly ds3 As New DataSet
+
+    ''' <summary>表頭，取自 DataGridView1 第一列。</summary>
+    Private Sub 列印1()
+        樣品單列印格式.表頭(xlSheet, DataGridView1.Rows(0).Cells("狀態").Value & " SAMPLE ORDER (樣品單)", DataGridView1.Rows(0),
+                      "SO", "版次", "季節", "客戶", "工廠", "型體號碼", "型體名稱", "國家", "狀態", "ISS_DATE", "ETA", "數量", "REQ")
+    End Sub
+
+    Private Sub BB(myExcel As Excel.Application, xlSheet As Excel.Worksheet)
+        樣品單列印格式.色塊格式(xlSheet, N9 + 13)
+    End Sub
+
+    Private Sub CC(myExcel As Excel.Application, xlSheet As Excel.Worksheet)
+        樣品單列印格式.類別格式(xlSheet, N10 + 16)
+    End Sub
+
+    Private Sub DD(myExcel As Excel.Application, xlSheet As Excel.Worksheet)
+        樣品單列印格式.部件列格式(xlSheet, N11 + 17, ww1, ww2)
+    End Sub
+
+End Class

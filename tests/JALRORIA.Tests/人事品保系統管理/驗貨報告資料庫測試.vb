@@ -1,0 +1,68 @@
+''' <summary>驗貨報告資料庫：選圖片資料庫列出報告、搜尋、顯示並旋轉圖片、下載、以 FTP 檔更換圖片。</summary>
+<TestFixture>
+Public Class 驗貨報告資料庫測試
+    Inherits 採購人事測試
+
+    Private 單, 編號 As String
+
+    ''' <summary>一張訂單與它在圖片資料庫的報告（3×2 的圖），開啟畫面並選圖片資料庫。</summary>
+    Private Function 開啟() As 驗貨報告資料庫
+        單 = 新代號("PO") : 編號 = 新代號("QCT")
+        測試環境.執行("INSERT INTO 訂單控制表 (訂單流水號, 年份季度, 客戶訂單號, GOODBOX, APMA確認, 驗貨報告圖片) VALUES (@P1, N'24Q3', @P1, N'跑鞋', N'黑', @P2)", 單, 編號)
+        測試環境.執行("INSERT INTO [BRINOMEX-PIC-01].dbo.驗貨報告圖庫 (客戶訂單號, 型體名稱, 驗貨報告編號, 操作人, 驗貨報告) VALUES (@P1, N'跑鞋', @P2, N'', @P3)", 單, 編號, PNG(3))
+        略過檔案對話框()
+        登入.管理員().驗貨報告資料庫ToolStripMenuItem.PerformClick()
+        Dim f = Global.JALRORIA.My.MyProject.Forms.驗貨報告資料庫
+        點選列(f.圖片資料庫管理_dgv, "圖片資料庫", "BRINOMEX-PIC-01")
+        Return f
+    End Function
+
+    <TearDown>
+    Public Sub 關閉()
+        Global.JALRORIA.My.MyProject.Forms.驗貨報告資料庫.Close()
+        對話框.清除()
+    End Sub
+
+    <Test>
+    Public Sub 列出報告後顯示並旋轉圖片()
+        Dim f = 開啟()
+        點選列(f.主表單_dgv, "驗貨報告編號", 編號)
+        Assert.AreEqual(單, f.客戶訂單號_tb.Text)
+        Assert.AreEqual(3, f.PictureBox1.Image.Width)
+        f.順時鐘90度旋轉_bt.PerformClick()
+        Assert.AreEqual(2, f.PictureBox1.Image.Width)
+    End Sub
+
+    <Test>
+    Public Sub 搜尋報告()
+        Dim f = 開啟()
+        對話框.回答(單)
+        f.查詢_bt.PerformClick()
+        Assert.AreEqual({編號}, 列值(f.主表單_dgv, "驗貨報告編號"))
+    End Sub
+
+    <Test>
+    Public Sub 下載報告圖片()
+        Dim f = 開啟()
+        點選列(f.主表單_dgv, "驗貨報告編號", 編號)
+        f.下載圖片_bt.PerformClick()
+        Dim 檔 = Path.Combine(Environment.CurrentDirectory, "驗貨報告-24Q3-" & 單 & "-跑鞋.jpg")
+        Try
+            Assert.AreEqual(PNG(3), File.ReadAllBytes(檔))
+            Assert.That(對話框.訊息, Has.Member("下載完成"))
+        Finally
+            File.Delete(檔)
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub 以FTP檔更換報告圖片後刪除檔案()
+        Dim f = 開啟()
+        Dim 檔 = 放入FTP(13, 新代號("r") & ".png", PNG(5))
+        點選列(f.主表單_dgv, "驗貨報告編號", 編號)
+        拖入檔案(f.檔案名稱_tb, 檔)
+        f.圖片修改存檔_bt.PerformClick()
+        Assert.AreEqual(PNG(5), 測試環境.查詢("SELECT 驗貨報告 FROM [BRINOMEX-PIC-01].dbo.驗貨報告圖庫 WHERE 驗貨報告編號 = @P1", 編號).Rows(0)(0))
+        Assert.IsFalse(File.Exists(檔))
+    End Sub
+End Class

@@ -1,0 +1,64 @@
+''' <summary>楦頭圖片導入資料庫：列出沒有圖片的楦頭、查詢、匯入楦頭圖片並標記於規格表後刪除 FTP 檔、特殊模式輸入其他楦頭編號。</summary>
+<TestFixture>
+Public Class 楦頭圖片導入資料庫測試
+    Private 畫面 As 楦頭圖片導入資料庫
+
+    <SetUp>
+    Public Sub 開啟()
+        自動取消檔案對話框()
+        測試環境.執行("INSERT INTO 楦頭規格控制表 (資料流水號, 楦頭編號) VALUES (N'LB' + @P1, @P1)", "H5I-" & Guid.NewGuid.ToString("N").Substring(0, 6))
+        登入.管理員().楦頭圖片導入資料庫ToolStripMenuItem.PerformClick()
+        畫面 = Global.JALRORIA.My.MyProject.Forms.楦頭圖片導入資料庫
+    End Sub
+
+    <TearDown>
+    Public Sub 關閉()
+        畫面.Close()
+        對話框.清除()
+    End Sub
+
+    Private Function 清單() As List(Of String)
+        Return 畫面.表單_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString).ToList
+    End Function
+
+    <Test>
+    Public Sub 匯入楦頭圖片並標記規格表()
+        Dim 楦頭 = 清單.Last(Function(x) x.StartsWith("H5I-"))
+        點選表格列(畫面.表單_dgv, "楦頭編號", 楦頭)
+        Dim 內容 = 單色圖檔(Color.Red)
+        Dim 路徑 = 放入FTP資料夾(13, 楦頭 & ".png", 內容)
+        拖入檔案(畫面.檔案名稱_tb, 路徑)
+        畫面.確認儲存_bt.PerformClick()
+        Dim 圖 = 測試環境.查詢("SELECT 楦頭圖片編號, 楦頭圖片 FROM 楦頭圖片庫 WHERE 楦頭編號 = @P1", 楦頭).Rows.Cast(Of DataRow).Single
+        Assert.That(圖(1), [Is].EqualTo(內容))
+        Assert.That(測試環境.查詢("SELECT 楦頭圖號碼 FROM 楦頭規格控制表 WHERE 楦頭編號 = @P1", 楦頭).Rows(0)(0), [Is].EqualTo(圖(0)))
+        Assert.That(File.Exists(路徑), [Is].False)
+        Assert.That(清單.Contains(楦頭), [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub 已有圖片的楦頭不可重複匯入()
+        Dim 楦頭 = 清單.Last(Function(x) x.StartsWith("H5I-"))
+        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號) VALUES (@P1, N'')", 楦頭)
+        點選表格列(畫面.表單_dgv, "楦頭編號", 楦頭)
+        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5重複.png", 單色圖檔(Color.Red)))
+        畫面.確認儲存_bt.PerformClick()
+        Assert.That(對話框.訊息, [Is].EqualTo({"資料重複，請從新輸入或檢查"}))
+        Assert.That(測試環境.查詢("SELECT 1 FROM 楦頭圖片庫 WHERE 楦頭編號 = @P1", 楦頭).Rows.Count, [Is].EqualTo(1))
+    End Sub
+
+    <Test>
+    Public Sub 查詢與特殊模式()
+        Dim 楦頭 = 清單.Last(Function(x) x.StartsWith("H5I-"))
+        對話框.回答(楦頭)
+        畫面.查詢_bt.PerformClick()
+        Assert.That(清單, [Is].EqualTo({楦頭}))
+        Assert.That(畫面.楦頭編號_tb.Enabled, [Is].False)
+        模擬點按(畫面.特殊模式_ch)
+        Assert.That(畫面.楦頭編號_tb.Enabled, [Is].True)
+        畫面.楦頭編號_tb.Text = "WL003"
+        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5參考.png", 單色圖檔(Color.Blue)))
+        畫面.確認儲存_bt.PerformClick()
+        Assert.That(測試環境.查詢("SELECT 楦頭圖片編號 FROM 楦頭圖片庫 WHERE 楦頭編號 = N'WL003'").Rows.Count, [Is].EqualTo(1))
+    End Sub
+End Class

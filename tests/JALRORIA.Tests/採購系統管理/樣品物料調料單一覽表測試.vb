@@ -1,0 +1,30 @@
+''' <summary>樣品物料調料單一覽表：已核准調料單的明細、簽名檔與供應商電話。</summary>
+<TestFixture>
+Public Class 樣品物料調料單一覽表測試
+    Inherits 採購人事測試
+
+    Private Function 開啟() As 樣品物料調料單一覽表
+        登入.管理員().樣品物料調料單一覽表ToolStripMenuItem.PerformClick()
+        Return Global.JALRORIA.My.MyProject.Forms.樣品物料調料單一覽表
+    End Function
+
+    <TearDown>
+    Public Sub 關閉()
+        Global.JALRORIA.My.MyProject.Forms.樣品物料調料單一覽表.Close()
+        對話框.清除()
+    End Sub
+
+    <Test>
+    Public Sub 一覽表列出已核准調料單的明細簽名與供應商電話()
+        Dim 簽 = 管理員簽名檔()
+        Dim 單號 = 調料單(簽, 調料供應商("大底廠"))
+        Dim 未核 = 調料單("", 調料供應商("大底廠"))
+        Dim f = 開啟()
+        Assert.That(列值(f.清單_dgv, "調料單號"), Has.No.Member(未核))
+        點選列(f.清單_dgv, "調料單號", 單號)
+        Assert.AreEqual(2, f.明細_dgv.Rows.Count)
+        Assert.IsNotNull(f.PictureBox1.Image)
+        Assert.AreEqual("02-1234", f.公司電話_tb.Text)
+        Assert.AreEqual(簽 & "-CODE", f.驗證碼_tb.Text)
+    End Sub
+End Class

@@ -1,0 +1,115 @@
+Imports System.IO.Compression
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+
+''' <summary>樣品訂單管理測試共用：唯一代號、樣品單資料、點選表格列、ShowDialog 畫面內的步驟、檔案對話框、測試活頁簿。</summary>
+Public NotInheritable Class 樣品測試
+    Public Shared Function 代號(前綴 As String) As String
+        Return 前綴 & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    ''' <summary>新增樣品單的一個版次與它的一列清單（數量、KEEP 0、寄出 0），回傳該列的流水號。</summary>
+    Public Shared Function 樣品單(SO As String, 版次 As String, 季節 As String, 客戶 As String, 狀態 As String, 型體號碼 As String, Optional 數量 As Double = 10) As String
+        Dim 流水號 = 代號("L")
+        測試環境.執行("INSERT INTO 樣品訂單控制表 (SO, 季節, 客戶, 型體號碼, 型體名稱, 狀態, ISS_DATE, ETA, 版次, 工廠) VALUES (@P1, @P2, @P3, @P4, @P5, @P6, N'2024/04/01', N'2024/05/01', @P7, N'F1')",
+                   SO, 季節, 客戶, 型體號碼, 型體號碼 & "名", 狀態, 版次)
+        測試環境.執行("INSERT INTO 樣品訂單清單 (SO, 項次, 數量, SIZE, KEEP, 顏色, 流水號, 版次, 寄出) VALUES (@P1, N'01', @P2, N'7#', N'0', N'BLACK', @P3, @P4, 0)",
+                   SO, 數量, 流水號, 版次)
+        Return 流水號
+    End Function
+
+    Public Shared Sub 部件(SO As String, 版次 As String, 流水號 As String, 部件名 As String, 材料名稱 As String, Optional 材料說明 As String = "", Optional 廠商 As String = "")
+        測試環境.執行("INSERT INTO 樣品訂單部件表 (SO, 項次, 部件, 材料名稱, 材料說明, 備註, 廠商, 版次, 流水號) VALUES (@P1, N'1', @P2, @P3, @P4, N'', @P5, @P6, @P7)",
+                   SO, 部件名, 材料名稱, 材料說明, 廠商, 版次, 流水號)
+    End Sub
+
+    Public Shared Function 欄值(表格 As DataGridView, 欄 As String) As List(Of String)
+        Return 表格.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(欄).Value.ToString).ToList
+    End Function
+
+    ''' <summary>像使用者一樣點選表格中 欄 等於 值 的第一列。</summary>
+    Public Shared Sub 點選(表格 As DataGridView, 欄 As String, 值 As String)
+        Dim 列 = 表格.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(欄).Value.ToString = 值)
+        Try
+            GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+                Invoke(表格, {New DataGridViewCellEventArgs(列.Cells(欄).ColumnIndex, 列.Index)})
+        Catch ex As TargetInvocationException
+            ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+        End Try
+    End Sub
+
+    ''' <summary>執行 開啟（其中以 ShowDialog 開出 T），在 T 的訊息迴圈中執行 步驟 後關閉並釋放 T；步驟的例外在返回後擲出。</summary>
+    Public Shared Sub 在對話中(Of T As Form)(開啟 As Action, 步驟 As Action(Of T))
+        Dim 錯誤 As ExceptionDispatchInfo = Nothing
+        Dim 計時 As New Timer With {.Interval = 100}
+        AddHandler 計時.Tick, Sub()
+                                Dim 畫面 = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Modal)
+                                If 畫面 Is Nothing Then Exit Sub
+                                計時.Stop()
+                                Try
+                                    步驟(畫面)
+                                Catch ex As Exception
+                                    錯誤 = ExceptionDispatchInfo.Capture(ex)
+                                End Try
+                                畫面.Close()
+                                畫面.Dispose()
+                            End Sub
+        計時.Start()
+        開啟()
+        計時.Dispose()
+        錯誤?.Throw()
+    End Sub
+
+    ''' <summary>下一個開出的檔案對話框選 路徑 後按確定。</summary>
+    Public Shared Sub 選檔(路徑 As String)
+        Dim 計時 As New Timer With {.Interval = 50}
+        AddHandler 計時.Tick, Sub()
+                                Dim 視窗 = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.GetType.Name = "DialogForm")
+                                If 視窗 Is Nothing Then Exit Sub
+                                計時.Stop()
+                                Dim 對話 = 視窗.GetType.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(視窗)
+                                GetType(FileDialog).GetField("fileNames", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(對話, New String() {路徑})
+                                視窗.DialogResult = DialogResult.OK
+                            End Sub
+        計時.Start()
+    End Sub
+
+    ''' <summary>在測試資料夾寫一個 .xlsx，每張工作表是 名稱 → (儲存格位址 → 文字)，回傳路徑。</summary>
+    Public Shared Function 活頁簿(工作表 As Dictionary(Of String, Dictionary(Of String, String))) As String
+        Dim 目錄 = Path.Combine(測試環境.資料夾, 代號("xl"))
+        Dim ns = "xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main"""
+        Dim pkg = "http://schemas.openxmlformats.org/package/2006/relationships"
+        Dim rel = "http://schemas.openxmlformats.org/officeDocument/2006/relationships"
+        Dim 型 = "application/vnd.openxmlformats-officedocument.spreadsheetml."
+        Dim 寫 = Sub(名 As String, 內容 As String)
+                    Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(目錄, 名)))
+                    File.WriteAllText(Path.Combine(目錄, 名), 內容)
+                End Sub
+        Dim 名稱 = 工作表.Keys.ToList
+        Dim 各表 = Function(f As Func(Of String, Integer, String)) String.Concat(名稱.Select(f))
+        寫("[Content_Types].xml", $"<Types xmlns=""http://schemas.openxmlformats.org/package/2006/content-types""><Default Extension=""rels"" ContentType=""application/vnd.openxmlformats-package.relationships+xml""/><Default Extension=""xml"" ContentType=""application/xml""/><Override PartName=""/xl/workbook.xml"" ContentType=""{型}sheet.main+xml""/>" &
+           各表(Function(n, i) $"<Override PartName=""/xl/worksheets/sheet{i + 1}.xml"" ContentType=""{型}worksheet+xml""/>") & "</Types>")
+        寫("_rels/.rels", $"<Relationships xmlns=""{pkg}""><Relationship Id=""rId1"" Type=""{rel}/officeDocument"" Target=""xl/workbook.xml""/></Relationships>")
+        寫("xl/workbook.xml", $"<workbook {ns} xmlns:r=""{rel}""><sheets>" & 各表(Function(n, i) $"<sheet name=""{n}"" sheetId=""{i + 1}"" r:id=""rId{i + 1}""/>") & "</sheets></workbook>")
+        寫("xl/_rels/workbook.xml.rels", $"<Relationships xmlns=""{pkg}"">" & 各表(Function(n, i) $"<Relationship Id=""rId{i + 1}"" Type=""{rel}/worksheet"" Target=""worksheets/sheet{i + 1}.xml""/>") & "</Relationships>")
+        For i = 0 To 名稱.Count - 1
+            Dim 列們 = 工作表(名稱(i)).GroupBy(Function(kv) CInt(New String(kv.Key.Where(AddressOf Char.IsDigit).ToArray))).OrderBy(Function(g) g.Key)
+            寫($"xl/worksheets/sheet{i + 1}.xml", $"<worksheet {ns}><sheetData>" & String.Concat(列們.Select(Function(g) $"<row r=""{g.Key}"">" &
+               String.Concat(g.OrderBy(Function(kv) kv.Key).Select(Function(kv) $"<c r=""{kv.Key}"" t=""inlineStr""><is><t>{Security.SecurityElement.Escape(kv.Value)}</t></is></c>")) & "</row>")) & "</sheetData></worksheet>")
+        Next
+        ZipFile.CreateFromDirectory(目錄, 目錄 & ".xlsx")
+        Return 目錄 & ".xlsx"
+    End Function
+
+    ''' <summary>一張 2×2 的 PNG。</summary>
+    Public Shared Function 圖片() As Byte()
+        Using 圖 As New Bitmap(2, 2), 串流 As New MemoryStream
+            圖.Save(串流, Imaging.ImageFormat.Png)
+            Return 串流.ToArray
+        End Using
+    End Function
+
+    Public Shared Function 最新活頁簿() As Microsoft.Office.Interop.Excel.Workbook
+        Return Microsoft.Office.Interop.Excel.Application.Instances.Last.Workbooks(1)
+    End Function
+End Class

@@ -1,0 +1,71 @@
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+
+''' <summary>各畫面測試共用的操作：唯一代號、點選表格列、呼叫控制項的事件方法、拖放檔案、ShowDialog 視窗內的步驟、測試圖檔、Excel 替身的活頁簿。</summary>
+Public Module 畫面操作
+    Public Function 唯一(前綴 As String) As String
+        Return 前綴 & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    ''' <summary>像使用者一樣點選表格中 欄 等於 值 的那一列，回傳列號。</summary>
+    Public Function 點選列(表格 As DataGridView, 欄 As String, 值 As String) As Integer
+        Dim 列 = 表格.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(欄).Value IsNot Nothing AndAlso r.Cells(欄).Value.ToString = 值)
+        表格.CurrentCell = 列.Cells(欄)
+        呼叫(表格, "OnCellClick", New DataGridViewCellEventArgs(列.Cells(欄).ColumnIndex, 列.Index))
+        Return 列.Index
+    End Function
+
+    ''' <summary>執行控制項受保護的事件方法（如 OnCellClick、OnDragDrop），例外原樣拋出。</summary>
+    Public Sub 呼叫(控制項 As Control, 方法 As String, 參數 As EventArgs)
+        Try
+            控制項.GetType.GetMethod(方法, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {參數.GetType}, Nothing).Invoke(控制項, {參數})
+        Catch ex As TargetInvocationException
+            ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+        End Try
+    End Sub
+
+    ''' <summary>把檔案拖放到 框（DragEnter 再 DragDrop）。</summary>
+    Public Sub 拖放(框 As Control, 路徑 As String)
+        Dim 資料 As New DataObject(DataFormats.FileDrop, New String() {路徑})
+        呼叫(框, "OnDragEnter", New DragEventArgs(資料, 0, 0, 0, DragDropEffects.All, DragDropEffects.None))
+        呼叫(框, "OnDragDrop", New DragEventArgs(資料, 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy))
+    End Sub
+
+    ''' <summary>執行 開啟（其中 ShowDialog 開出 T），在 T 的訊息迴圈內執行 步驟 後關閉 T；步驟的例外在返回後拋出。</summary>
+    Public Sub 在對話中(Of T As Form)(開啟 As Action, 步驟 As Action(Of T))
+        Dim 錯誤 As ExceptionDispatchInfo = Nothing
+        Dim 計時 As New Timer With {.Interval = 100}
+        AddHandler 計時.Tick, Sub()
+                                Dim 畫面 = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                If 畫面 Is Nothing Then Exit Sub
+                                計時.Stop()
+                                Try
+                                    步驟(畫面)
+                                Catch ex As Exception
+                                    錯誤 = ExceptionDispatchInfo.Capture(ex)
+                                End Try
+                                If 畫面.Visible Then 畫面.Close()
+                            End Sub
+        計時.Start()
+        Try
+            開啟()
+        Finally
+            計時.Dispose()
+        End Try
+        錯誤?.Throw()
+    End Sub
+
+    ''' <summary>一張小的 PNG 圖檔的位元組。</summary>
+    Public Function 圖檔(Optional 顏色 As Color = Nothing) As Byte()
+        Using 圖 As New Bitmap(4, 2), 串流 As New MemoryStream
+            圖.SetPixel(0, 0, If(顏色.IsEmpty, Color.Red, 顏色))
+            圖.Save(串流, Imaging.ImageFormat.Png)
+            Return 串流.ToArray
+        End Using
+    End Function
+
+    ''' <summary>最近一次列印在 Excel 替身中建立的活頁簿。</summary>
+    Public Function 最新活頁簿() As Microsoft.Office.Interop.Excel.Workbook
+        Return Microsoft.Office.Interop.Excel.Application.Instances.Last.Workbooks(1)
+    End Function
+End Module
