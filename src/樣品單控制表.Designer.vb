@@ -1014,6 +1014,7 @@ Partial Class 樣品單控制表
         Me.GroupBox1.Controls.Add(Me.COUNTRY_cb)
         Me.GroupBox1.Controls.Add(Me.確定轉制訂單_bt)
         Me.GroupBox1.Controls.Add(Me.取消_bt)
+        Me.GroupBox1.Visible = False
         Me.GroupBox1.Location = New System.Drawing.Point(700, 300)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(420, 180)
@@ -1100,6 +1101,7 @@ Partial Class 樣品單控制表
         '
         '樣品單控制表
         '
+        Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1590, 865)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.樣品訂單清單_lb)

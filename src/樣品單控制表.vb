@@ -123,7 +123,6 @@ Partial Public Class 樣品單控制表
     Private Sub Set_清單2()
         明細3_dgv.DataSource = Nothing
         ds2.Clear()
-        明細3_dgv.AllowUserToAddRows = False
         SQL_樣品訂單清單2()
         da.Fill(ds2)
         明細3_dgv.DataSource = ds2.Tables(0)
@@ -136,7 +135,6 @@ Partial Public Class 樣品單控制表
     Private Sub Set_清單3()
         明細5_dgv.DataSource = Nothing
         ds5.Clear()
-        明細5_dgv.AllowUserToAddRows = False
         SQL_樣品訂單清單4()
         da.Fill(ds5)
         明細5_dgv.DataSource = ds5.Tables(0)
@@ -205,7 +203,7 @@ Partial Public Class 樣品單控制表
         明細5_dgv.ReadOnly = Not 編輯
     End Sub
 
-    ''' <summary>依序找設計圖、同型體任一圖、鞋樣素描圖，找到就顯示。</summary>
+    ''' <summary>執行 查詢 並把第一張圖片放進 PictureBox1；有圖時回傳 True。</summary>
     Private Function 讀圖片(查詢 As Action) As Boolean
         查詢()
         If dr.Read AndAlso Not IsDBNull(dr("圖片")) Then
@@ -218,7 +216,6 @@ Partial Public Class 樣品單控制表
     Private Sub 樣品單控制表_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.MdiParent = JALRORIA
         Me.WindowState = FormWindowState.Maximized
-        GroupBox1.Visible = False
         For y = Now.Year - 1 To Now.Year + 1
             ComboBox10.Items.Add(CStr(y))
         Next
@@ -271,6 +268,7 @@ Partial Public Class 樣品單控制表
         PA7 = CUST_cb.Text
         PA8 = STYLE_cb.Text
         PA9 = STYLEname_cb.Text
+        ' 依序找設計圖、同型體任一圖、鞋樣素描圖。
         If Not 讀圖片(AddressOf SQL_第一筆圖片) AndAlso Not 讀圖片(AddressOf SQL_第一筆圖片1) Then 讀圖片(AddressOf SQL_樣品訂單管理.SQL_圖片)
         Call Set_明細()
     End Sub

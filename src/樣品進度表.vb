@@ -77,6 +77,16 @@ Partial Public Class 樣品進度表
         Next
     End Sub
 
+    ''' <summary>Mono 的 DataGridView 不替位元組陣列欄自動產生欄：補上（不繫結的）圖片欄，欄位順序才與 SQL_進度表清單 相同。</summary>
+    Private Sub 進度表_dgv_DataSourceChanged(sender As Object, e As EventArgs) Handles 進度表_dgv.DataSourceChanged
+        Dim 表 = TryCast(進度表_dgv.DataSource, DataTable)
+        If 表 Is Nothing Then
+            If 進度表_dgv.Columns.Contains("圖片") Then 進度表_dgv.Columns.Remove("圖片")
+        ElseIf 表.Columns.Contains("圖片") And Not 進度表_dgv.Columns.Contains("圖片") Then
+            進度表_dgv.Columns.Insert(表.Columns("圖片").Ordinal, New DataGridViewImageColumn With {.Name = "圖片"})
+        End If
+    End Sub
+
     Private Sub SEASON_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles SEASON_cb.SelectedIndexChanged, CUST_cb.SelectedIndexChanged
         讀取進度表()
     End Sub

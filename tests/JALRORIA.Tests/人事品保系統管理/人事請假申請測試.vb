@@ -11,7 +11,7 @@ Public Class 人事請假申請測試
 
     <Test>
     Public Sub 開立請假單_欄位不全或同日重複時拒絕()
-        Dim 姓名 = 新代號("請假")
+        Dim 姓名 = 唯一("請假")
         Dim 編號 = 新員工(姓名)
         登入.管理員().請假申請ToolStripMenuItem.PerformClick()
         Dim f = Global.JALRORIA.My.MyProject.Forms.人事請假申請

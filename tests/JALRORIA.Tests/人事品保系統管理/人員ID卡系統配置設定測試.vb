@@ -12,9 +12,9 @@ Public Class 人員ID卡系統配置設定測試
 
     <Test>
     Public Sub 配對ID卡後以卡號登入()
-        Dim 帳號 = 新代號("card"), 卡號 = 新代號("9")
+        Dim 帳號 = 唯一("card"), 卡號 = 唯一("9")
         測試環境.執行("INSERT INTO 使用者權限管理表 (姓名, 帳號, 密碼, 部門, 職稱, 員工編號, ID卡號, CC00) VALUES (@P1, @P1, N'pw', N'業務部', N'專員', N'', N'', 1)", 帳號)
-        在模態中(Of 人員ID卡系統配置設定)(Sub() 登入.管理員().人員ID卡系統配置設定ToolStripMenuItem.PerformClick(),
+        在對話中(Of 人員ID卡系統配置設定)(Sub() 登入.管理員().人員ID卡系統配置設定ToolStripMenuItem.PerformClick(),
                                  Sub(d)
                                      點選列(d.在職員工_dgv, "帳號", 帳號)
                                      d.卡片配對_bt.PerformClick()

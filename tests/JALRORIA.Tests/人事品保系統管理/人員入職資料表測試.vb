@@ -14,7 +14,7 @@ Public Class 人員入職資料表測試
     End Function
 
     Private Function 未建檔帳號() As String
-        Dim 姓名 = 新代號("新人")
+        Dim 姓名 = 唯一("新人")
         測試環境.執行("INSERT INTO 使用者權限管理表 (姓名, 帳號, 密碼, 部門, 職稱, 員工編號, ID卡號, CC49) VALUES (@P1, @P1, N'pw', N'業務部', N'專員', N'', N'', 0)", 姓名)
         Return 姓名
     End Function
@@ -28,7 +28,7 @@ Public Class 人員入職資料表測試
     <Test>
     Public Sub 以FTP照片建立人事資料後刪除FTP檔案()
         Dim 姓名 = 未建檔帳號()
-        Dim 檔 = 放入FTP(14, 新代號("p") & ".png", PNG())
+        Dim 檔 = 放入FTP(14, 唯一("p") & ".png", 圖檔())
         Dim f = 開啟()
         點選列(f.未建檔_dgv, "系統登入姓名", 姓名)
         f.姓名_tb.Text = "陳新人"
@@ -37,7 +37,7 @@ Public Class 人員入職資料表測試
         f.人事資料建檔_bt.PerformClick()
         Dim 列 = 人事資料(姓名).Rows(0)
         Assert.AreEqual({"陳新人", "在職", Format(Today, "yyyy/MM/dd")}, {列("姓名"), 列("離職日期"), 列("入職日期")})
-        Assert.AreEqual(PNG(), 列("人事表圖片"))
+        Assert.AreEqual(圖檔(), 列("人事表圖片"))
         Assert.AreEqual(列("員工編號"), 測試環境.查詢("SELECT 員工編號 FROM 使用者權限管理表 WHERE 姓名 = @P1", 姓名).Rows(0)(0))
         Assert.IsFalse(File.Exists(檔))
         Assert.That(列值(f.在職人員_dgv, "系統登入姓名"), Has.Member(姓名))
@@ -46,7 +46,7 @@ Public Class 人員入職資料表測試
     <Test>
     Public Sub 非圖片檔只刪除不建檔()
         Dim 姓名 = 未建檔帳號()
-        Dim 檔 = 放入FTP(14, 新代號("t") & ".txt", New Byte() {1, 2, 3})
+        Dim 檔 = 放入FTP(14, 唯一("t") & ".txt", New Byte() {1, 2, 3})
         Dim f = 開啟()
         點選列(f.未建檔_dgv, "系統登入姓名", 姓名)
         f.姓名_tb.Text = "文件"
@@ -59,21 +59,21 @@ Public Class 人員入職資料表測試
 
     <Test>
     Public Sub 更換照片後顯示新照片()
-        Dim 姓名 = 新代號("換照")
+        Dim 姓名 = 唯一("換照")
         新員工(姓名)
-        Dim 檔 = 放入FTP(14, 新代號("p") & ".png", PNG(3))
+        Dim 檔 = 放入FTP(14, 唯一("p") & ".png", 圖檔(Color.Blue))
         Dim f = 開啟()
         點選列(f.在職人員_dgv, "系統登入姓名", 姓名)
         拖入檔案(f.檔案名稱_tb, 檔)
         f.人事資料圖片修改存檔_bt.PerformClick()
-        Assert.AreEqual(PNG(3), 人事資料(姓名).Rows(0)("人事表圖片"))
+        Assert.AreEqual(圖檔(Color.Blue), 人事資料(姓名).Rows(0)("人事表圖片"))
         Assert.IsFalse(File.Exists(檔))
-        Assert.AreEqual(3, f.相片框_pic.Image.Width)
+        Assert.AreEqual(Color.Blue.ToArgb, CType(f.相片框_pic.Image, Bitmap).GetPixel(0, 0).ToArgb)
     End Sub
 
     <Test>
     Public Sub 記錄離職日期後不再列為在職()
-        Dim 姓名 = 新代號("離職")
+        Dim 姓名 = 唯一("離職")
         新員工(姓名)
         Dim f = 開啟()
         點選列(f.在職人員_dgv, "系統登入姓名", 姓名)

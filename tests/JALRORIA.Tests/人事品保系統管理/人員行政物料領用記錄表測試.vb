@@ -6,7 +6,7 @@ Public Class 人員行政物料領用記錄表測試
     Private 姓名 As String
 
     Private Function 開啟() As 人員行政物料領用記錄表
-        姓名 = 新代號("領用")
+        姓名 = 唯一("領用")
         新員工(姓名)
         登入.管理員().人員行政物料領用記錄表ToolStripMenuItem.PerformClick()
         Dim f = Global.JALRORIA.My.MyProject.Forms.人員行政物料領用記錄表
@@ -19,7 +19,7 @@ Public Class 人員行政物料領用記錄表測試
     End Function
 
     Private Function 行政物料() As String
-        Dim 物料 = 新代號("物")
+        Dim 物料 = 唯一("物")
         測試環境.執行("INSERT INTO 人員行政物料表 (行政物料) VALUES (@P1)", 物料)
         Return 物料
     End Function
@@ -67,9 +67,9 @@ Public Class 人員行政物料領用記錄表測試
 
     <Test>
     Public Sub 經清單修改新增行政物料()
-        Dim 物料 = 新代號("新物")
+        Dim 物料 = 唯一("新物")
         Dim f = 開啟()
-        在模態中(Of 清單修改)(Sub() f.清單修改_bt.PerformClick(), Sub(d)
+        在對話中(Of 清單修改)(Sub() f.清單修改_bt.PerformClick(), Sub(d)
                                                              d.TextBox1.Text = 物料
                                                              d.Button2.PerformClick()
                                                          End Sub)

@@ -6,7 +6,7 @@ Public Class 考勤打卡資料補登測試
     Private 編號, 姓名 As String
 
     Private Function 開啟() As 考勤打卡資料補登
-        姓名 = 新代號("補登")
+        姓名 = 唯一("補登")
         編號 = 新員工(姓名)
         登入.管理員().考勤打卡資料補登ToolStripMenuItem.PerformClick()
         Dim f = Global.JALRORIA.My.MyProject.Forms.考勤打卡資料補登

@@ -7,11 +7,11 @@ Public Class 試穿_訂料授權書測試
 
     ''' <summary>一張預告訂單：兩行顏色（黑有鞋圖、白沒有），黑色一行有兩個 A 部件材料。</summary>
     Private Function 開啟() As 試穿_訂料授權書
-        PAO = 新代號("PA") : 客戶 = 新代號("客")
+        PAO = 唯一("PA") : 客戶 = 唯一("客")
         測試環境.執行("INSERT INTO 預告訂單控制表 (PAO, SO, 季節, 客戶, 型體號碼, 型體名稱, ETD, 版次) VALUES (@P1, N'SO-1', N'24FW', @P2, N'ST-1', N'跑鞋', N'2024/09/01', N'V01')", PAO, 客戶)
         測試環境.執行("INSERT INTO 預告訂單清單 (PAO, 項次, 顏色, 流水號, 版次) VALUES (@P1, N'01', N'黑', @P2, N'V01'), (@P1, N'02', N'白', @P3, N'V01')", PAO, PAO & "-1", PAO & "-2")
         測試環境.執行("INSERT INTO 預告訂單部件表 (PAO, 項次, 部件, 材料名稱, 材料說明, 版次, 流水號) VALUES (@P1, N'01', N'A1', N'皮', N'牛皮', N'V01', @P2), (@P1, N'02', N'A2', N'布', N'網布', N'V01', @P2), (@P1, N'03', N'B1', N'底', N'橡膠', N'V01', @P2)", PAO, PAO & "-1")
-        測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 圖片) VALUES (@P1, N'ST-1', N'跑鞋', N'黑', @P2)", 客戶, PNG(3))
+        測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 圖片) VALUES (@P1, N'ST-1', N'跑鞋', N'黑', @P2)", 客戶, 圖檔(Color.Blue))
         登入.管理員().試穿訂料授權書ToolStripMenuItem1.PerformClick()
         Dim f = Global.JALRORIA.My.MyProject.Forms.試穿_訂料授權書
         對話框.回答(PAO)
@@ -35,10 +35,10 @@ Public Class 試穿_訂料授權書測試
         Dim f = 開啟()
         Assert.AreEqual(1, f.主表單_dgv.Rows.Count)
         Assert.AreEqual(客戶, f.客戶_tb.Text)
-        Assert.AreEqual(3, f.PictureBox2.Image.Width)
+        Assert.AreEqual(4, f.PictureBox2.Image.Width)
         Assert.AreEqual("1、皮-牛皮 " & vbCrLf & vbCrLf & "2、布-網布", 明細(f, "黑").Cells("MATERIAL_DESCRIPTION").Value)
         點選列(f.明細1_dgv, "COLOR", "白")
-        Assert.AreEqual(3, f.PictureBox1.Image.Width)
+        Assert.AreEqual(4, f.PictureBox1.Image.Width)
     End Sub
 
     <Test>
@@ -63,7 +63,7 @@ Public Class 試穿_訂料授權書測試
         Assert.AreEqual(客戶, 表.Cells(2, 1).Value)
         Dim 黑列 = If(表.Cells(5, 4).Value.ToString = "黑", 5, 6)
         Assert.AreEqual("1、皮-牛皮 " & vbCrLf & vbCrLf & "2、布-網布", 表.Cells(黑列, 5).Value)
-        Assert.AreEqual({3, 3}, {表.Pictures(1).Image.Width, 表.Pictures(2).Image.Width})
+        Assert.AreEqual({4, 4}, {表.Pictures(1).Image.Width, 表.Pictures(2).Image.Width})
         Assert.That(對話框.訊息, Has.Member("列印完成"))
     End Sub
 End Class

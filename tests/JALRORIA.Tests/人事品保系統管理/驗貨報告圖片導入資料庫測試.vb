@@ -10,7 +10,7 @@ Public Class 驗貨報告圖片導入資料庫測試
 
     ''' <summary>一張未出貨、未驗貨的量產訂單，回傳客戶訂單號（型體名稱為 跑鞋）。</summary>
     Private Function 訂單() As String
-        Dim 單 = 新代號("PO")
+        Dim 單 = 唯一("PO")
         測試環境.執行("INSERT INTO 訂單控制表 (訂單流水號, 年份季度, 客戶訂單號, GOODBOX, 型體號碼, APMA確認, 訂單數量, 出貨數量, CXL, 驗貨報告圖片, 資料流水號) VALUES (@P1, N'24Q3', @P1, N'跑鞋', N'ST-1', N'黑', 10, 0, 0, N'', @P2)", 單, 單 & "-D")
         Return 單
     End Function
@@ -28,7 +28,7 @@ Public Class 驗貨報告圖片導入資料庫測試
     <Test>
     Public Sub 搜尋訂單後導入報告圖片並標記訂單與刪除FTP檔案()
         Dim 單 = 訂單()
-        Dim 檔 = 放入FTP(13, 新代號("r") & ".png", PNG(3))
+        Dim 檔 = 放入FTP(13, 唯一("r") & ".png", 圖檔(Color.Blue))
         Dim f = 開啟()
         對話框.回答(單)
         f.查詢_bt.PerformClick()
@@ -39,7 +39,7 @@ Public Class 驗貨報告圖片導入資料庫測試
         Dim 列 = 報告(單).Rows.Cast(Of DataRow).Single
         Assert.That(列("驗貨報告編號").ToString, Does.Match("^QC\d{8}$"))
         Assert.AreEqual({"跑鞋", "系統管理員"}, {列("型體名稱"), 列("操作人")})
-        Assert.AreEqual(PNG(3), 列("驗貨報告"))
+        Assert.AreEqual(圖檔(Color.Blue), 列("驗貨報告"))
         Dim 單列 = 測試環境.查詢("SELECT 驗貨報告圖片, 驗報圖庫, 驗貨時間 FROM 訂單控制表 WHERE 客戶訂單號 = @P1", 單).Rows(0)
         Assert.AreEqual({列("驗貨報告編號"), "BRINOMEX-PIC-01", Format(Today, "yyyy/MM/dd")}, 單列.ItemArray)
         Assert.IsFalse(File.Exists(檔))
@@ -50,7 +50,7 @@ Public Class 驗貨報告圖片導入資料庫測試
     Public Sub 重複報告不導入_非圖片檔只刪除()
         Dim 重複 = 訂單(), 文件 = 訂單()
         測試環境.執行("INSERT INTO [BRINOMEX-PIC-01].dbo.驗貨報告圖庫 (客戶訂單號, 型體名稱, 驗貨報告編號, 操作人) VALUES (@P1, N'跑鞋', N'QCT0000001', N'')", 重複)
-        Dim 圖 = 放入FTP(13, 新代號("r") & ".png", PNG()), 非圖 = 放入FTP(13, 新代號("r") & ".pdf", New Byte() {1})
+        Dim 圖 = 放入FTP(13, 唯一("r") & ".png", 圖檔()), 非圖 = 放入FTP(13, 唯一("r") & ".pdf", New Byte() {1})
         Dim f = 開啟()
         點選列(f.主表單_dgv, "客戶訂單號", 重複)
         拖入檔案(f.檔案名稱_tb, 圖)

@@ -7,9 +7,9 @@ Public Class 驗貨報告資料庫測試
 
     ''' <summary>一張訂單與它在圖片資料庫的報告（3×2 的圖），開啟畫面並選圖片資料庫。</summary>
     Private Function 開啟() As 驗貨報告資料庫
-        單 = 新代號("PO") : 編號 = 新代號("QCT")
+        單 = 唯一("PO") : 編號 = 唯一("QCT")
         測試環境.執行("INSERT INTO 訂單控制表 (訂單流水號, 年份季度, 客戶訂單號, GOODBOX, APMA確認, 驗貨報告圖片) VALUES (@P1, N'24Q3', @P1, N'跑鞋', N'黑', @P2)", 單, 編號)
-        測試環境.執行("INSERT INTO [BRINOMEX-PIC-01].dbo.驗貨報告圖庫 (客戶訂單號, 型體名稱, 驗貨報告編號, 操作人, 驗貨報告) VALUES (@P1, N'跑鞋', @P2, N'', @P3)", 單, 編號, PNG(3))
+        測試環境.執行("INSERT INTO [BRINOMEX-PIC-01].dbo.驗貨報告圖庫 (客戶訂單號, 型體名稱, 驗貨報告編號, 操作人, 驗貨報告) VALUES (@P1, N'跑鞋', @P2, N'', @P3)", 單, 編號, 圖檔(Color.Blue))
         略過檔案對話框()
         登入.管理員().驗貨報告資料庫ToolStripMenuItem.PerformClick()
         Dim f = Global.JALRORIA.My.MyProject.Forms.驗貨報告資料庫
@@ -28,7 +28,7 @@ Public Class 驗貨報告資料庫測試
         Dim f = 開啟()
         點選列(f.主表單_dgv, "驗貨報告編號", 編號)
         Assert.AreEqual(單, f.客戶訂單號_tb.Text)
-        Assert.AreEqual(3, f.PictureBox1.Image.Width)
+        Assert.AreEqual(4, f.PictureBox1.Image.Width)
         f.順時鐘90度旋轉_bt.PerformClick()
         Assert.AreEqual(2, f.PictureBox1.Image.Width)
     End Sub
@@ -48,7 +48,7 @@ Public Class 驗貨報告資料庫測試
         f.下載圖片_bt.PerformClick()
         Dim 檔 = Path.Combine(Environment.CurrentDirectory, "驗貨報告-24Q3-" & 單 & "-跑鞋.jpg")
         Try
-            Assert.AreEqual(PNG(3), File.ReadAllBytes(檔))
+            Assert.AreEqual(圖檔(Color.Blue), File.ReadAllBytes(檔))
             Assert.That(對話框.訊息, Has.Member("下載完成"))
         Finally
             File.Delete(檔)
@@ -58,11 +58,11 @@ Public Class 驗貨報告資料庫測試
     <Test>
     Public Sub 以FTP檔更換報告圖片後刪除檔案()
         Dim f = 開啟()
-        Dim 檔 = 放入FTP(13, 新代號("r") & ".png", PNG(5))
+        Dim 檔 = 放入FTP(13, 唯一("r") & ".png", 圖檔(Color.Green))
         點選列(f.主表單_dgv, "驗貨報告編號", 編號)
         拖入檔案(f.檔案名稱_tb, 檔)
         f.圖片修改存檔_bt.PerformClick()
-        Assert.AreEqual(PNG(5), 測試環境.查詢("SELECT 驗貨報告 FROM [BRINOMEX-PIC-01].dbo.驗貨報告圖庫 WHERE 驗貨報告編號 = @P1", 編號).Rows(0)(0))
+        Assert.AreEqual(圖檔(Color.Green), 測試環境.查詢("SELECT 驗貨報告 FROM [BRINOMEX-PIC-01].dbo.驗貨報告圖庫 WHERE 驗貨報告編號 = @P1", 編號).Rows(0)(0))
         Assert.IsFalse(File.Exists(檔))
     End Sub
 End Class

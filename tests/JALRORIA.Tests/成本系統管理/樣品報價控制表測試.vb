@@ -86,6 +86,7 @@ Public Class 樣品報價控制表測試
         測試環境.執行("UPDATE 樣品訂單清單 SET 已報價 = 1 WHERE 流水號 = @P1", 流水號)
         Dim f = 開啟()
         點選列(f.報價清單_dgv, "SO", SO)
+        對話框.回答("OK")
         f.刪除_bt.PerformClick()
         Assert.AreEqual(0, 報價列(SO).Rows.Count)
         Assert.AreEqual(False, 測試環境.查詢("SELECT 已報價 FROM 樣品訂單清單 WHERE 流水號 = @P1", 流水號).Rows(0)(0))

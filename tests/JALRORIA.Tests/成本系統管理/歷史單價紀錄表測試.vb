@@ -6,7 +6,16 @@ Public Class 歷史單價紀錄表測試
         Return Global.JALRORIA.My.MyProject.Forms.歷史單價紀錄表
     End Function
 
+    ''' <summary>下拉清單要有的主檔：客戶、其型體 (客戶-S／名A)、廠A、黑。</summary>
+    Private Sub 主檔(客戶 As String)
+        測試環境.執行("INSERT INTO 客戶控制表 (客戶簡稱) VALUES (@P1)", 客戶)
+        測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (@P1, @P2, N'名A')", 客戶, 客戶 & "-S")
+        If 測試環境.查詢("SELECT 工廠 FROM 工廠控制表 WHERE 工廠 = N'廠A'").Rows.Count = 0 Then 測試環境.執行("INSERT INTO 工廠控制表 (工廠) VALUES (N'廠A')")
+        If 測試環境.查詢("SELECT 顏色 FROM 顏色清單 WHERE 顏色 = N'黑'").Rows.Count = 0 Then 測試環境.執行("INSERT INTO 顏色清單 (顏色) VALUES (N'黑')")
+    End Sub
+
     Private Function 既有紀錄(客戶 As String) As String
+        主檔(客戶)
         Dim 編號 = "PR5" & New Random().Next(10000, 99999)
         測試環境.執行("INSERT INTO 歷史單價紀錄表 (流水號, 客戶簡稱, 客戶備註, XF1, XF2, 工廠, 形體號, 形體名, 鞋面, 顏色, 工廠價, 客戶價, 備註, 鞋圖編號) VALUES (@P1, @P2, N'', N'2024/01/02', N'2024/02/03', N'廠A', @P3, N'名A', N'皮', N'黑', 10, 15, N'', N'')",
                   編號, 客戶, 客戶 & "-S")
@@ -24,15 +33,22 @@ Public Class 歷史單價紀錄表測試
     End Sub
 
     <Test>
-    Public Sub 一般新增後存檔寫入紀錄()
+    Public Sub 一般新增並經客戶型體下拉選擇後存檔()
+        Dim 客戶 = 唯一("歷")
+        主檔(客戶)
         Dim f = 開啟()
         f.一般新增_bt.PerformClick()
         Dim 編號 = f.資料編碼_tb.Text
-        f.客戶簡稱_cb.Text = "歷史客A" : f.工廠_cb.Text = "廠A" : f.形體號碼_cb.Text = "HS-1" : f.形體名稱_cb.Text = "名A"
-        f.鞋面_tb.Text = "皮" : f.顏色_cb.Text = "黑" : f.工廠價_tb.Text = "12.50" : f.客戶價_tb.Text = "20"
+        f.客戶簡稱_cb.SelectedItem = 客戶
+        Assert.AreEqual({客戶 & "-S"}, f.形體號碼_cb.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray)
+        f.形體號碼_cb.SelectedIndex = 0
+        Assert.AreEqual({"名A"}, f.形體名稱_cb.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray)
+        f.形體名稱_cb.SelectedIndex = 0
+        f.工廠_cb.SelectedItem = "廠A" : f.顏色_cb.SelectedItem = "黑"
+        f.鞋面_tb.Text = "皮" : f.工廠價_tb.Text = "12.50" : f.客戶價_tb.Text = "20"
         f.新增存檔_bt.PerformClick()
         Dim 列 = 紀錄(編號).Rows(0)
-        Assert.AreEqual("歷史客A", 列("客戶簡稱"))
+        Assert.AreEqual({客戶, 客戶 & "-S", "名A", "廠A"}, {列("客戶簡稱"), 列("形體號"), 列("形體名"), 列("工廠")})
         Assert.AreEqual(12.5D, CDec(列("工廠價")))
         Assert.IsFalse(f.新增存檔_bt.Enabled)
         f.Close()
@@ -110,17 +126,5 @@ Public Class 歷史單價紀錄表測試
         Dim f = 開啟()
         點選列(f.主表單_dgv, "流水號", 編號)
         Assert.IsNotNull(f.PictureBox1.Image)
-    End Sub
-
-    <Test>
-    Public Sub 選客戶後載入型體號碼再載入型體名稱()
-        Dim 客戶 = 唯一("型")
-        測試環境.執行("INSERT INTO 客戶控制表 (客戶簡稱) VALUES (@P1)", 客戶)
-        測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (@P1, @P2, N'型名')", 客戶, 客戶 & "-號")
-        Dim f = 開啟()
-        f.客戶簡稱_cb.SelectedItem = 客戶
-        Assert.AreEqual({客戶 & "-號"}, f.形體號碼_cb.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray)
-        f.形體號碼_cb.SelectedIndex = 0
-        Assert.AreEqual({"型名"}, f.形體名稱_cb.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray)
     End Sub
 End Class

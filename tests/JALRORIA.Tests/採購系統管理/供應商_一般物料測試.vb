@@ -13,7 +13,7 @@ Public Class 供應商_一般物料測試
     End Function
 
     Private Function 既有供應商(公司名 As String) As String
-        Dim 編號 = 新代號("GA")
+        Dim 編號 = 唯一("GA")
         測試環境.執行("INSERT INTO 供應商清單_一般物料 (供應商編碼, 廠商, 公司名, 公司傳真3) VALUES (@P1, N'文具行', @P2, N'')", 編號, 公司名)
         Return 編號
     End Function
@@ -39,7 +39,7 @@ Public Class 供應商_一般物料測試
 
     <Test>
     Public Sub 搜尋後選取並修改供應商()
-        Dim 關鍵字 = 新代號("K")
+        Dim 關鍵字 = 唯一("K")
         Dim 編號 = 既有供應商("公司" & 關鍵字), 不中 = 既有供應商("其他")
         Dim f = 開啟()
         對話框.回答(關鍵字)
@@ -59,7 +59,7 @@ Public Class 供應商_一般物料測試
         Dim 編號 = 既有供應商("將刪除")
         Dim f = 開啟()
         點選列(f.主表單_dgv, "供應商編碼", 編號)
-        對話框.回答("Cancel")
+        對話框.回答("Cancel", "OK")
         f.刪除_bt.PerformClick()
         Assert.AreEqual(1, 供應商(編號).Rows.Count)
         f.刪除_bt.PerformClick()
@@ -71,12 +71,9 @@ Public Class 供應商_一般物料測試
     Public Sub 列印供應商資料表到Excel()
         Dim 編號 = 既有供應商("印表公司")
         Dim f = 開啟()
-        在模態中(Of 列印_供應商資料表)(Sub() f.列印_bt.PerformClick(), Sub(p) p.Button11.PerformClick())
-        Dim 表 = Microsoft.Office.Interop.Excel.Application.Instances.Last.Workbooks(1).ActiveSheet
-        Dim 列 = 3
-        Do Until 表.Cells(列, 1).Value Is Nothing OrElse 表.Cells(列, 1).Value.ToString = 編號
-            列 += 1
-        Loop
+        在對話中(Of 列印_供應商資料表)(Sub() f.列印_bt.PerformClick(), Sub(p) p.Button11.PerformClick())
+        Dim 表 = 最新活頁簿().ActiveSheet
+        Dim 列 = Enumerable.Range(3, 1000).First(Function(r) 表.Cells(r, 1).Value IsNot Nothing AndAlso 表.Cells(r, 1).Value.ToString = 編號)
         Assert.AreEqual("印表公司", 表.Cells(列, 3).Value)
     End Sub
 End Class

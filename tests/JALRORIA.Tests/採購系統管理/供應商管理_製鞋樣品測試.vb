@@ -14,7 +14,7 @@ Public Class 供應商管理_製鞋樣品測試
 
     ''' <summary>新增一家供應商（編號以 SA 開頭，排在新編號 SU 之前），回傳編號。</summary>
     Private Function 既有供應商(簡稱 As String, Optional 公司名 As String = "", Optional 類別 As String = "") As String
-        Dim 編號 = 新代號("SA")
+        Dim 編號 = 唯一("SA")
         測試環境.執行("INSERT INTO 供應商清單 (供應商編碼, 廠商, 公司名, 公司傳真3, 停用) VALUES (@P1, @P2, @P3, @P4, 0)", 編號, 簡稱, 公司名, 類別)
         Return 編號
     End Function
@@ -28,7 +28,7 @@ Public Class 供應商管理_製鞋樣品測試
     <Test>
     Public Sub 新增供應商取下一個編號並列入清單()
         測試環境.執行("INSERT INTO 供應商清單 (供應商編碼, 廠商, 停用) VALUES (N'SU89999', N'編號基準廠', 0)")
-        Dim 簡稱 = 新代號("新廠")
+        Dim 簡稱 = 唯一("新廠")
         Dim f = 開啟()
         f.供應商簡稱_tb.Text = 簡稱 : f.公司名_tb.Text = "新鞋材公司" : f.廠商類別_cb.Text = "大底廠" : f.聯繫人2信箱_tb.Text = "b@x.tw"
         f.新增_bt.PerformClick()
@@ -42,7 +42,7 @@ Public Class 供應商管理_製鞋樣品測試
 
     <Test>
     Public Sub 修改供應商寫回欄位與停用()
-        Dim 簡稱 = 新代號("改廠")
+        Dim 簡稱 = 唯一("改廠")
         Dim 編號 = 既有供應商(簡稱, "舊名", "模具廠")
         Dim f = 開啟()
         點選列(f.主表單_dgv, "供應商編碼", 編號)
@@ -57,16 +57,17 @@ Public Class 供應商管理_製鞋樣品測試
 
     <Test>
     Public Sub 樣品單部件用到的供應商不可刪除_未用到的可刪除()
-        Dim 用名 = 新代號("用廠"), 空名 = 新代號("空廠")
+        Dim 用名 = 唯一("用廠"), 空名 = 唯一("空廠")
         Dim 用 = 既有供應商(用名), 空 = 既有供應商(空名)
         測試環境.執行("INSERT INTO 樣品訂單部件表 (SO, 部件, 廠商) VALUES (N'SO-T1', N'A1', @P1)", 用名)
         Dim f = 開啟()
         點選列(f.主表單_dgv, "供應商編碼", 用)
+        對話框.回答("OK")
         f.刪除_bt.PerformClick()
         Assert.That(對話框.訊息, Has.Member("該供應商已用於樣品單部件，不可刪除"))
         Assert.AreEqual(1, 供應商(用名).Rows.Count)
         點選列(f.主表單_dgv, "供應商編碼", 空)
-        對話框.回答("Cancel")
+        對話框.回答("Cancel", "OK")
         f.刪除_bt.PerformClick()
         Assert.AreEqual(1, 供應商(空名).Rows.Count)
         f.刪除_bt.PerformClick()
@@ -76,8 +77,8 @@ Public Class 供應商管理_製鞋樣品測試
 
     <Test>
     Public Sub 搜尋只列出符合關鍵字的供應商並可選取()
-        Dim 關鍵字 = 新代號("K")
-        Dim 中 = 既有供應商(新代號("搜廠"), "公司" & 關鍵字, "面料廠"), 不中 = 既有供應商(新代號("搜廠"))
+        Dim 關鍵字 = 唯一("K")
+        Dim 中 = 既有供應商(唯一("搜廠"), "公司" & 關鍵字, "面料廠"), 不中 = 既有供應商(唯一("搜廠"))
         Dim f = 開啟()
         對話框.回答(關鍵字)
         f.搜尋_bt.PerformClick()
@@ -88,15 +89,12 @@ Public Class 供應商管理_製鞋樣品測試
 
     <Test>
     Public Sub 列印供應商資料表到Excel()
-        Dim 簡稱 = 新代號("印廠")
+        Dim 簡稱 = 唯一("印廠")
         Dim 編號 = 既有供應商(簡稱, "印刷公司", "配件廠")
         Dim f = 開啟()
-        在模態中(Of 列印_供應商資料表)(Sub() f.列印_bt.PerformClick(), Sub(p) p.Button11.PerformClick())
-        Dim 表 = Microsoft.Office.Interop.Excel.Application.Instances.Last.Workbooks(1).ActiveSheet
-        Dim 列 = 3
-        Do Until 表.Cells(列, 1).Value Is Nothing OrElse 表.Cells(列, 1).Value.ToString = 編號
-            列 += 1
-        Loop
+        在對話中(Of 列印_供應商資料表)(Sub() f.列印_bt.PerformClick(), Sub(p) p.Button11.PerformClick())
+        Dim 表 = 最新活頁簿().ActiveSheet
+        Dim 列 = Enumerable.Range(3, 1000).First(Function(r) 表.Cells(r, 1).Value IsNot Nothing AndAlso 表.Cells(r, 1).Value.ToString = 編號)
         Assert.AreEqual(簡稱, 表.Cells(列, 2).Value)
         Assert.AreEqual("配件廠", 表.Cells(列, 10).Value)
         Assert.That(對話框.訊息, Has.Member("列印完成"))
@@ -104,9 +102,9 @@ Public Class 供應商管理_製鞋樣品測試
 
     <Test>
     Public Sub 廠商類別清單修改後下拉清單更新()
-        Dim 類別 = 新代號("類")
+        Dim 類別 = 唯一("類")
         Dim f = 開啟()
-        在模態中(Of 清單修改)(Sub() f.廠商類別清單_bt.PerformClick(), Sub(d)
+        在對話中(Of 清單修改)(Sub() f.廠商類別清單_bt.PerformClick(), Sub(d)
                                                                   d.TextBox1.Text = 類別
                                                                   d.Button2.PerformClick()
                                                               End Sub)

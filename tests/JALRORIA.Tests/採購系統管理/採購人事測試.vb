@@ -1,30 +1,6 @@
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
-
-''' <summary>採購、人事與品保測試的基底類別，共用操作：在 ShowDialog 開出的畫面內做事、取消檔案對話框、點選表格列、拖放檔案、造人員與圖檔。</summary>
+''' <summary>採購、人事與品保測試的基底類別：取消檔案對話框、列出表格欄值、拖入檔案、放檔到 FTP、造員工與單據。</summary>
 Public MustInherit Class 採購人事測試
     Private Shared WithEvents 檔案對話框計時器 As New Timer With {.Interval = 50}
-
-    ''' <summary>執行 開啟（其中以 ShowDialog 開出 T），在 T 的訊息迴圈中執行 步驟，之後關閉 T；步驟的例外在返回後擲出。</summary>
-    Protected Shared Sub 在模態中(Of T As Form)(開啟 As Action, 步驟 As Action(Of T))
-        Dim 錯誤 As ExceptionDispatchInfo = Nothing
-        Dim 計時 As New Timer With {.Interval = 100}
-        AddHandler 計時.Tick, Sub()
-                                Dim 畫面 = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Modal)
-                                If 畫面 Is Nothing Then Exit Sub
-                                計時.Stop()
-                                Try
-                                    步驟(畫面)
-                                Catch ex As Exception
-                                    錯誤 = ExceptionDispatchInfo.Capture(ex)
-                                End Try
-                                If Not 畫面.IsDisposed Then 畫面.Close()
-                            End Sub
-        計時.Start()
-        開啟()
-        計時.Dispose()
-        錯誤?.Throw()
-    End Sub
 
     ''' <summary>之後開出的資料夾、存檔對話框一律取消。</summary>
     Protected Shared Sub 略過檔案對話框()
@@ -37,49 +13,23 @@ Public MustInherit Class 採購人事測試
         Next
     End Sub
 
-    ''' <summary>像使用者一樣點選表格中 欄 等於 值 的第一列。</summary>
-    Protected Shared Sub 點選列(表格 As DataGridView, 欄 As String, 值 As String)
-        Dim 列 = 表格.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(欄).Value.ToString = 值)
-        呼叫(表格, "OnCellClick", New DataGridViewCellEventArgs(列.Cells(欄).ColumnIndex, 列.Index))
-    End Sub
-
     Protected Shared Function 列值(表格 As DataGridView, 欄 As String) As List(Of String)
         Return 表格.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(欄).Value.ToString).ToList
     End Function
 
-    ''' <summary>把 路徑 的檔案拖到文字框上（DragEnter）。</summary>
+    ''' <summary>把 路徑 的檔案拖到文字框上：只有 DragEnter，因為這些畫面的 DragEnter 不接受放下（Effect 為 None），DragDrop 不會發生。</summary>
     Protected Shared Sub 拖入檔案(框 As TextBox, 路徑 As String)
-        呼叫(框, "OnDragEnter", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {路徑}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None))
-    End Sub
-
-    Private Shared Sub 呼叫(控制項 As Control, 方法 As String, 參數 As EventArgs)
-        Try
-            控制項.GetType.GetMethod(方法, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {參數.GetType}, Nothing).Invoke(控制項, {參數})
-        Catch ex As TargetInvocationException
-            ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
-        End Try
+        畫面操作.呼叫(框, "OnDragEnter", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {路徑}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None))
     End Sub
 
     Private Shared ReadOnly 亂數 As New Random
-
-    Protected Shared Function 新代號(前綴 As String) As String
-        Return 前綴 & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
-    End Function
 
     ''' <summary>新增一位在職員工（帳號與附照片的人事資料），回傳員工編號；姓名即系統登入姓名。</summary>
     Protected Shared Function 新員工(姓名 As String) As String
         Dim 編號 = "EN" & 亂數.Next(10000000, 99999999)
         測試環境.執行("INSERT INTO 使用者權限管理表 (姓名, 帳號, 密碼, 部門, 職稱, 員工編號, ID卡號, CC49) VALUES (@P1, @P2, N'pw', N'業務部', N'專員', @P3, N'', 0)", 姓名, 編號, 編號)
-        測試環境.執行("INSERT INTO 人事資料表 (員工編號, 系統登入姓名, 姓名, 入職日期, 離職日期, 人事表圖片) VALUES (@P1, @P2, @P2, N'2020/01/02', N'在職', @P3)", 編號, 姓名, PNG())
+        測試環境.執行("INSERT INTO 人事資料表 (員工編號, 系統登入姓名, 姓名, 入職日期, 離職日期, 人事表圖片) VALUES (@P1, @P2, @P2, N'2020/01/02', N'在職', @P3)", 編號, 姓名, 圖檔())
         Return 編號
-    End Function
-
-    ''' <summary>一張 寬×2 的 PNG。</summary>
-    Protected Shared Function PNG(Optional 寬 As Integer = 2) As Byte()
-        Using 圖 As New Bitmap(寬, 2), 串流 As New MemoryStream
-            圖.Save(串流, Imaging.ImageFormat.Png)
-            Return 串流.ToArray
-        End Using
     End Function
 
     ''' <summary>把檔案放進 FTP 的 AA(序號) 資料夾（如同使用者上傳），回傳本機路徑。</summary>
@@ -99,7 +49,7 @@ Public MustInherit Class 採購人事測試
 
     ''' <summary>系統管理員申請的一張請購單，兩行明細（筆 2×10、紙 1×50）。</summary>
     Protected Shared Function 請購單(核准人 As String) As String
-        Dim 單號 = 新代號("RE-T")
+        Dim 單號 = 唯一("RE-T")
         測試環境.執行("INSERT INTO 一般物料請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 已採購, 轉請款, 零用金單號) VALUES (@P1, N'系統管理員', N'2024/05/02-09:00:00', @P2, N'', 0, 0, N'')", 單號, 核准人)
         測試環境.執行("INSERT INTO 一般物料請購單明細表 (請購單號, 項次, 品名, 規格, 備註, 數量, 單價, 用途) VALUES (@P1, N'01', N'筆', N'', N'', 2, 10, N'文具'), (@P1, N'02', N'紙', N'A4', N'', 1, 50, N'影印')", 單號)
         Return 單號
@@ -115,14 +65,14 @@ Public MustInherit Class 採購人事測試
 
     ''' <summary>一家在用的供應商（公司名 調料公司、電話 02-1234），回傳編號。</summary>
     Protected Shared Function 調料供應商(類別 As String) As String
-        Dim 編號 = 新代號("SA")
+        Dim 編號 = 唯一("SA")
         測試環境.執行("INSERT INTO 供應商清單 (供應商編碼, 廠商, 公司名, 公司電話1, 聯繫人1, 公司傳真3, 停用) VALUES (@P1, @P1, N'調料公司', N'02-1234', N'林小姐', @P2, 0)", 編號, 類別)
         Return 編號
     End Function
 
     ''' <summary>一張調料單（兩行明細），有 簽名 即為已核准（驗證碼為 簽名-CODE）。</summary>
     Protected Shared Function 調料單(簽名 As String, 供應商編號 As String) As String
-        Dim 單號 = 新代號("MR-T")
+        Dim 單號 = 唯一("MR-T")
         測試環境.執行("INSERT INTO 樣品物料調料單抬頭 (調料單號, 日期, 發件人, 收件人, 客戶, 制表人, 核准簽名, 供應商編號, SHOW年, SHOW月, 驗證碼) VALUES (@P1, N'2024/05/02', N'系統管理員', N'張三', N'客A', N'系統管理員', @P2, @P3, N'2024', N'05', @P4)",
                   單號, 簽名, 供應商編號, If(簽名 = "", "", 簽名 & "-CODE"))
         測試環境.執行("INSERT INTO 樣品物料調料單明細 (調料單號, 項次, 名稱, 規格, 顏色, 單位, 數量, 單價, 備註) VALUES (@P1, N'01', N'鞋帶', N'', N'黑', N'雙', 4, 2.5, N''), (@P1, N'02', N'鞋墊', N'', N'', N'片', 1, 8, N'')", 單號)
@@ -131,8 +81,8 @@ Public MustInherit Class 採購人事測試
 
     ''' <summary>系統管理員的一個簽名檔，回傳圖片流水號。</summary>
     Protected Shared Function 管理員簽名檔() As String
-        Dim 編號 = 新代號("SG")
-        測試環境.執行("INSERT INTO 簽名檔管理 (圖片流水號, 簽名檔人名, 簽名檔圖片) VALUES (@P1, N'系統管理員', @P2)", 編號, PNG())
+        Dim 編號 = 唯一("SG")
+        測試環境.執行("INSERT INTO 簽名檔管理 (圖片流水號, 簽名檔人名, 簽名檔圖片) VALUES (@P1, N'系統管理員', @P2)", 編號, 圖檔())
         Return 編號
     End Function
 End Class

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Excel = Microsoft.Office.Interop.Excel
 
 ''' <summary>樣品單控制表：依分類列出與搜尋、新增 (表頭、項次、部件)、複製、改版、修改存檔、刪除、重新排序、帶入供應商、轉制預告訂單、列印。</summary>
@@ -34,14 +33,9 @@ Public Class 樣品單控制表測試
         Return SO
     End Function
 
-    Private Shared Sub 點選(表 As DataGridView, 欄 As String, 值 As String)
-        Dim 列 = 表.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(欄).Value & "" = 值)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(表, {New DataGridViewCellEventArgs(0, 列.Index)})
-    End Sub
-
     Private Sub 開啟並選(SO As String)
         開啟()
-        點選(f.樣品單_dgv, "SO", SO)
+        點選列(f.樣品單_dgv, "SO", SO)
     End Sub
 
     Private Shared Function 筆數(SQL As String, ParamArray 參數() As Object) As Integer
@@ -139,7 +133,7 @@ Public Class 樣品單控制表測試
     Public Sub 刪除項次後重新排序()
         Dim SO = 準備樣品單()
         開啟並選(SO)
-        點選(f.明細2_dgv, "項次", "01")
+        點選列(f.明細2_dgv, "項次", "01")
         對話框.回答("OK")
         f.刪除_bt.PerformClick()
         Assert.That(筆數("SELECT 流水號 FROM 樣品訂單部件表 WHERE SO = @P1", SO), [Is].EqualTo(2))
@@ -151,7 +145,7 @@ Public Class 樣品單控制表測試
     Public Sub 刪除部件與整張樣品單()
         Dim SO = 準備樣品單()
         開啟並選(SO)
-        點選(f.明細3_dgv, "部件", "E.OUTSOLE 大底")
+        點選列(f.明細3_dgv, "部件", "E.OUTSOLE 大底")
         對話框.回答("OK", "OK", "OK")
         f.刪除1_bt.PerformClick()
         Assert.That(筆數("SELECT 部件 FROM 樣品訂單部件表 WHERE SO = @P1 AND 部件 LIKE N'E.%'", SO), [Is].EqualTo(0))
@@ -168,7 +162,7 @@ Public Class 樣品單控制表測試
         開啟並選(SO)
         f.廠商類別_cb.SelectedItem = 類別
         Assert.That(f.供應商_cb.Items, [Is].EqualTo({類別 & "廠"}))
-        點選(f.明細3_dgv, "部件", "E.OUTSOLE 大底")
+        點選列(f.明細3_dgv, "部件", "E.OUTSOLE 大底")
         f.供應商_cb.SelectedIndex = 0
         f.供應商2_cb.Text = "橡膠"
         f.供應商3_cb.Text = "黑"
@@ -201,14 +195,14 @@ Public Class 樣品單控制表測試
         開啟並選(SO)
         f.列印_bt.PerformClick()
         Global.JALRORIA.My.MyProject.Forms.列印_樣品單_NEW.確認列印_bt.PerformClick()
-        Dim 表 As Excel.Worksheet = Excel.Application.Instances.Last.Workbooks(1).Worksheets("第一頁")
+        Dim 表 As Excel.Worksheet = 最新活頁簿().Worksheets("第一頁")
         Assert.That({表.Cells(5, 2).Value, 表.Cells(16, 2).Value, 表.Cells(16, 3).Value, 表.Cells(19, 1).Value, 表.Cells(19, 2).Value},
                     [Is].EqualTo({SO, "白", "黑", "A.面料", "PU"}))
         f.列印單_bt.PerformClick()
         Dim 貼標 = Global.JALRORIA.My.MyProject.Forms.列印_樣品貼標
         貼標.Color_cb.SelectedItem = "黑"
         貼標.確認列印_bt.PerformClick()
-        表 = Excel.Application.Instances.Last.Workbooks(1).ActiveSheet
+        表 = 最新活頁簿().ActiveSheet
         Assert.That({表.Cells(8, 6).Value, 表.Cells(2, 6).Value, 表.Cells(1, 2).Value}, [Is].EqualTo({SO, "黑", "RUNNER"}))
     End Sub
 End Class

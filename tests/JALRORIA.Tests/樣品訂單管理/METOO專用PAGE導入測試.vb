@@ -16,8 +16,7 @@ Public Class METOO專用PAGE導入測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
-        對話框.清除()
+        樣品測試.關閉(畫面)
     End Sub
 
     ''' <summary>PAGE1 有兩個顏色（第 29 列），其下 UPPER、Article、Color、OUTSOLE、LOTS；NOTE 工作表不導入。</summary>

@@ -19,8 +19,7 @@ Public Class 樣品INVOICE測試
 
     <TearDown>
     Public Sub 關閉()
-        If Not 畫面.IsDisposed Then 畫面.Close()
-        對話框.清除()
+        樣品測試.關閉(畫面)
     End Sub
 
     Private Sub 準備(Optional 箱數 As String = "2 CARTONS")

@@ -3,7 +3,7 @@
 Public Class 樣品單資料庫除錯_1測試
     <TearDown>
     Public Sub 清除()
-        對話框.清除()
+        樣品測試.關閉(Nothing)
     End Sub
 
     <Test>

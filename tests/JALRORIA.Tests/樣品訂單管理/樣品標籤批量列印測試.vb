@@ -26,8 +26,7 @@ Public Class 樣品標籤批量列印測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
-        對話框.清除()
+        樣品測試.關閉(畫面)
     End Sub
 
     <Test>

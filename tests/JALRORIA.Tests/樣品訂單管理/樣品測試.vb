@@ -23,6 +23,13 @@ Public NotInheritable Class 樣品測試
                    SO, 部件名, 材料名稱, 材料說明, 廠商, 版次, 流水號)
     End Sub
 
+    ''' <summary>關閉畫面並處理完剩下的訊息：Mono 會在下一個對話框的迴圈裡重畫已釋放的畫面而中斷那個對話框。</summary>
+    Public Shared Sub 關閉(畫面 As Form)
+        If 畫面 IsNot Nothing AndAlso Not 畫面.IsDisposed Then 畫面.Close()
+        Application.DoEvents()
+        對話框.清除()
+    End Sub
+
     Public Shared Function 欄值(表格 As DataGridView, 欄 As String) As List(Of String)
         Return 表格.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(欄).Value.ToString).ToList
     End Function
@@ -60,7 +67,7 @@ Public NotInheritable Class 樣品測試
         錯誤?.Throw()
     End Sub
 
-    ''' <summary>下一個開出的檔案對話框選 路徑 後按確定。</summary>
+    ''' <summary>下一個開出的檔案對話框（Mono 的 DialogForm）填入 路徑 後按開啟。</summary>
     Public Shared Sub 選檔(路徑 As String)
         Dim 計時 As New Timer With {.Interval = 50}
         AddHandler 計時.Tick, Sub()
@@ -68,8 +75,8 @@ Public NotInheritable Class 樣品測試
                                 If 視窗 Is Nothing Then Exit Sub
                                 計時.Stop()
                                 Dim 對話 = 視窗.GetType.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(視窗)
-                                GetType(FileDialog).GetField("fileNames", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(對話, New String() {路徑})
-                                視窗.DialogResult = DialogResult.OK
+                                CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(對話), ComboBox).Text = 路徑
+                                CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(對話), Button).PerformClick()
                             End Sub
         計時.Start()
     End Sub

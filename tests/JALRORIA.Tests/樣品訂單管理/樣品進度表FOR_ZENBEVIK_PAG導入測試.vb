@@ -3,8 +3,7 @@
 Public Class 樣品進度表FOR_ZENBEVIK_PAG導入測試
     <TearDown>
     Public Sub 關閉()
-        Global.JALRORIA.My.MyProject.Forms.樣品進度表FOR_ZENBEVIK_PAG導入.Close()
-        對話框.清除()
+        樣品測試.關閉(Global.JALRORIA.My.MyProject.Forms.樣品進度表FOR_ZENBEVIK_PAG導入)
     End Sub
 
     <Test>

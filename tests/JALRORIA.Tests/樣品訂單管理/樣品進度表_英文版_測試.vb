@@ -3,8 +3,9 @@
 Public Class 樣品進度表_英文版_測試
     <TearDown>
     Public Sub 關閉()
-        Global.JALRORIA.My.MyProject.Forms.樣品進度表_英文版_.關閉_bt.PerformClick()
-        對話框.清除()
+        Dim 畫面 = Global.JALRORIA.My.MyProject.Forms.樣品進度表_英文版_
+        畫面.關閉_bt.PerformClick()
+        樣品測試.關閉(畫面)
     End Sub
 
     <Test>

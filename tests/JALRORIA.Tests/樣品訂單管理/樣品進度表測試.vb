@@ -24,7 +24,7 @@ Public Class 樣品進度表測試
     <TearDown>
     Public Sub 關閉()
         畫面.關閉_bt.PerformClick()
-        對話框.清除()
+        樣品測試.關閉(畫面)
     End Sub
 
     <Test>

@@ -14,8 +14,7 @@ Public Class 清單修改2測試
 
     <TearDown>
     Public Sub 關閉()
-        發票.Close()
-        對話框.清除()
+        樣品測試.關閉(發票)
     End Sub
 
     Private Sub 編輯(步驟 As Action(Of 清單修改2))

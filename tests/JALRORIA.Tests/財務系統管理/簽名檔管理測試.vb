@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>簽名檔管理：由 FTP 資料夾匯入簽名圖檔 (匯入後刪除 FTP 檔)、點選顯示、刪除、空白不存。</summary>
 <TestFixture>
 Public Class 簽名檔管理測試
@@ -21,8 +19,7 @@ Public Class 簽名檔管理測試
         Dim 圖 = 圖檔()
         File.WriteAllBytes(檔案, 圖)
         Dim f = 開啟()
-        Dim 拖放 As New DragEventArgs(New DataObject(DataFormats.FileDrop, {"/home/user/ftp/" & 檔名}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-        GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.檔案名稱_tb, {拖放})
+        拖放(f.檔案名稱_tb, "/home/user/ftp/" & 檔名)
         Assert.AreEqual(檔名, f.檔案名稱_tb.Text)
         f.簽名檔持有人_cb.Text = "系統管理員"
         f.新增_bt.PerformClick()

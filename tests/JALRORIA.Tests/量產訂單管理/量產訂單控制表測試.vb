@@ -36,6 +36,7 @@ Public Class 量產訂單控制表測試
 
     <Test>
     Public Sub 開啟選取訂單的明細表()
+        Global.JALRORIA.My.MyProject.Forms.量產訂單明細表.MdiParent = 登入.管理員()
         點選列(畫面.主表單_dgv, "訂單流水號", 訂單)
         畫面.開啟訂單明細表_bt.PerformClick()
         Dim 明細 = Global.JALRORIA.My.MyProject.Forms.量產訂單明細表
