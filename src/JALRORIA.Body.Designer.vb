@@ -1005,11 +1005,10 @@ Partial Public Class JALRORIA
         '除錯_dgv
         '
         Me.除錯_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.除錯_dgv.Location = New System.Drawing.Point(12, 40)
+        Me.除錯_dgv.Location = New System.Drawing.Point(-1000, -1000)
         Me.除錯_dgv.Name = "除錯_dgv"
         Me.除錯_dgv.Size = New System.Drawing.Size(500, 150)
         Me.除錯_dgv.TabIndex = 2
-        Me.除錯_dgv.Visible = False
         '
         '合計_TSSL
         '

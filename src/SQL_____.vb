@@ -16,7 +16,7 @@ Module SQL_圖片管理
         Dim 路徑 As String = 資料夾 & "\" & 檔名
         ' The trailing "\" stops a sibling folder such as "pics2" from passing the prefix check
         ' for "pics".
-        Dim 基底 As String = System.IO.Path.GetFullPath(資料夾 & "\")
+        Dim 基底 As String = System.IO.Path.GetFullPath(資料夾) & "\"
         If Not System.IO.Path.GetFullPath(路徑).StartsWith(基底, StringComparison.OrdinalIgnoreCase) Then
             Throw New ArgumentException("檔案名稱不在圖片資料夾內。", "檔名")
         End If

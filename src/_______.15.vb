@@ -397,7 +397,7 @@ Partial Public Class 量產訂單明細表
 
     End Sub
 
-    Private Sub ComboBox8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Remark_cb.TextChanged
+    Private Sub ComboBox8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Remark_cb.TextChanged, Remark_cb.SelectedIndexChanged
         SQL_量產訂單管理系統.SQL_DELIVERYADDRESS2()
 
         If dr.Read Then

@@ -24,6 +24,8 @@ Public Class 系統使用者管理
         MdiParent = JALRORIA
         WindowState = FormWindowState.Maximized
         AutoScroll = True
+        部門_cb.Items.Clear()
+        職稱_cb.Items.Clear()
         SQL_資料庫系統管理.SQL_METOO部門清單()
         While dr.Read
             部門_cb.Items.Add(dr("部門").ToString)

@@ -1,7 +1,9 @@
 Partial Public Class 量產訂單明細表
 
-    ''' <summary>日期欄先設為空白格式（Text = " " 代表沒有日期），載入或選了日期才改回 Short。</summary>
+    ''' <summary>要載入訂單（PA 有值）時，日期欄先設為空白格式（Text = " " 代表沒有日期），載入或選了日期才改回 Short。
+    ''' Mono 在 Load 裡設定 MdiParent 會再觸發一次 Load（那時 PA 已清空），已載入的日期不能再清掉。</summary>
     Private Sub Set_格式設定1()
+        If PA = "" Then Exit Sub
         For Each 日期 In {日期_dtp, 日期1_dtp, 日期3_dtp, 日期4_dtp, 日期5_dtp, 日期6_dtp, 日期7_dtp}
             日期.Format = DateTimePickerFormat.Custom
             日期.CustomFormat = " "
@@ -12,14 +14,14 @@ Partial Public Class 量產訂單明細表
         CType(sender, DateTimePicker).Format = DateTimePickerFormat.Short
     End Sub
 
-    ''' <summary>交貨方式、條件、港口、REMARK 與品牌的下拉清單。</summary>
+    ''' <summary>交貨方式、條件、港口、REMARK 與品牌（客戶簡稱，與 BUYER 同）的下拉清單。</summary>
     Private Sub 下拉表單資料載入1()
         清單載入(Delivery_cb, AddressOf SQL_量產訂單管理系統.SQL_MODEOFDELIVERY)
         清單載入(Terms_cb, AddressOf SQL_量產訂單管理系統.SQL_DELIVERYTERMS)
         清單載入(FromPort_cb, AddressOf SQL_量產訂單管理系統.SQL_TOPORT)
         清單載入(ToPort_cb, AddressOf SQL_量產訂單管理系統.SQL_TOPORT)
         清單載入(Remark_cb, AddressOf SQL_量產訂單管理系統.SQL_REMARK)
-        清單載入(Brand_cb, AddressOf SQL_量產訂單管理系統.SQL_MTTOOCUST清單)
+        清單載入(Brand_cb, AddressOf SQL_量產訂單管理系統.SQL_客戶控制表)
     End Sub
 
     Private Shared Sub 清單載入(清單 As ComboBox, 查詢 As Action)

@@ -2,12 +2,13 @@ Imports System.Reflection
 
 ''' <summary>
 ''' 自動回答程式跳出的 MsgBox 與 InputBox：依序取用 回答 排入的答案（Yes、No、OK、Cancel 或 InputBox 要輸入的文字），
-''' 沒有排入答案時按確定／是；每個對話框的文字記在 訊息。
+''' 沒有排入答案時按確定／是；每個對話框的文字記在 訊息。開著超過兩秒沒人處理的其他系統對話框（選資料夾、開檔）按取消。
 ''' </summary>
 Public Module 對話框
     Public ReadOnly 訊息 As New List(Of String)
     Private ReadOnly 答案 As New Queue(Of String)
     Private WithEvents 計時器 As New Timer With {.Interval = 50}
+    Private ReadOnly 初見 As New Dictionary(Of Form, Date)
 
     Public Sub 回答(ParamArray 答案們() As String)
         For Each 一個 In 答案們
@@ -44,6 +45,13 @@ Public Module 對話框
                     視窗.Controls.OfType(Of TextBox).First.Text = 回覆
                 End If
                 CType(視窗.AcceptButton, Button).PerformClick()
+            ElseIf 視窗.GetType.Assembly Is GetType(Form).Assembly Then
+                If Not 初見.ContainsKey(視窗) Then 初見(視窗) = Now
+                If Now - 初見(視窗) > TimeSpan.FromSeconds(2) Then
+                    訊息.Add(視窗.GetType.Name)
+                    初見.Remove(視窗)
+                    視窗.DialogResult = DialogResult.Cancel
+                End If
             End If
         Next
     End Sub

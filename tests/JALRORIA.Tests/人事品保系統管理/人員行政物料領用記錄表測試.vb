@@ -60,6 +60,7 @@ Public Class 人員行政物料領用記錄表測試
         f.刪除_bt.PerformClick()
         Assert.That(對話框.訊息, Has.Member("未選擇需要刪除的資料"))
         點選列(f.紀錄_dgv, "物料", 乙)
+        對話框.回答("OK")
         f.刪除_bt.PerformClick()
         Assert.AreEqual({甲}, 紀錄().Rows.Cast(Of DataRow).Select(Function(r) r("物料")))
         Assert.AreEqual(0, f.紀錄_dgv.Rows.Count)

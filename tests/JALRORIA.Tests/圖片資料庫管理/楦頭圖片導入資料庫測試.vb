@@ -13,7 +13,7 @@ Public Class 楦頭圖片導入資料庫測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉並等待(畫面)
         對話框.清除()
     End Sub
 
@@ -24,8 +24,8 @@ Public Class 楦頭圖片導入資料庫測試
     <Test>
     Public Sub 匯入楦頭圖片並標記規格表()
         Dim 楦頭 = 清單.Last(Function(x) x.StartsWith("H5I-"))
-        點選表格列(畫面.表單_dgv, "楦頭編號", 楦頭)
-        Dim 內容 = 單色圖檔(Color.Red)
+        點選列(畫面.表單_dgv, "楦頭編號", 楦頭)
+        Dim 內容 = 圖檔(Color.Red)
         Dim 路徑 = 放入FTP資料夾(13, 楦頭 & ".png", 內容)
         拖入檔案(畫面.檔案名稱_tb, 路徑)
         畫面.確認儲存_bt.PerformClick()
@@ -40,8 +40,8 @@ Public Class 楦頭圖片導入資料庫測試
     Public Sub 已有圖片的楦頭不可重複匯入()
         Dim 楦頭 = 清單.Last(Function(x) x.StartsWith("H5I-"))
         測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號) VALUES (@P1, N'')", 楦頭)
-        點選表格列(畫面.表單_dgv, "楦頭編號", 楦頭)
-        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5重複.png", 單色圖檔(Color.Red)))
+        點選列(畫面.表單_dgv, "楦頭編號", 楦頭)
+        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5重複.png", 圖檔(Color.Red)))
         畫面.確認儲存_bt.PerformClick()
         Assert.That(對話框.訊息, [Is].EqualTo({"資料重複，請從新輸入或檢查"}))
         Assert.That(測試環境.查詢("SELECT 1 FROM 楦頭圖片庫 WHERE 楦頭編號 = @P1", 楦頭).Rows.Count, [Is].EqualTo(1))
@@ -57,7 +57,7 @@ Public Class 楦頭圖片導入資料庫測試
         模擬點按(畫面.特殊模式_ch)
         Assert.That(畫面.楦頭編號_tb.Enabled, [Is].True)
         畫面.楦頭編號_tb.Text = "WL003"
-        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5參考.png", 單色圖檔(Color.Blue)))
+        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5參考.png", 圖檔(Color.Blue)))
         畫面.確認儲存_bt.PerformClick()
         Assert.That(測試環境.查詢("SELECT 楦頭圖片編號 FROM 楦頭圖片庫 WHERE 楦頭編號 = N'WL003'").Rows.Count, [Is].EqualTo(1))
     End Sub

@@ -7,14 +7,14 @@ Public Class 楦頭圖片資料庫測試
     Public Sub 開啟()
         自動取消檔案對話框()
         測試環境.執行("DELETE FROM 楦頭圖片庫 WHERE 楦頭編號 LIKE N'H5P-%'")
-        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'H5P-1', N'SP90000201', @P1), (N'H5P-2', N'SP90000202', @P1)", 單色圖檔(Color.Black))
+        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'H5P-1', N'SP90000201', @P1), (N'H5P-2', N'SP90000202', @P1)", 圖檔(Color.Black))
         登入.管理員().楦頭圖片資料庫ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.楦頭圖片資料庫
     End Sub
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉並等待(畫面)
         對話框.清除()
     End Sub
 
@@ -28,18 +28,18 @@ Public Class 楦頭圖片資料庫測試
 
     <Test>
     Public Sub 顯示並下載圖片()
-        點選表格列(畫面.主表單_dgv, "楦頭編號", "H5P-1")
+        點選列(畫面.主表單_dgv, "楦頭編號", "H5P-1")
         Assert.That(畫面.PictureBox1.Image, [Is].Not.Null)
         Dim 檔案 = Path.Combine(Environment.CurrentDirectory, "SP90000201-H5P-1.jpg")
         畫面.下載圖片_bt.PerformClick()
-        Assert.That(File.ReadAllBytes(檔案), [Is].EqualTo(單色圖檔(Color.Black)))
+        Assert.That(File.ReadAllBytes(檔案), [Is].EqualTo(圖檔(Color.Black)))
         File.Delete(檔案)
     End Sub
 
     <Test>
     Public Sub 以FTP檔案替換圖片()
-        點選表格列(畫面.主表單_dgv, "楦頭編號", "H5P-2")
-        Dim 新圖 = 單色圖檔(Color.Yellow)
+        點選列(畫面.主表單_dgv, "楦頭編號", "H5P-2")
+        Dim 新圖 = 圖檔(Color.Yellow)
         Dim 路徑 = 放入FTP資料夾(13, "h5楦替換.png", 新圖)
         拖入檔案(畫面.檔案名稱_tb, 路徑)
         畫面.圖片修改存檔_bt.PerformClick()

@@ -19,22 +19,22 @@ Public Class 鞋型圖片導入資料庫測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉並等待(畫面)
         對話框.清除()
     End Sub
 
     Private Sub 選擇型體(類別 As String)
-        點選表格列(畫面.客戶_dgv, "客戶簡稱", "H5鞋客")
-        點選表格列(畫面.形體號碼_dgv, "型體號碼", "H5-100")
-        點選表格列(畫面.形體名稱_dgv, "型體名稱", "跑鞋")
+        點選列(畫面.客戶_dgv, "客戶簡稱", "H5鞋客")
+        點選列(畫面.形體號碼_dgv, "型體號碼", "H5-100")
+        點選列(畫面.形體名稱_dgv, "型體名稱", "跑鞋")
         畫面.Category_cb.SelectedItem = 類別
-        點選表格列(畫面.顏色_dgv, "顏色", "H5藍")
+        點選列(畫面.顏色_dgv, "顏色", "H5藍")
     End Sub
 
     <Test>
     Public Sub 匯入圖片後刪除FTP檔案()
         選擇型體("彩圖")
-        Dim 內容 = 單色圖檔(Color.Red)
+        Dim 內容 = 圖檔(Color.Red)
         Dim 路徑 = 放入FTP資料夾(1, "h5鞋.png", 內容)
         拖入檔案(畫面.檔案名稱_tb, 路徑)
         Assert.That(畫面.檔案名稱_tb.Text, [Is].EqualTo("h5鞋.png"))
@@ -51,7 +51,7 @@ Public Class 鞋型圖片導入資料庫測試
         測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 類別, 圖片編號) VALUES (N'H5鞋客', N'H5-100', N'跑鞋', N'', N'設計圖', N'PN90050001')")
         選擇型體("設計圖")
         Assert.That(畫面.Color_tb.Text, [Is].Empty)
-        Dim 圖 = 放入FTP資料夾(1, "h5重複.png", 單色圖檔(Color.Red))
+        Dim 圖 = 放入FTP資料夾(1, "h5重複.png", 圖檔(Color.Red))
         拖入檔案(畫面.檔案名稱_tb, 圖)
         畫面.確認儲存_bt.PerformClick()
         Assert.That(File.Exists(圖), [Is].True)

@@ -9,7 +9,7 @@ Public Class 鞋型圖片資料庫測試
         測試環境.執行("DELETE FROM 鞋型圖片資料庫 WHERE 客戶 = N'H5庫客'")
         For Each 列 In {({"PN90000101", "彩圖"}), ({"PN90000102", "設計圖"})}
             測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 類別, 入圖者, 圖片編號, 圖片) VALUES (N'H5庫客', N'H5-200', N'休閒', N'黑', @P1, N'x', @P2, @P3)",
-                      列(1), 列(0), 單色圖檔(Color.Black))
+                      列(1), 列(0), 圖檔(Color.Black))
         Next
         登入.管理員().鞋型圖片資料庫ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.鞋型圖片資料庫
@@ -17,7 +17,7 @@ Public Class 鞋型圖片資料庫測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉並等待(畫面)
         對話框.清除()
     End Sub
 
@@ -42,17 +42,17 @@ Public Class 鞋型圖片資料庫測試
 
     <Test>
     Public Sub 顯示並下載圖片()
-        點選表格列(畫面.主表單_dgv, "圖片編號", "PN90000101")
+        點選列(畫面.主表單_dgv, "圖片編號", "PN90000101")
         Assert.That(畫面.PictureBox1.Image, [Is].Not.Null)
         Dim 檔案 = Path.Combine(Environment.CurrentDirectory, "H5庫客 - 彩圖 - 休閒 - H5-200 - 黑.jpg")
         畫面.下載圖片_bt.PerformClick()
-        Assert.That(File.ReadAllBytes(檔案), [Is].EqualTo(單色圖檔(Color.Black)))
+        Assert.That(File.ReadAllBytes(檔案), [Is].EqualTo(圖檔(Color.Black)))
         File.Delete(檔案)
     End Sub
 
     <Test>
     Public Sub 刪除圖片()
-        點選表格列(畫面.主表單_dgv, "圖片編號", "PN90000102")
+        點選列(畫面.主表單_dgv, "圖片編號", "PN90000102")
         對話框.回答("OK")
         畫面.刪除_bt.PerformClick()
         Assert.That(測試環境.查詢("SELECT 1 FROM 鞋型圖片資料庫 WHERE 圖片編號 = N'PN90000102'").Rows.Count, [Is].EqualTo(0))
@@ -61,8 +61,8 @@ Public Class 鞋型圖片資料庫測試
 
     <Test>
     Public Sub 以FTP檔案替換圖片須先確認()
-        點選表格列(畫面.主表單_dgv, "圖片編號", "PN90000101")
-        Dim 新圖 = 單色圖檔(Color.Yellow)
+        點選列(畫面.主表單_dgv, "圖片編號", "PN90000101")
+        Dim 新圖 = 圖檔(Color.Yellow)
         Dim 路徑 = 放入FTP資料夾(1, "h5替換.png", 新圖)
         拖入檔案(畫面.檔案名稱_tb, 路徑)
         畫面.圖片修改存檔_bt.PerformClick()

@@ -27,6 +27,12 @@ Public Class 樣品報價控制表測試
     <TearDown>
     Public Sub 關閉()
         Global.JALRORIA.My.MyProject.Forms.樣品報價控制表.Close()
+        Dim n = 0
+        Dim h As Threading.ThreadExceptionEventHandler = Sub(s, e) n += 1
+        AddHandler Application.ThreadException, h
+        Application.DoEvents()
+        RemoveHandler Application.ThreadException, h
+        TestContext.Progress.WriteLine("SWALLOWED " & n)
         對話框.清除()
     End Sub
 

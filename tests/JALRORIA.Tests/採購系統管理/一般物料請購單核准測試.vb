@@ -32,7 +32,7 @@ Public Class 一般物料請購單核准測試
         Dim 單號 = 請購單("")
         Dim f = 開啟()
         點選列(f.未審核_dgv, "請購單號", 單號)
-        對話框.回答("Cancel")
+        對話框.回答("Cancel", "OK")
         f.請購單作廢_bt.PerformClick()
         Assert.AreEqual("", 請購單控制表(單號).Rows(0)("核准人"))
         f.請購單作廢_bt.PerformClick()

@@ -39,6 +39,7 @@ Public Class 樣品物料調料單核準測試
         Dim 單號 = 調料單("", 調料供應商("模具廠"))
         Dim f = 開啟()
         點選列(f.清單_dgv, "調料單號", 單號)
+        對話框.回答("OK")
         f.刪除_bt.PerformClick()
         Assert.AreEqual(0, 調料單抬頭(單號).Rows.Count)
         Assert.AreEqual(0, 調料單明細(單號).Rows.Count)

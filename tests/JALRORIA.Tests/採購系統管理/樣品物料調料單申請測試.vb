@@ -91,7 +91,7 @@ Public Class 樣品物料調料單申請測試
         Dim 單號 = 調料單("", 調料供應商("配件廠"))
         Dim f = 開啟()
         點選列(f.清單_dgv, "調料單號", 單號)
-        對話框.回答("Cancel")
+        對話框.回答("Cancel", "OK")
         f.刪除1_bt.PerformClick()
         Assert.AreEqual(1, 調料單抬頭(單號).Rows.Count)
         f.刪除1_bt.PerformClick()

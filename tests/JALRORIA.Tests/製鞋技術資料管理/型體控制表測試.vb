@@ -12,11 +12,12 @@ Public Class 型體控制表測試
     End Sub
 
     Private Sub 在畫面中(步驟 As Action(Of 型體控制表))
-        於對話視窗執行(Of 型體控制表)(Sub() 登入.管理員().型體控制表ToolStripMenuItem1.PerformClick(),
+        在對話中(Of 型體控制表)(Sub() 登入.管理員().型體控制表ToolStripMenuItem1.PerformClick(),
                             Sub(畫面)
-                                點選表格列(畫面.清單1_dgv, "客戶簡稱", "H5型客")
+                                點選列(畫面.清單1_dgv, "客戶簡稱", "H5型客")
                                 步驟(畫面)
                             End Sub)
+        Global.JALRORIA.My.MyProject.Forms.型體控制表 = Nothing
     End Sub
 
     Private Function 型體名稱(型體號碼 As String) As String()
@@ -40,7 +41,7 @@ Public Class 型體控制表測試
     Public Sub 修改型體()
         測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (N'H5型客', N'H5-310', N'舊名')")
         在畫面中(Sub(畫面)
-                 點選表格列(畫面.清單2_dgv, "型體號碼", "H5-310")
+                 點選列(畫面.清單2_dgv, "型體號碼", "H5-310")
                  畫面.型體名稱_tb.Text = "新名"
                  畫面.修改_bt.PerformClick()
              End Sub)
@@ -51,7 +52,7 @@ Public Class 型體控制表測試
     Public Sub 刪除型體()
         測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (N'H5型客', N'H5-320', N'待刪')")
         在畫面中(Sub(畫面)
-                 點選表格列(畫面.清單2_dgv, "型體號碼", "H5-320")
+                 點選列(畫面.清單2_dgv, "型體號碼", "H5-320")
                  對話框.回答("OK")
                  畫面.刪除_bt.PerformClick()
              End Sub)
@@ -74,16 +75,16 @@ Public Class 型體控制表測試
     <Test>
     Public Sub 清單修改新增修改刪除客戶()
         在畫面中(Sub(畫面)
-                 於對話視窗執行(Of 清單修改)(Sub() 畫面.新增客戶清單_bt.PerformClick(),
+                 在對話中(Of 清單修改)(Sub() 畫面.新增客戶清單_bt.PerformClick(),
                                    Sub(清單)
                                        清單.TextBox1.Text = "H5新客"
                                        清單.Button2.PerformClick()
-                                       點選表格列(清單.DataGridView1, "客戶簡稱", "H5新客")
+                                       點選列(清單.DataGridView1, "客戶簡稱", "H5新客")
                                        清單.TextBox1.Text = "H5改客"
                                        對話框.回答("OK")
                                        清單.Button4.PerformClick()
                                        Assert.That(測試環境.查詢("SELECT 1 FROM 客戶控制表 WHERE 客戶簡稱 = N'H5改客'").Rows.Count, [Is].EqualTo(1))
-                                       點選表格列(清單.DataGridView1, "客戶簡稱", "H5改客")
+                                       點選列(清單.DataGridView1, "客戶簡稱", "H5改客")
                                        對話框.回答("OK")
                                        清單.Button3.PerformClick()
                                        清單.TextBox1.Text = "H5留客"

@@ -9,9 +9,9 @@ Public Class 形體總表MINI_WALL測試
     Public Sub 準備資料()
         測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (N'H5牆客', N'H5W-S', N'牆鞋')")
         測試環境.執行("INSERT INTO 楦頭規格控制表 (資料流水號, 楦頭編號, 楦頭名) VALUES (N'LE00000001', N'H5W-LAST', N'牆楦')")
-        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'H5W-LAST', N'SP92000001', @P1)", 單色圖檔(Color.Red))
+        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'H5W-LAST', N'SP92000001', @P1)", 圖檔(Color.Red))
         測試環境.執行("INSERT INTO 鞋樣素描圖控制表 (鞋樣素描圖編號, 品牌, 楦頭編號, 模具編號, 型體編號, 型體名稱, 圖片) VALUES " &
-                  "(N'SS92000001', N'H5牆客', N'H5W-LAST', N'H5W-M', N'H5W-S', N'牆鞋', @P1), (N'SS92000002', N'H5牆客', N'H5W-LAST', N'H5W-M', N'H5W-S2', N'牆鞋二', @P1)", 單色圖檔(Color.Blue))
+                  "(N'SS92000001', N'H5牆客', N'H5W-LAST', N'H5W-M', N'H5W-S', N'牆鞋', @P1), (N'SS92000002', N'H5牆客', N'H5W-LAST', N'H5W-M', N'H5W-S2', N'牆鞋二', @P1)", 圖檔(Color.Blue))
     End Sub
 
     <SetUp>
@@ -22,7 +22,7 @@ Public Class 形體總表MINI_WALL測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉並等待(畫面)
         對話框.清除()
     End Sub
 
@@ -35,10 +35,10 @@ Public Class 形體總表MINI_WALL測試
     End Sub
 
     Private Sub 選牆(編號 As String)
-        畫面.Close()
+        關閉並等待(畫面)
         開啟()
-        點選表格列(畫面.清單_dgv, "MW編號", 編號)
-        點選表格列(畫面.楦頭清單_dgv, "楦頭編號", "H5W-LAST")
+        點選列(畫面.清單_dgv, "MW編號", 編號)
+        點選列(畫面.楦頭清單_dgv, "楦頭編號", "H5W-LAST")
     End Sub
 
     Private Function 筆數(SQL As String, 編號 As String) As Integer
@@ -52,7 +52,7 @@ Public Class 形體總表MINI_WALL測試
         畫面.新增MINIWALL主題_bt.PerformClick()
         Dim 編號 = 畫面.MiniWall編號_tb.Text
         Assert.That(測試環境.查詢("SELECT 季節, 品牌 FROM MINI_WALL_控制表 WHERE MW編號 = @P1", 編號).Rows(0).ItemArray, [Is].EqualTo({"FW25", "H5牆客"}))
-        點選表格列(畫面.資料完備的楦頭清單_dgv, "楦頭編號", "H5W-LAST")
+        點選列(畫面.資料完備的楦頭清單_dgv, "楦頭編號", "H5W-LAST")
         Assert.That(畫面.PictureBox1.Image, [Is].Not.Null)
         畫面.全部選擇2_bt.PerformClick()
         畫面.新增楦頭_bt.PerformClick()
@@ -66,7 +66,7 @@ Public Class 形體總表MINI_WALL測試
         AASS = ""
         畫面.新增楦頭_bt.PerformClick()
         畫面.品牌_cb.SelectedItem = "H5牆客"
-        點選表格列(畫面.資料完備的楦頭清單_dgv, "楦頭編號", "H5W-LAST")
+        點選列(畫面.資料完備的楦頭清單_dgv, "楦頭編號", "H5W-LAST")
         畫面.新增楦頭_bt.PerformClick()
         Assert.That(對話框.訊息, [Is].EqualTo({"沒有選擇楦頭", "沒有選擇鞋樣素描"}))
     End Sub
@@ -86,11 +86,11 @@ Public Class 形體總表MINI_WALL測試
     <Test>
     Public Sub 刪除素描楦頭與主題()
         建立牆("MW92000002")
-        點選表格列(畫面.鞋樣素描圖清單_dgv, "鞋樣素描圖編號", "SS92000002")
+        點選列(畫面.鞋樣素描圖清單_dgv, "鞋樣素描圖編號", "SS92000002")
         對話框.回答("OK")
         畫面.刪除素描資料_bt.PerformClick()
         Assert.That(筆數("SELECT 1 FROM MINI_WALL_草圖明細 WHERE MW編號 = @P1", "MW92000002"), [Is].EqualTo(1))
-        點選表格列(畫面.楦頭清單_dgv, "楦頭編號", "H5W-LAST")
+        點選列(畫面.楦頭清單_dgv, "楦頭編號", "H5W-LAST")
         對話框.回答("OK")
         畫面.刪除楦頭_bt.PerformClick()
         Assert.That(筆數("SELECT 1 FROM MINI_WALL_明細表 WHERE MW編號 = @P1", "MW92000002") + 筆數("SELECT 1 FROM MINI_WALL_草圖明細 WHERE MW編號 = @P1", "MW92000002"), [Is].EqualTo(0))
@@ -114,7 +114,7 @@ Public Class 形體總表MINI_WALL測試
 
     <Test>
     Public Sub 編輯季節清單()
-        於對話視窗執行(Of 清單修改)(Sub() 畫面.新增季節清單_bt.PerformClick(),
+        在對話中(Of 清單修改)(Sub() 畫面.新增季節清單_bt.PerformClick(),
                           Sub(清單)
                               清單.TextBox1.Text = "H5季"
                               清單.Button2.PerformClick()

@@ -17,7 +17,7 @@ Public Class 楦頭規格表測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉並等待(畫面)
         對話框.清除()
     End Sub
 
@@ -81,9 +81,9 @@ Public Class 楦頭規格表測試
     Public Sub 修改規格與尺寸清單並選用圖片()
         建立楦頭("LA00000021", "HM-021")
         測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size, 楦頭直量長度, 楦底板長度, 楦底掌寬度, 掌圍, 腰圍, 背圍) VALUES (N'LA00000021', N'9.0', 1, 1, 1, 1, 1, 1)")
-        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'HM-PIC', N'SP95021000', @P1)", 單色圖檔(Color.Red))
-        測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 類別, 圖片編號, 圖片) VALUES (N'H5客', N'HM-S1', N'鞋款', N'紅', N'彩圖', N'PN95021000', @P1)", 單色圖檔(Color.Blue))
-        點選表格列(畫面.楦頭_dgv, "楦頭編號", "HM-021")
+        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'HM-PIC', N'SP95021000', @P1)", 圖檔(Color.Red))
+        測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 類別, 圖片編號, 圖片) VALUES (N'H5客', N'HM-S1', N'鞋款', N'紅', N'彩圖', N'PN95021000', @P1)", 圖檔(Color.Blue))
+        點選列(畫面.楦頭_dgv, "楦頭編號", "HM-021")
         Assert.That(畫面.結構名_tb.Text, [Is].EqualTo("結構A"))
         Assert.That(畫面.尺寸_dgv.Rows.Count, [Is].EqualTo(1))
         畫面.修改楦頭規格表_bt.PerformClick()
@@ -106,8 +106,8 @@ Public Class 楦頭規格表測試
     Public Sub 刪除楦頭規格表連同尺寸與圖片()
         建立楦頭("LA00000031", "HD-031")
         測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA00000031', N'8.0')")
-        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'HD-031', N'SP95031000', @P1)", 單色圖檔(Color.Red))
-        點選表格列(畫面.楦頭_dgv, "楦頭編號", "HD-031")
+        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'HD-031', N'SP95031000', @P1)", 圖檔(Color.Red))
+        點選列(畫面.楦頭_dgv, "楦頭編號", "HD-031")
         對話框.回答("OK")
         畫面.刪除楦頭規格表_bt.PerformClick()
         For Each 查詢 In {"SELECT 1 FROM 楦頭規格控制表 WHERE 資料流水號 = N'LA00000031'", "SELECT 1 FROM 楦頭規格表清單 WHERE 資料流水號 = N'LA00000031'", "SELECT 1 FROM 楦頭圖片庫 WHERE 楦頭編號 = N'HD-031'"}
@@ -119,7 +119,7 @@ Public Class 楦頭規格表測試
     <Test>
     Public Sub 級放計算範圍內各碼()
         建立楦頭("LA00000041", "HG-041")
-        點選表格列(畫面.楦頭_dgv, "楦頭編號", "HG-041")
+        點選列(畫面.楦頭_dgv, "楦頭編號", "HG-041")
         畫面.修改楦頭規格表_bt.PerformClick()
         畫面.級放計算1_bt.PerformClick()
         Assert.That(畫面.GroupBox1.Visible, [Is].True)
@@ -163,10 +163,10 @@ Public Class 楦頭規格表測試
     <Test>
     Public Sub 選男鞋顯示三張參考楦頭圖()
         For i = 1 To 3
-            測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (@P1, @P2, @P3)", "ML00" & i, "SP9000000" & i, 單色圖檔(Color.Green))
+            測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (@P1, @P2, @P3)", "ML00" & i, "SP9000000" & i, 圖檔(Color.Green))
         Next
         建立楦頭("LA00000051", "HR-051")
-        點選表格列(畫面.楦頭_dgv, "楦頭編號", "HR-051")
+        點選列(畫面.楦頭_dgv, "楦頭編號", "HR-051")
         畫面.修改楦頭規格表_bt.PerformClick()
         模擬點按(畫面.男鞋_rb)
         Assert.That({畫面.PictureBox3, 畫面.PictureBox4, 畫面.PictureBox5}.All(Function(p) p.Image IsNot Nothing), [Is].True)
@@ -182,14 +182,14 @@ Public Class 楦頭規格表測試
         For i = 0 To 3
             按鈕們(i).PerformClick()
             Assert.That(分頁們(i)().Visible, [Is].True)
-            分頁們(i)().Close()
+            關閉並等待(分頁們(i)())
         Next
     End Sub
 
     <Test>
     Public Sub 編號新增修改楦頭縮寫清單()
         畫面.新增楦頭規格表_bt.PerformClick()
-        於對話視窗執行(Of 清單修改)(Sub() 畫面.編號新增_bt.PerformClick(),
+        在對話中(Of 清單修改)(Sub() 畫面.編號新增_bt.PerformClick(),
                           Sub(清單)
                               清單.TextBox1.Text = "HZ"
                               清單.Button2.PerformClick()

@@ -21,16 +21,16 @@ Public Class 模具開發控制表測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉並等待(畫面)
         對話框.清除()
     End Sub
 
     Private Sub 建立模具(單號 As String, 模具編號 As String)
         測試環境.執行("INSERT INTO 模具開發控制表 (模具開發單號, 模具廠, 結構, 材質, 楦頭編號, 模具編號, 參考原樣鞋編號, 品牌, 大底廠, 尺寸, 季節, 備註1, 制表, 制表日期, CN, 圖片) " &
-                  "VALUES (@P1, N'H5模具廠', N'大底', N'EVA', N'H5M-LAST', @P2, N'REF', N'H5品牌', N'H5大底廠', N'9', N'SS25', N'備', N'x', N'2020/01/01', N'', @P3)", 單號, 模具編號, 單色圖檔(Color.Gray))
-        畫面.Close()
+                  "VALUES (@P1, N'H5模具廠', N'大底', N'EVA', N'H5M-LAST', @P2, N'REF', N'H5品牌', N'H5大底廠', N'9', N'SS25', N'備', N'x', N'2020/01/01', N'', @P3)", 單號, 模具編號, 圖檔(Color.Gray))
+        關閉並等待(畫面)
         開啟()
-        點選表格列(畫面.清單_dgv, "模具開發單號", 單號)
+        點選列(畫面.清單_dgv, "模具開發單號", 單號)
     End Sub
 
     <Test>
@@ -48,7 +48,7 @@ Public Class 模具開發控制表測試
         畫面.模具編號_tb.Text = "H5MOLD-1"
         畫面.參考漾鞋編號_tb.Text = "REF-1"
         畫面.尺寸_tb.Text = "9"
-        Dim 內容 = 單色圖檔(Color.Red)
+        Dim 內容 = 圖檔(Color.Red)
         Dim 路徑 = 放入FTP資料夾(13, "h5模具.png", 內容)
         拖入檔案(畫面.檔案名稱_tb, 路徑)
         畫面.儲存新增_bt.PerformClick()
@@ -72,7 +72,7 @@ Public Class 模具開發控制表測試
         畫面.模具編號_tb.Text = "H5MOLD-D"
         畫面.參考漾鞋編號_tb.Text = "R"
         畫面.尺寸_tb.Text = "9"
-        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5重複模具.png", 單色圖檔(Color.Red)))
+        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5重複模具.png", 圖檔(Color.Red)))
         畫面.儲存新增_bt.PerformClick()
         Assert.That(對話框.訊息.Last, [Is].EqualTo("資料重複，不予許新建"))
         Assert.That(測試環境.查詢("SELECT 1 FROM 模具開發控制表 WHERE 模具編號 = N'H5MOLD-D'").Rows.Count, [Is].EqualTo(1))
@@ -84,7 +84,7 @@ Public Class 模具開發控制表測試
         對話框.回答("H5MOLD-E")
         畫面.查詢_bt.PerformClick()
         Assert.That(畫面.清單_dgv.Rows.Count, [Is].EqualTo(1))
-        點選表格列(畫面.清單_dgv, "模具開發單號", "MD90000002")
+        點選列(畫面.清單_dgv, "模具開發單號", "MD90000002")
         Assert.That(畫面.PictureBox1.Image, [Is].Not.Null)
         畫面.修改_bt.PerformClick()
         畫面.尺寸_tb.Text = "10.5"
@@ -96,7 +96,7 @@ Public Class 模具開發控制表測試
     <Test>
     Public Sub 以FTP檔案替換圖片()
         建立模具("MD90000003", "H5MOLD-F")
-        Dim 新圖 = 單色圖檔(Color.Yellow)
+        Dim 新圖 = 圖檔(Color.Yellow)
         Dim 路徑 = 放入FTP資料夾(13, "h5模具替換.png", 新圖)
         拖入檔案(畫面.檔案名稱_tb, 路徑)
         畫面.圖片修改存檔_bt.PerformClick()
@@ -117,20 +117,20 @@ Public Class 模具開發控制表測試
         Dim 表單 = Global.JALRORIA.My.MyProject.Forms
         畫面.新增模具廠_bt.PerformClick()
         Assert.That(表單.供應商管理_製鞋樣品.Visible, [Is].True)
-        表單.供應商管理_製鞋樣品.Close()
+        關閉並等待(表單.供應商管理_製鞋樣品)
         畫面.新增楦頭編號_bt.PerformClick()
         Assert.That(表單.楦頭規格表.Visible, [Is].True)
-        表單.楦頭規格表.Close()
+        關閉並等待(表單.楦頭規格表)
     End Sub
 
     <Test>
     Public Sub 編輯結構與材質清單()
-        於對話視窗執行(Of 清單修改)(Sub() 畫面.新增結構清單_bt.PerformClick(),
+        在對話中(Of 清單修改)(Sub() 畫面.新增結構清單_bt.PerformClick(),
                           Sub(清單)
                               清單.TextBox1.Text = "H5結構"
                               清單.Button2.PerformClick()
                           End Sub)
-        於對話視窗執行(Of 清單修改)(Sub() 畫面.新增材質清單_bt.PerformClick(),
+        在對話中(Of 清單修改)(Sub() 畫面.新增材質清單_bt.PerformClick(),
                           Sub(清單)
                               清單.TextBox1.Text = "H5材質"
                               清單.Button2.PerformClick()

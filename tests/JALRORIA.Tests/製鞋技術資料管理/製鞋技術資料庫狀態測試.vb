@@ -20,7 +20,7 @@ Public Class 製鞋技術資料庫狀態測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉並等待(畫面)
         對話框.清除()
     End Sub
 
@@ -32,16 +32,16 @@ Public Class 製鞋技術資料庫狀態測試
     Public Sub 楦頭的模具素描數與明細()
         Dim 列 = 畫面.楦頭規格_dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("楦頭編號").Value.ToString = "H5X-LAST")
         Assert.That({列.Cells("模具資料").Value.ToString, 列.Cells("素描圖片").Value.ToString, 列.Cells("MINI WALL").Value.ToString}, [Is].EqualTo({"1", "1", "0"}))
-        點選表格列(畫面.楦頭規格_dgv, "楦頭編號", "H5X-LAST")
+        點選列(畫面.楦頭規格_dgv, "楦頭編號", "H5X-LAST")
         Assert.That(欄值(畫面.模具開發_dgv, "模具編號"), [Is].EqualTo({"H5X-M"}))
         Assert.That(欄值(畫面.鞋樣素描_dgv, "鞋樣素描圖編號"), [Is].EqualTo({"SS93000001"}))
     End Sub
 
     <Test>
     Public Sub 模具與型體的明細()
-        點選表格列(畫面.模具規格_dgv, "模具編號", "H5X-M")
+        點選列(畫面.模具規格_dgv, "模具編號", "H5X-M")
         Assert.That(欄值(畫面.鞋樣素描1_dgv, "鞋樣素描圖編號"), [Is].EqualTo({"SS93000001"}))
-        點選表格列(畫面.型體資訊_dgv, "型體號碼", "H5X-S")
+        點選列(畫面.型體資訊_dgv, "型體號碼", "H5X-S")
         Assert.That(欄值(畫面.鞋樣素描2_dgv, "鞋樣素描圖編號"), [Is].EqualTo({"SS93000001"}))
         Assert.That(欄值(畫面.鞋型圖片_dgv, "圖片編號"), [Is].EqualTo({"PN93000001"}))
         Assert.That(畫面.樣品訂單1_dgv.Rows.Count + 畫面.量產控制_dgv.Rows.Count + 畫面.量產明細_dgv.Rows.Count + 畫面.出貨明細_dgv.Rows.Count, [Is].EqualTo(0))

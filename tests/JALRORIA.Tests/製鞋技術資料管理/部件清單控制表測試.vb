@@ -7,7 +7,8 @@ Public Class 部件清單控制表測試
     End Sub
 
     Private Sub 在畫面中(步驟 As Action(Of 部件清單控制表))
-        於對話視窗執行(Of 部件清單控制表)(Sub() 登入.管理員().部件清單控制表ToolStripMenuItem1.PerformClick(), 步驟)
+        在對話中(Of 部件清單控制表)(Sub() 登入.管理員().部件清單控制表ToolStripMenuItem1.PerformClick(), 步驟)
+        Global.JALRORIA.My.MyProject.Forms.部件清單控制表 = Nothing
     End Sub
 
     <Test>
@@ -30,7 +31,7 @@ Public Class 部件清單控制表測試
     Public Sub 刪除選中的部件()
         測試環境.執行("INSERT INTO 部件清單 (部件, 貼標對應名稱, 樣品單用選擇) VALUES (N'F.H5待刪', N'OTHER', 0)")
         在畫面中(Sub(畫面)
-                 點選表格列(畫面.清單_dgv, "部件", "F.H5待刪")
+                 點選列(畫面.清單_dgv, "部件", "F.H5待刪")
                  Assert.That(畫面.部件大項分類_cb.Text, [Is].EqualTo("F.其他"))
                  對話框.回答("OK")
                  畫面.刪除_bt.PerformClick()

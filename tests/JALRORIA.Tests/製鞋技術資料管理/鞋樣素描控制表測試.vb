@@ -19,22 +19,22 @@ Public Class 鞋樣素描控制表測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉並等待(畫面)
         對話框.清除()
     End Sub
 
     Private Sub 選擇楦頭模具型體(型體 As String)
-        點選表格列(畫面.清單1_dgv, "楦頭編號", "H5S-LAST")
-        點選表格列(畫面.清單2_dgv, "模具編號", "H5S-MOLD")
-        點選表格列(畫面.清單3_dgv, "型體號碼", 型體)
+        點選列(畫面.清單1_dgv, "楦頭編號", "H5S-LAST")
+        點選列(畫面.清單2_dgv, "模具編號", "H5S-MOLD")
+        點選列(畫面.清單3_dgv, "型體號碼", 型體)
     End Sub
 
     Private Sub 建立素描(編號 As String, 型體 As String)
         測試環境.執行("INSERT INTO 鞋樣素描圖控制表 (鞋樣素描圖編號, 品牌, 楦頭編號, 模具編號, 型體編號, 型體名稱, 圖片) VALUES (@P1, N'H5素客', N'H5S-LAST', N'H5S-MOLD', @P2, N'素描', @P3)",
-                  編號, 型體, 單色圖檔(Color.Gray))
+                  編號, 型體, 圖檔(Color.Gray))
         對話框.回答(編號)
         畫面.查詢1_bt.PerformClick()
-        點選表格列(畫面.清單4_dgv, "鞋樣素描圖編號", 編號)
+        點選列(畫面.清單4_dgv, "鞋樣素描圖編號", 編號)
     End Sub
 
     <Test>
@@ -44,7 +44,7 @@ Public Class 鞋樣素描控制表測試
         Assert.That(編號 Like "SS########", [Is].True)
         畫面.品牌_cb.SelectedItem = "H5素客"
         選擇楦頭模具型體("H5S-LAST-01")
-        Dim 內容 = 單色圖檔(Color.Red)
+        Dim 內容 = 圖檔(Color.Red)
         Dim 路徑 = 放入FTP資料夾(13, "h5素描.png", 內容)
         拖入檔案(畫面.檔案名稱_tb, 路徑)
         畫面.儲存新增_bt.PerformClick()
@@ -61,7 +61,7 @@ Public Class 鞋樣素描控制表測試
         畫面.品牌_cb.SelectedItem = "H5素客"
         選擇楦頭模具型體("H5S-LAST-02")
         畫面.型體名稱_tb.Text = "素描"
-        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5素描重複.png", 單色圖檔(Color.Red)))
+        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5素描重複.png", 圖檔(Color.Red)))
         畫面.儲存新增_bt.PerformClick()
         Assert.That(對話框.訊息.Last, [Is].EqualTo("資料重複，無法新增。"))
     End Sub
@@ -74,7 +74,7 @@ Public Class 鞋樣素描控制表測試
         建立素描("SS91000002", "H5S-LAST-01")
         Assert.That(畫面.PictureBox1.Image, [Is].Not.Null)
         畫面.修改_bt.PerformClick()
-        點選表格列(畫面.清單3_dgv, "型體號碼", "H5S-LAST-02")
+        點選列(畫面.清單3_dgv, "型體號碼", "H5S-LAST-02")
         畫面.儲存修改_bt.PerformClick()
         Assert.That(測試環境.查詢("SELECT 型體編號, 型體名稱 FROM 鞋樣素描圖控制表 WHERE 鞋樣素描圖編號 = N'SS91000002'").Rows(0).ItemArray, [Is].EqualTo({"H5S-LAST-02", "素描二"}))
     End Sub
@@ -82,7 +82,7 @@ Public Class 鞋樣素描控制表測試
     <Test>
     Public Sub 以FTP檔案替換圖片()
         建立素描("SS91000003", "H5S-LAST-01")
-        Dim 新圖 = 單色圖檔(Color.Yellow)
+        Dim 新圖 = 圖檔(Color.Yellow)
         Dim 路徑 = 放入FTP資料夾(13, "h5素描替換.png", 新圖)
         拖入檔案(畫面.檔案名稱_tb, 路徑)
         畫面.圖片修改存檔_bt.PerformClick()

@@ -6,6 +6,7 @@ Public Class 量產訂單控制表測試
 
     <SetUp>
     Public Sub 開啟()
+        台灣地區()
         訂單 = 建立訂單(唯一("F"), "紅", "黑")
         登入.管理員().量產訂單控制表ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.量產訂單控制表
@@ -36,7 +37,6 @@ Public Class 量產訂單控制表測試
 
     <Test>
     Public Sub 開啟選取訂單的明細表()
-        Global.JALRORIA.My.MyProject.Forms.量產訂單明細表.MdiParent = 登入.管理員()
         點選列(畫面.主表單_dgv, "訂單流水號", 訂單)
         畫面.開啟訂單明細表_bt.PerformClick()
         Dim 明細 = Global.JALRORIA.My.MyProject.Forms.量產訂單明細表
@@ -46,6 +46,7 @@ Public Class 量產訂單控制表測試
             Assert.That(欄值(明細.表單2_dgv, "顏色"), [Is].EqualTo({"紅", "黑"}))
         Finally
             明細.返回訂單控制表_bt.PerformClick()
+            明細.Dispose()
         End Try
     End Sub
 

@@ -50,8 +50,8 @@ Public Class 量產訂單輸入測試
         Assert.That(控制.Rows(0)(3), [Is].EqualTo(工廠))
         Dim 明細 = 測試環境.查詢("SELECT 資料流水號, Color, ItemNumber FROM 訂單明細表 WHERE 訂單流水號 = @P1 ORDER BY 資料流水號", 訂單)
         Assert.That(明細.Rows.Cast(Of DataRow).Select(Function(r) r(0)), [Is].EqualTo(控制.Rows.Cast(Of DataRow).Select(Function(r) r(0))))
-        Dim 號 = 控制.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToList
-        Assert.That(Val(Strings.Right(號(1), 4)) - Val(Strings.Right(號(0), 4)), [Is].EqualTo(1))
+        Dim 尾號 = 控制.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).Select(Function(x) Val(x.Substring(x.TrimEnd("0123456789".ToCharArray).Length))).ToList
+        Assert.That(尾號(1) - 尾號(0), [Is].EqualTo(1))
         Assert.That(畫面.控制表_dgv.Rows.Count, [Is].EqualTo(2))
         Assert.That(對話框.訊息, [Is].EqualTo({"新增完成"}))
     End Sub
