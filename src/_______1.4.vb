@@ -197,6 +197,7 @@ Partial Public Class 系統編碼規則_1
 
         Dim ds110 As New DataSet()
         伺服器狀態_dgv.DataSource = Nothing '清DataGridView
+        If 伺服器狀態_dgv.Columns.Contains("容量") Then 伺服器狀態_dgv.Columns.Remove("容量")
         ds110.Clear() '清Dataset
         伺服器狀態_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         伺服器狀態_dgv.ColumnHeadersHeight = 25
@@ -227,7 +228,6 @@ Partial Public Class 系統編碼規則_1
         ' This replaces the DataPropertyName set in the initializer, so the column binds to 使用容量
         ' while its Name stays 容量.
         nStatusBarProgress.DataPropertyName = "使用容量"
-        If 伺服器狀態_dgv.Columns.Contains("容量") Then 伺服器狀態_dgv.Columns.Remove("容量")
         伺服器狀態_dgv.Columns.Insert(5, nStatusBarProgress)
     End Sub
 

@@ -112,7 +112,8 @@ Partial Public Class 樣品進度表
     End Sub
 
     Private Sub 全部選擇_bt_Click(sender As Object, e As EventArgs) Handles 全部選擇_bt.Click, 全部取消_bt.Click
-        進度表_dgv.EndEdit()
+        ' 先離開編輯中的儲存格，否則結束編輯時會把舊值寫回
+        進度表_dgv.CurrentCell = Nothing
         For Each 列 As DataGridViewRow In 進度表_dgv.Rows
             列.Cells("選擇").Value = sender Is 全部選擇_bt
         Next

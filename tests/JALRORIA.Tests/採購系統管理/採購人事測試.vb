@@ -2,12 +2,13 @@
 Public MustInherit Class 採購人事測試
     Private Shared WithEvents 檔案對話框計時器 As New Timer With {.Interval = 50}
 
-    ''' <summary>Mono 在 MDI 子視窗關閉後仍會送出它的 WM_PAINT，在下一個訊息迴圈擲出 ObjectDisposedException，
-    ''' 沒有處理常式時 Mono 會呼叫 Application.Exit 關掉正開著的對話框；這種例外略過，其他照常擲出。</summary>
-    Shared Sub New()
-        AddHandler Application.ThreadException, Sub(s, e)
-                                                    If Not TypeOf e.Exception Is ObjectDisposedException Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Exception).Throw()
-                                                End Sub
+    ''' <summary>關閉畫面：先隱藏並處理完它待處理的訊息再關閉，免得 Mono 在下一個訊息迴圈替已釋放的視窗重畫。</summary>
+    Protected Shared Sub 關閉畫面(畫面 As Form)
+        畫面.Hide()
+        Application.DoEvents()
+        畫面.Close()
+        Application.DoEvents()
+    End Sub
     End Sub
 
     ''' <summary>之後開出的資料夾、存檔對話框一律取消。</summary>

@@ -39,6 +39,7 @@ Public Class 樣品標籤批量列印測試
 
     <Test>
     Public Sub 勾選的每筆印成一張標籤()
+        畫面.主表單_dgv.CurrentCell = Nothing
         For Each 列 As DataGridViewRow In 畫面.主表單_dgv.Rows
             列.Cells("選擇").Value = True
         Next

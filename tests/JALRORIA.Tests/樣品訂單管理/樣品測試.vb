@@ -23,9 +23,12 @@ Public NotInheritable Class 樣品測試
                    SO, 部件名, 材料名稱, 材料說明, 廠商, 版次, 流水號)
     End Sub
 
-    ''' <summary>關閉畫面並處理完剩下的訊息：Mono 會在下一個對話框的迴圈裡重畫已釋放的畫面而中斷那個對話框。</summary>
+    ''' <summary>關閉畫面與 Excel 替身的視窗，並處理完剩下的訊息：Mono 會在下一個對話框的迴圈裡重畫已釋放的畫面而中斷那個對話框。</summary>
     Public Shared Sub 關閉(畫面 As Form)
         If 畫面 IsNot Nothing AndAlso Not 畫面.IsDisposed Then 畫面.Close()
+        For Each 應用 In Microsoft.Office.Interop.Excel.Application.Instances
+            應用.Quit()
+        Next
         Application.DoEvents()
         對話框.清除()
     End Sub

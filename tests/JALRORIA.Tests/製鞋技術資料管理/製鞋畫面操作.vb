@@ -16,10 +16,18 @@ Public Module 製鞋畫面操作
         Next
     End Sub
 
-    ''' <summary>關閉畫面並處理掉關閉留下的訊息（否則 Mono 下一個對話框會立即返回）。</summary>
+    ''' <summary>關閉畫面；Mono 關閉視窗後留下的訊息會讓下一個對話框立即返回，先以一個自行關閉的空對話框把它消耗掉。</summary>
     Public Sub 關閉並等待(畫面 As Form)
-        畫面.Close()
-        Application.DoEvents()
+        For i = 1 To 20
+            If 畫面.IsDisposed Then Exit For
+            畫面.Close()
+            Application.DoEvents()
+        Next
+        Dim 到 = Now.AddMilliseconds(300)
+        Do While Now < 到
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
     End Sub
 
     ''' <summary>像使用者一樣點按（核取方塊、選項按鈕會先切換）。</summary>

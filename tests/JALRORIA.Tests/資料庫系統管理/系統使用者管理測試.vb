@@ -4,6 +4,8 @@ Public Class 系統使用者管理測試
     <TearDown>
     Public Sub 關閉()
         Global.JALRORIA.My.MyProject.Forms.系統使用者管理.Close()
+        Application.DoEvents()
+        Global.JALRORIA.My.MyProject.Forms.系統使用者管理 = Nothing
         對話框.清除()
     End Sub
 
@@ -19,7 +21,7 @@ Public Class 系統使用者管理測試
     End Function
 
     Private Function 資料(帳號 As String) As DataRow
-        Return 測試環境.查詢("SELECT * FROM 使用者權限管理表 WHERE 帳號 = @P1", 帳號).Rows.Cast(Of DataRow).SingleOrDefault
+        Return 測試環境.查詢("SELECT 密碼, 部門, 職稱, CC00, CC01, CC02, CC95 FROM 使用者權限管理表 WHERE 帳號 = @P1", 帳號).Rows.Cast(Of DataRow).SingleOrDefault
     End Function
 
     <Test>

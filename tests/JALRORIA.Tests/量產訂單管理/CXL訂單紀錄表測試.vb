@@ -16,7 +16,7 @@ Public Class CXL訂單紀錄表測試
     <TearDown>
     Public Sub 關閉()
         畫面.Close()
-        畫面.Dispose()
+        Application.DoEvents()
         對話框.清除()
     End Sub
 
@@ -33,14 +33,14 @@ Public Class CXL訂單紀錄表測試
         畫面.開啟訂單明細表_bt.PerformClick()
         Assert.That(對話框.訊息, [Is].EqualTo({"請先選擇訂單資料"}))
         點選列(畫面.主表單_dgv, "訂單流水號", 訂單)
-        先指定主畫面(Global.JALRORIA.My.MyProject.Forms.量產訂單明細表)
+        準備明細表()
         畫面.開啟訂單明細表_bt.PerformClick()
         Dim 明細 = Global.JALRORIA.My.MyProject.Forms.量產訂單明細表
         Try
             Assert.That(明細.Number_tb.Text, [Is].EqualTo(訂單 & "PO"))
         Finally
             明細.Close()
-            明細.Dispose()
+            Application.DoEvents()
         End Try
     End Sub
 

@@ -47,7 +47,7 @@ Public Class DELIVERY_ADDRESS__資料管理測試
                  畫面.地址_tb.Text = 代碼 & " 新址"
                  畫面.修改_bt.PerformClick()
              End Sub)
-        Assert.That(地址(代碼), [Is].EqualTo({代碼 & " 新址"}), String.Join("|", 對話框.訊息))
+        Assert.That(地址(代碼), [Is].EqualTo({代碼 & " 新址"}))
         Assert.That(對話框.訊息, [Is].EqualTo({"資料重複", "修改完成"}))
     End Sub
 

@@ -22,7 +22,7 @@ Public Class 量產出貨明細表測試
     <TearDown>
     Public Sub 關閉()
         畫面.Close()
-        畫面.Dispose()
+        Application.DoEvents()
         對話框.清除()
     End Sub
 
@@ -77,14 +77,14 @@ Public Class 量產出貨明細表測試
         對話框.回答(訂單)
         畫面.搜尋_bt.PerformClick()
         點選列(畫面.主表單_dgv, "資料流水號", 訂單 & "-1")
-        先指定主畫面(Global.JALRORIA.My.MyProject.Forms.量產訂單明細表)
+        準備明細表()
         畫面.開啟訂單明細表_bt.PerformClick()
         Dim 明細 = Global.JALRORIA.My.MyProject.Forms.量產訂單明細表
         Try
             Assert.That(明細.Number_tb.Text, [Is].EqualTo(訂單 & "PO"))
         Finally
             明細.Close()
-            明細.Dispose()
+            Application.DoEvents()
         End Try
     End Sub
 End Class

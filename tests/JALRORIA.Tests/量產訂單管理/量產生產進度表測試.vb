@@ -17,7 +17,7 @@ Public Class 量產生產進度表測試
     <TearDown>
     Public Sub 關閉()
         畫面.Close()
-        畫面.Dispose()
+        Application.DoEvents()
         對話框.清除()
     End Sub
 

@@ -37,6 +37,7 @@ Public Class 量產訂單控制表測試
 
     <Test>
     Public Sub 開啟選取訂單的明細表()
+        Global.JALRORIA.My.MyProject.Forms.量產訂單明細表 = Nothing
         點選列(畫面.主表單_dgv, "訂單流水號", 訂單)
         畫面.開啟訂單明細表_bt.PerformClick()
         Dim 明細 = Global.JALRORIA.My.MyProject.Forms.量產訂單明細表
@@ -46,7 +47,7 @@ Public Class 量產訂單控制表測試
             Assert.That(欄值(明細.表單2_dgv, "顏色"), [Is].EqualTo({"紅", "黑"}))
         Finally
             明細.返回訂單控制表_bt.PerformClick()
-            明細.Dispose()
+            Application.DoEvents()
         End Try
     End Sub
 

@@ -27,7 +27,7 @@ Public Class 量產訂單明細表測試
     <TearDown>
     Public Sub 關閉()
         畫面.返回訂單控制表_bt.PerformClick()
-        畫面.Dispose()
+        Application.DoEvents()
         對話框.清除()
     End Sub
 
