@@ -152,17 +152,34 @@ Partial Public Class 樣品單控制表
         Return 字首 & Format(Val(Mid(上一號, Len(字首) + 1)) + 1, New String("0"c, 位數))
     End Function
 
+    ''' <summary>新單號：最後一筆 SO 加一；算出的號碼已被使用 (最後一筆不是這個格式時) 就往下找。</summary>
     Private Sub 新SO準備()
         Call SQL_最後一筆SO號()
         SO_tb.Text = 下一號(If(dr.Read, dr("SO") & "", ""), "SO", 8)
         conn.Close()
         版次_tb.Text = "V01"
+        Do
+            Call SQL_版本更新()
+            If Not dr.Read Then Exit Do
+            conn.Close()
+            SO_tb.Text = 下一號(SO_tb.Text, "SO", 8)
+        Loop
+        conn.Close()
         制表人_tb.Text = gUserName
     End Sub
 
+    ''' <summary>新項次的流水號 (新流水號1)：同樣由最後一筆加一並跳過已使用的。</summary>
     Private Sub 新流水號準備()
         Call SQL_最後一筆流水號2()
         新流水號1 = 下一號(If(dr.Read, dr("流水號") & "", ""), "SL", 10)
+        conn.Close()
+        Do
+            PA = 新流水號1
+            Call SQL_讀取寄出()
+            If Not dr.Read Then Exit Do
+            conn.Close()
+            新流水號1 = 下一號(新流水號1, "SL", 10)
+        Loop
         conn.Close()
     End Sub
 

@@ -27,20 +27,7 @@ Public Class 樣品報價控制表測試
     <TearDown>
     Public Sub 關閉()
         Global.JALRORIA.My.MyProject.Forms.樣品報價控制表.Close()
-        Dim n = 0
-        Dim 忽略 As Threading.ThreadExceptionEventHandler = Sub(s, e) n += 1
-        AddHandler Application.ThreadException, 忽略
-        Using 等 As New Form With {.ShowInTaskbar = False}
-            Dim t As New Timer With {.Interval = 300}
-            AddHandler t.Tick, Sub()
-                                   t.Stop()
-                                   等.Close()
-                               End Sub
-            t.Start()
-            等.ShowDialog()
-        End Using
-        RemoveHandler Application.ThreadException, 忽略
-        TestContext.Progress.WriteLine("SWALLOWED " & n)
+        MsgBox("") ' Mono：讓已關閉畫面殘留的視窗訊息在對話框答覆的模態迴圈中處理掉
         對話框.清除()
     End Sub
 
@@ -108,7 +95,7 @@ Public Class 樣品報價控制表測試
     End Sub
 
     <Test>
-    Public Sub 乙搜尋報價()
+    Public Sub 搜尋報價()
         Dim 流水號 As String = Nothing
         Dim SO = 樣品單(流水號)
         報價(SO, "01")

@@ -10,7 +10,7 @@ Public Class 一般物料請購單申請測試
 
     <TearDown>
     Public Sub 關閉()
-        關閉畫面(Global.JALRORIA.My.MyProject.Forms.一般物料請購單申請)
+        Global.JALRORIA.My.MyProject.Forms.一般物料請購單申請.Close()
         對話框.清除()
     End Sub
 

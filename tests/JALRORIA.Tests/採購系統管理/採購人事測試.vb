@@ -2,13 +2,24 @@
 Public MustInherit Class 採購人事測試
     Private Shared WithEvents 檔案對話框計時器 As New Timer With {.Interval = 50}
 
-    ''' <summary>關閉畫面：先隱藏並處理完它待處理的訊息再關閉，免得 Mono 在下一個訊息迴圈替已釋放的視窗重畫。</summary>
-    Protected Shared Sub 關閉畫面(畫面 As Form)
-        畫面.Hide()
-        Application.DoEvents()
-        畫面.Close()
-        Application.DoEvents()
+    Shared Sub New()
+        AddHandler Application.ThreadException, AddressOf 執行緒例外
     End Sub
+
+    ''' <summary>Mono 會替已釋放的畫面送出重畫而擲出 ObjectDisposedException；未處理時 Mono 呼叫 Application.Exit，
+    ''' 關掉正開著的對話框，略過不管又會卡在重畫佇列。這裡清掉已無控制項的視窗的待重畫狀態後繼續；其他例外照常擲出。</summary>
+    Private Shared Sub 執行緒例外(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        If Not TypeOf e.Exception Is ObjectDisposedException Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Exception).Throw()
+        Dim 旗標 = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
+        Dim 類別 = GetType(Control).Assembly.GetType("System.Windows.Forms.Hwnd")
+        Dim 全部 = CType(類別.GetField("windows", 旗標).GetValue(Nothing), Collections.Hashtable)
+        For Each 視窗 In 全部.Values.Cast(Of Object).Distinct.ToList
+            If Control.FromHandle(CType(類別.GetProperty("Handle", 旗標).GetValue(視窗), IntPtr)) IsNot Nothing Then Continue For
+            類別.GetField("expose_pending", 旗標).SetValue(視窗, False)
+            類別.GetField("nc_expose_pending", 旗標).SetValue(視窗, False)
+            Dim 佇列 = 類別.GetProperty("Queue", 旗標).GetValue(視窗)
+            If 佇列 IsNot Nothing Then 佇列.Paint.Remove(視窗)
+        Next
     End Sub
 
     ''' <summary>之後開出的資料夾、存檔對話框一律取消。</summary>

@@ -15,8 +15,7 @@ Public Class CXL訂單紀錄表測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
-        Application.DoEvents()
+        關閉畫面(畫面)
         對話框.清除()
     End Sub
 
@@ -39,8 +38,7 @@ Public Class CXL訂單紀錄表測試
         Try
             Assert.That(明細.Number_tb.Text, [Is].EqualTo(訂單 & "PO"))
         Finally
-            明細.Close()
-            Application.DoEvents()
+            關閉畫面(明細)
         End Try
     End Sub
 

@@ -16,8 +16,7 @@ Public Class 量產生產進度表測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
-        Application.DoEvents()
+        關閉畫面(畫面)
         對話框.清除()
     End Sub
 

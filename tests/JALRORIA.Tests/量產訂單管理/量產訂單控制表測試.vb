@@ -14,7 +14,7 @@ Public Class 量產訂單控制表測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉畫面(畫面)
         對話框.清除()
     End Sub
 
@@ -26,7 +26,7 @@ Public Class 量產訂單控制表測試
     Public Sub 清單只列開放訂單_搜尋關鍵字()
         Dim 已CXL = 建立訂單("F1", "藍")
         測試環境.執行("UPDATE 訂單控制表 SET CXL = 1 WHERE 訂單流水號 = @P1", 已CXL)
-        畫面.Close()
+        關閉畫面(畫面)
         登入.管理員().量產訂單控制表ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.量產訂單控制表
         Assert.That(欄值(畫面.主表單_dgv, "訂單流水號"), Has.Member(訂單).And.No.Member(已CXL))
@@ -46,8 +46,7 @@ Public Class 量產訂單控制表測試
             Assert.That(明細.Number_tb.Text, [Is].EqualTo(訂單 & "PO"))
             Assert.That(欄值(明細.表單2_dgv, "顏色"), [Is].EqualTo({"紅", "黑"}))
         Finally
-            明細.返回訂單控制表_bt.PerformClick()
-            Application.DoEvents()
+            關閉畫面(明細)
         End Try
     End Sub
 
@@ -75,7 +74,7 @@ Public Class 量產訂單控制表測試
     <Test>
     Public Sub 整張訂單出貨補足未出數量()
         測試環境.執行("UPDATE 訂單控制表 SET 出貨數量 = 40 WHERE 資料流水號 = @P1", 訂單 & "-1")
-        畫面.Close()
+        關閉畫面(畫面)
         登入.管理員().量產訂單控制表ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.量產訂單控制表
         點選列(畫面.主表單_dgv, "資料流水號", 訂單 & "-1")

@@ -13,7 +13,7 @@ Public Class 量產訂單明細表測試
     End Sub
 
     Private Sub 重開()
-        畫面.Close()
+        關閉畫面(畫面)
         打開()
     End Sub
 
@@ -26,8 +26,7 @@ Public Class 量產訂單明細表測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.返回訂單控制表_bt.PerformClick()
-        Application.DoEvents()
+        關閉畫面(畫面)
         對話框.清除()
     End Sub
 

@@ -21,7 +21,7 @@ Public Class 量產訂單輸入測試
 
     <TearDown>
     Public Sub 關閉()
-        畫面.Close()
+        關閉畫面(畫面)
         對話框.清除()
     End Sub
 
@@ -60,7 +60,7 @@ Public Class 量產訂單輸入測試
     Public Sub 重新開啟訂單修改存檔與型體()
         Dim 訂單 = 唯一("N")
         新增(訂單, "紅")
-        畫面.Close()
+        關閉畫面(畫面)
         打開()
         點選列(畫面.訂單_dgv, "訂單流水號", 訂單)
         Assert.That(畫面.客戶訂單號_tb.Text, [Is].EqualTo(訂單 & "PO"))
