@@ -259,7 +259,7 @@ Module SQL_品保系統
         SQL_連線字串_圖片資料庫()
         SQL_Module.ConnOpen_工程圖庫SQL()
         SQL1 = "SELECT 驗貨報告 FROM 驗貨報告圖庫 WHERE 驗貨報告編號 LIKE '" & SqlText(驗貨報告資料庫.驗貨報告編號_tb.Text) & "'"
-        SQL_Module.CmdSet_For_dr()
+        SQL_Module.CmdSet_For_DGV()
     End Sub
     Friend Sub SQL_修改驗貨報告圖庫()
         圖片庫 = PA1

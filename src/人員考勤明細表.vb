@@ -48,7 +48,7 @@ Public Class 人員考勤明細表
 
     ''' <summary>秒數寫成「3時44分30秒」，為零的時、分省略。</summary>
     Private Shared Function 時分秒(秒 As Integer) As String
-        Return If(秒 \ 3600 = 0, "", 秒 \ 3600 & "時") & If(秒 Mod 3600 \ 60 = 0, "", 秒 Mod 3600 \ 60 & "分") & 秒 Mod 60 & "秒"
+        Return If(秒 \ 3600 = 0, "", 秒 \ 3600 & "時") & If((秒 Mod 3600) \ 60 = 0, "", (秒 Mod 3600) \ 60 & "分") & 秒 Mod 60 & "秒"
     End Function
 
     Private Sub 人員考勤明細表_Load(sender As Object, e As EventArgs) Handles MyBase.Load

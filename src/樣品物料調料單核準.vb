@@ -32,6 +32,11 @@ Public Class 樣品物料調料單核準
         樣品物料調料單單號_tb.Enabled = False
         圖片編碼_tb.Enabled = False
         驗證碼_tb.Enabled = False
+        Call SQL_採購系統管理.SQL_廠商表單()
+        While dr.Read
+            供應商編碼_cb.Items.Add(dr("供應商編碼").ToString)
+        End While
+        conn.Close()
         Call Set_清單()
         Dim 表 As New DataTable
         Call SQL_採購系統管理.SQL_圖片流水號()

@@ -98,6 +98,7 @@ Public Class 主畫面測試
         測試環境.執行("INSERT INTO 使用者權限管理表 (姓名, 帳號, 密碼, 部門, 職稱, 員工編號, ID卡號) VALUES (N'陳大文', @P1, N'pw', N'', N'', N'', N'')", SO)
         測試環境.執行("INSERT INTO 樣品訂單部件表 (SO, 版次, 流水號, 部件) VALUES (@P1, N'1', N'A1', N'孤立'), (@P2, N'1', N'B1', N'保留')", SO, SO & "K")
         測試環境.執行("INSERT INTO 樣品訂單清單 (SO, 版次, 流水號) VALUES (@P1, N'1', N'B1')", SO & "K")
+        Global.JALRORIA.My.MyProject.Forms.JALRORIA.Close()
         Assert.IsTrue(登入.以帳號登入(SO, "pw").Visible)
         Dim 剩下 = 測試環境.查詢("SELECT 部件 FROM 樣品訂單部件表 WHERE SO LIKE @P1", SO & "%")
         Assert.AreEqual({"保留"}, 剩下.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray)

@@ -31,7 +31,7 @@ Public Module 對話框
                 訊息.Add(CStr(視窗.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(視窗)))
                 If 回覆 IsNot Nothing Then 答案.Dequeue()
                 Dim 按鈕 = 視窗.Controls.OfType(Of Button).ToList
-                Dim 結果 = If(回覆 Is Nothing, If(按鈕.Any(Function(b) b.DialogResult = DialogResult.OK), DialogResult.OK, DialogResult.Yes),
+                Dim 結果 = If(回覆 Is Nothing, If(按鈕.Any(Function(b) b.Text = "OK" OrElse b.DialogResult = DialogResult.OK), DialogResult.OK, DialogResult.Yes),
                               CType([Enum].Parse(GetType(DialogResult), 回覆), DialogResult))
                 視窗.DialogResult = 結果
             ElseIf 視窗.GetType Is GetType(Form) AndAlso 視窗.AcceptButton IsNot Nothing Then

@@ -4,7 +4,6 @@ Public Class 人員入職資料表測試
     Inherits 採購人事測試
 
     Private Function 開啟() As 人員入職資料表
-        略過檔案對話框()
         登入.管理員().人員入職資料表ToolStripMenuItem.PerformClick()
         Return Global.JALRORIA.My.MyProject.Forms.人員入職資料表
     End Function

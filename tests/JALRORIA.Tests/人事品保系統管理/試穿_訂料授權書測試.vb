@@ -14,7 +14,7 @@ Public Class 試穿_訂料授權書測試
         測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 圖片) VALUES (@P1, N'ST-1', N'跑鞋', N'黑', @P2)", 客戶, 圖檔(Color.Blue))
         登入.管理員().試穿訂料授權書ToolStripMenuItem1.PerformClick()
         Dim f = Global.JALRORIA.My.MyProject.Forms.試穿_訂料授權書
-        對話框.回答(PAO)
+        對話框.回答(客戶)
         f.搜尋_bt.PerformClick()
         點選列(f.主表單_dgv, "PAO", PAO)
         Return f

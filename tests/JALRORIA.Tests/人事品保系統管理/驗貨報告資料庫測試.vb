@@ -10,7 +10,6 @@ Public Class 驗貨報告資料庫測試
         單 = 唯一("PO") : 編號 = 唯一("QCT")
         測試環境.執行("INSERT INTO 訂單控制表 (訂單流水號, 年份季度, 客戶訂單號, GOODBOX, APMA確認, 驗貨報告圖片) VALUES (@P1, N'24Q3', @P1, N'跑鞋', N'黑', @P2)", 單, 編號)
         測試環境.執行("INSERT INTO [BRINOMEX-PIC-01].dbo.驗貨報告圖庫 (客戶訂單號, 型體名稱, 驗貨報告編號, 操作人, 驗貨報告) VALUES (@P1, N'跑鞋', @P2, N'', @P3)", 單, 編號, 圖檔(Color.Blue))
-        略過檔案對話框()
         登入.管理員().驗貨報告資料庫ToolStripMenuItem.PerformClick()
         Dim f = Global.JALRORIA.My.MyProject.Forms.驗貨報告資料庫
         點選列(f.圖片資料庫管理_dgv, "圖片資料庫", "BRINOMEX-PIC-01")

@@ -1,7 +1,5 @@
-''' <summary>採購、人事與品保測試的基底類別：取消檔案對話框、列出表格欄值、拖入檔案、放檔到 FTP、造員工與單據。</summary>
+''' <summary>採購、人事與品保測試的基底類別：Mono 重畫已釋放畫面的處理、列出表格欄值、拖入檔案、放檔到 FTP、造員工與單據。</summary>
 Public MustInherit Class 採購人事測試
-    Private Shared WithEvents 檔案對話框計時器 As New Timer With {.Interval = 50}
-
     Shared Sub New()
         AddHandler Application.ThreadException, AddressOf 執行緒例外
     End Sub
@@ -14,22 +12,12 @@ Public MustInherit Class 採購人事測試
         Dim 類別 = GetType(Control).Assembly.GetType("System.Windows.Forms.Hwnd")
         Dim 全部 = CType(類別.GetField("windows", 旗標).GetValue(Nothing), Collections.Hashtable)
         For Each 視窗 In 全部.Values.Cast(Of Object).Distinct.ToList
-            If Control.FromHandle(CType(類別.GetProperty("Handle", 旗標).GetValue(視窗), IntPtr)) IsNot Nothing Then Continue For
+            Dim 控制項 = Control.FromHandle(CType(類別.GetProperty("Handle", 旗標).GetValue(視窗), IntPtr))
+            If 控制項 IsNot Nothing AndAlso Not 控制項.IsDisposed Then Continue For
             類別.GetField("expose_pending", 旗標).SetValue(視窗, False)
             類別.GetField("nc_expose_pending", 旗標).SetValue(視窗, False)
             Dim 佇列 = 類別.GetProperty("Queue", 旗標).GetValue(視窗)
             If 佇列 IsNot Nothing Then 佇列.Paint.Remove(視窗)
-        Next
-    End Sub
-
-    ''' <summary>之後開出的資料夾、存檔對話框一律取消。</summary>
-    Protected Shared Sub 略過檔案對話框()
-        檔案對話框計時器.Start()
-    End Sub
-
-    Private Shared Sub 檔案對話框計時器_Tick(sender As Object, e As EventArgs) Handles 檔案對話框計時器.Tick
-        For Each 視窗 In Application.OpenForms.Cast(Of Form).ToList
-            If 視窗.Modal AndAlso 視窗.GetType.Name = "DialogForm" Then 視窗.DialogResult = DialogResult.Cancel
         Next
     End Sub
 

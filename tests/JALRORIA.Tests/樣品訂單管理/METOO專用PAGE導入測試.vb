@@ -8,7 +8,7 @@ Public Class METOO專用PAGE導入測試
 
     <SetUp>
     Public Sub 開啟()
-        客戶 = 樣品測試.代號("C")
+        客戶 = 唯一("C")
         測試環境.執行("INSERT INTO 客戶控制表 (客戶簡稱) VALUES (@P1)", 客戶)
         登入.管理員().METOO專用PAGE導入ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.METOO專用PAGE導入

@@ -4,13 +4,13 @@ Imports Excel = Microsoft.Office.Interop.Excel
 <TestFixture>
 Public Class 樣品INVOICE測試
     Private 畫面 As 樣品INVOICE
-    Private UPS, ATTN, SO, 流水號 As String
+    Private UPS, ATTN, SO, 型體, 流水號 As String
 
     <SetUp>
     Public Sub 開啟()
-        UPS = 樣品測試.代號("UPS") : ATTN = 樣品測試.代號("ATTN") : SO = 樣品測試.代號("SO")
+        UPS = 唯一("UPS") : ATTN = 唯一("ATTN") : SO = 唯一("SO") : 型體 = 唯一("IV")
         測試環境.執行("INSERT INTO INVOICE用客戶資料 (ATTN, TEL) VALUES (@P1, N'02-1234')", ATTN)
-        流水號 = 樣品測試.樣品單(SO, "V01", "SS24", 樣品測試.代號("C"), "DEVELOPMENT", 樣品測試.代號("IV"))
+        流水號 = 樣品測試.樣品單(SO, "V01", "SS24", 唯一("C"), "DEVELOPMENT", 型體)
         樣品測試.部件(SO, "V01", 流水號, "A.面料", "牛皮Leather")
         樣品測試.部件(SO, "V01", 流水號, "E.OUTSOLE 大底", "橡膠Rubber")
         登入.管理員().樣品INVOICEDEVELOPMENTToolStripMenuItem.PerformClick()
@@ -30,7 +30,7 @@ Public Class 樣品INVOICE測試
     End Sub
 
     Private Sub 選樣品(雙數 As String)
-        樣品測試.點選(畫面.表單3_dgv, "流水號", 流水號)
+        點選列(畫面.表單3_dgv, "SO", SO)
         畫面.本次寄出數_tb.Text = 雙數
         畫面.材質_cb.Text = "皮"
         畫面.GenderSizeFoot_cb.Text = "WS 5#"
@@ -66,7 +66,7 @@ Public Class 樣品INVOICE測試
         選樣品("3")
         畫面.新增_bt.PerformClick()
         Assert.That(寄出(), [Is].EqualTo(3))
-        樣品測試.點選(畫面.表單1_dgv, "對應流水號", 流水號)
+        點選列(畫面.表單1_dgv, "Styie Number", 型體)
         畫面.刪除_bt.PerformClick()
         Assert.That(寄出(), [Is].EqualTo(0))
         Assert.That(測試環境.查詢("SELECT 對應流水號 FROM INVOICE樣品單 WHERE UPS = @P1", UPS).Rows.Cast(Of DataRow).Select(Function(r) r(0)), [Is].EqualTo({"OTHER"}))
@@ -79,9 +79,9 @@ Public Class 樣品INVOICE測試
         測試環境.執行("INSERT INTO INVOICE樣品單 (UPS, ATTN, DATE, CARTON, G_S_F, PAIRS, UNIT, 對應流水號, HTS_CODE, 狀態) VALUES (@P1, @P2, N'2024/05/01', N'1 CARTONS', N'WS 6#', 2, 2, @P3, N'6404199000', N'DEVELOPMENT')", UPS, ATTN, 流水號)
         登入.管理員().樣品INVOICEDEVELOPMENTToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.樣品INVOICE
-        樣品測試.點選(畫面.表單2_dgv, "UPS", UPS)
+        點選列(畫面.表單2_dgv, "UPS", UPS)
         畫面.列印_bt.PerformClick()
-        Dim 表 As Excel.Worksheet = 樣品測試.最新活頁簿().Worksheets(1)
+        Dim 表 As Excel.Worksheet = 最新活頁簿().Worksheets(1)
         Assert.That(表.Cells(6, 2).Value, [Is].EqualTo(ATTN))
         Assert.That(表.Cells(13, 3).Value, [Is].EqualTo("6404199000"))
         Assert.That(表.Cells(13, 6).Value, [Is].EqualTo("Leather"))
@@ -105,7 +105,7 @@ Public Class 樣品INVOICE測試
     Public Sub 加入明細的檢查()
         準備("NA")
         準備()
-        樣品測試.點選(畫面.表單3_dgv, "流水號", 流水號)
+        點選列(畫面.表單3_dgv, "SO", SO)
         畫面.新增1_bt.PerformClick()
         選樣品("11")
         畫面.新增1_bt.PerformClick()

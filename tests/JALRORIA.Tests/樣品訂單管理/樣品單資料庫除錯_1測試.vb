@@ -8,15 +8,16 @@ Public Class 樣品單資料庫除錯_1測試
 
     <Test>
     Public Sub 列出斷開的部件並刪除()
-        Dim SO = 樣品測試.代號("SO"), 好 = 樣品測試.代號("SO")
-        樣品測試.部件(SO, "V01", 樣品測試.代號("L"), "A.1", "X")
+        Dim SO = 唯一("SO"), 好 = 唯一("SO")
+        樣品測試.部件(SO, "V01", 唯一("L"), "A.1", "X")
         樣品測試.部件(好, "V01", 樣品測試.樣品單(好, "V01", "SS24", "C", "DEVELOPMENT", "D1"), "A.1", "Y")
         Dim 刪除前, 刪除後 As List(Of String)
-        樣品測試.在對話中(Of 樣品單資料庫除錯_1)(Sub() 登入.管理員().樣品單資料庫除錯1ToolStripMenuItem.PerformClick(),
+        對話框.回答("OK", "OK", "OK")
+        在對話中(Of 樣品單資料庫除錯_1)(Sub() 登入.管理員().樣品單資料庫除錯1ToolStripMenuItem.PerformClick(),
             Sub(畫面)
                 刪除前 = 樣品測試.欄值(畫面.除錯_dgv, "SO")
                 畫面.刪除_bt.PerformClick()
-                樣品測試.點選(畫面.除錯_dgv, "SO", SO)
+                點選列(畫面.除錯_dgv, "SO", SO)
                 畫面.刪除_bt.PerformClick()
                 刪除後 = 樣品測試.欄值(畫面.除錯_dgv, "SO")
             End Sub)

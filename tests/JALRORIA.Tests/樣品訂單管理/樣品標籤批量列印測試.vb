@@ -4,19 +4,19 @@ Imports Excel = Microsoft.Office.Interop.Excel
 <TestFixture>
 Public Class 樣品標籤批量列印測試
     Private 畫面 As 樣品標籤批量列印
-    Private 季節, 客戶, SO As String
+    Private 季節, 客戶, SO, 型體 As String
 
     <SetUp>
     Public Sub 開啟()
-        季節 = 樣品測試.代號("S") : 客戶 = 樣品測試.代號("C") : SO = 樣品測試.代號("SO")
+        季節 = 唯一("S") : 客戶 = 唯一("C") : SO = 唯一("SO") : 型體 = 唯一("LB")
         測試環境.執行("INSERT INTO 季節清單 (SEASON) VALUES (@P1)", 季節)
         測試環境.執行("INSERT INTO 客戶控制表 (客戶簡稱) VALUES (@P1)", 客戶)
-        Dim 流水號 = 樣品測試.樣品單(SO, "V01", 季節, 客戶, "SHOW", "LB1")
+        Dim 流水號 = 樣品測試.樣品單(SO, "V01", 季節, 客戶, "SHOW", 型體 & "1")
         樣品測試.部件(SO, "V01", 流水號, "A.面料", "KID SUEDE")
         樣品測試.部件(SO, "V01", 流水號, "E.OUTSOLE 大底", "TPR")
-        樣品測試.樣品單(樣品測試.代號("SO"), "V01", 季節, 客戶, "SHOW", "LB2")
-        For Each 型體 In {"LB1", "LB2"}
-            測試環境.執行("INSERT INTO 鞋樣素描圖控制表 (型體編號, 型體名稱, 楦頭編號) VALUES (@P1, @P2, N'LAST-1')", 型體, 型體 & "名")
+        樣品測試.樣品單(唯一("SO"), "V01", 季節, 客戶, "SHOW", 型體 & "2")
+        For Each 號碼 In {型體 & "1", 型體 & "2"}
+            測試環境.執行("INSERT INTO 鞋樣素描圖控制表 (型體編號, 型體名稱, 楦頭編號) VALUES (@P1, @P2, N'LAST-1')", 號碼, 號碼 & "名")
         Next
         登入.管理員().樣品標籤批量列印SHOWToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.樣品標籤批量列印
@@ -31,7 +31,7 @@ Public Class 樣品標籤批量列印測試
 
     <Test>
     Public Sub 列出樣品單並帶出面料與大底()
-        Assert.That(樣品測試.欄值(畫面.主表單_dgv, "型體號碼"), [Is].EqualTo({"LB1", "LB2"}))
+        Assert.That(樣品測試.欄值(畫面.主表單_dgv, "型體號碼"), [Is].EqualTo({型體 & "1", 型體 & "2"}))
         Assert.That(樣品測試.欄值(畫面.主表單_dgv, "面料"), [Is].EqualTo({"KID SUEDE", ""}))
         Assert.That(樣品測試.欄值(畫面.主表單_dgv, "大底"), [Is].EqualTo({"TPR", ""}))
         Assert.That(樣品測試.欄值(畫面.主表單_dgv, "楦頭編號"), [Is].EqualTo({"LAST-1", "LAST-1"}))
@@ -44,16 +44,16 @@ Public Class 樣品標籤批量列印測試
             列.Cells("選擇").Value = True
         Next
         畫面.列印_bt.PerformClick()
-        Dim 活頁簿 = 樣品測試.最新活頁簿()
+        Dim 活頁簿 = 最新活頁簿()
         Assert.That(活頁簿.Worksheets.Count, [Is].EqualTo(2))
         Dim 表 As Excel.Worksheet = 活頁簿.Worksheets(1)
         Dim 值 = Function(位址 As String) 表.Range(位址).Value
         Assert.That({值("B1"), 值("B2"), 值("B3"), 值("B6"), 值("B7"), 值("B8"), 值("D7"), 值("F2"), 值("F7"), 值("F8")},
-                    [Is].EqualTo({"LB1名", "LB1", "KID SUEDE", "TPR", 季節, 客戶, "7#", "BLACK", "2024/05/01", SO}))
+                    [Is].EqualTo({型體 & "1名", 型體 & "1", "KID SUEDE", "TPR", 季節, 客戶, "7#", "BLACK", "2024/05/01", SO}))
         Assert.That(表.Range("B3:F3").MergeCells, [Is].True)
         Assert.That(表.PageSetup.PaperSize, [Is].EqualTo(262))
         Dim 表2 As Excel.Worksheet = 活頁簿.Worksheets(2)
-        Assert.That(表2.Range("B2").Value, [Is].EqualTo("LB2"))
+        Assert.That(表2.Range("B2").Value, [Is].EqualTo(型體 & "2"))
     End Sub
 
     <Test>

@@ -1,16 +1,11 @@
 Imports System.IO.Compression
 Imports System.Reflection
-Imports System.Runtime.ExceptionServices
 
-''' <summary>樣品訂單管理測試共用：唯一代號、樣品單資料、點選表格列、ShowDialog 畫面內的步驟、檔案對話框、測試活頁簿。</summary>
+''' <summary>樣品訂單管理測試共用：樣品單資料、表格欄值、關閉畫面、檔案對話框、測試活頁簿（其餘用 畫面操作）。</summary>
 Public NotInheritable Class 樣品測試
-    Public Shared Function 代號(前綴 As String) As String
-        Return 前綴 & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     ''' <summary>新增樣品單的一個版次與它的一列清單（數量、KEEP 0、寄出 0），回傳該列的流水號。</summary>
     Public Shared Function 樣品單(SO As String, 版次 As String, 季節 As String, 客戶 As String, 狀態 As String, 型體號碼 As String, Optional 數量 As Double = 10) As String
-        Dim 流水號 = 代號("L")
+        Dim 流水號 = 唯一("L")
         測試環境.執行("INSERT INTO 樣品訂單控制表 (SO, 季節, 客戶, 型體號碼, 型體名稱, 狀態, ISS_DATE, ETA, 版次, 工廠) VALUES (@P1, @P2, @P3, @P4, @P5, @P6, N'2024/04/01', N'2024/05/01', @P7, N'F1')",
                    SO, 季節, 客戶, 型體號碼, 型體號碼 & "名", 狀態, 版次)
         測試環境.執行("INSERT INTO 樣品訂單清單 (SO, 項次, 數量, SIZE, KEEP, 顏色, 流水號, 版次, 寄出) VALUES (@P1, N'01', @P2, N'7#', N'0', N'BLACK', @P3, @P4, 0)",
@@ -37,39 +32,6 @@ Public NotInheritable Class 樣品測試
         Return 表格.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(欄).Value.ToString).ToList
     End Function
 
-    ''' <summary>像使用者一樣點選表格中 欄 等於 值 的第一列。</summary>
-    Public Shared Sub 點選(表格 As DataGridView, 欄 As String, 值 As String)
-        Dim 列 = 表格.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(欄).Value.ToString = 值)
-        Try
-            GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).
-                Invoke(表格, {New DataGridViewCellEventArgs(列.Cells(欄).ColumnIndex, 列.Index)})
-        Catch ex As TargetInvocationException
-            ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
-        End Try
-    End Sub
-
-    ''' <summary>執行 開啟（其中以 ShowDialog 開出 T），在 T 的訊息迴圈中執行 步驟 後關閉並釋放 T；步驟的例外在返回後擲出。</summary>
-    Public Shared Sub 在對話中(Of T As Form)(開啟 As Action, 步驟 As Action(Of T))
-        Dim 錯誤 As ExceptionDispatchInfo = Nothing
-        Dim 計時 As New Timer With {.Interval = 100}
-        AddHandler 計時.Tick, Sub()
-                                Dim 畫面 = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Modal)
-                                If 畫面 Is Nothing Then Exit Sub
-                                計時.Stop()
-                                Try
-                                    步驟(畫面)
-                                Catch ex As Exception
-                                    錯誤 = ExceptionDispatchInfo.Capture(ex)
-                                End Try
-                                畫面.Close()
-                                畫面.Dispose()
-                            End Sub
-        計時.Start()
-        開啟()
-        計時.Dispose()
-        錯誤?.Throw()
-    End Sub
-
     ''' <summary>下一個開出的檔案對話框（Mono 的 DialogForm）填入 路徑 後按開啟。</summary>
     Public Shared Sub 選檔(路徑 As String)
         Dim 計時 As New Timer With {.Interval = 50}
@@ -86,7 +48,7 @@ Public NotInheritable Class 樣品測試
 
     ''' <summary>在測試資料夾寫一個 .xlsx，每張工作表是 名稱 → (儲存格位址 → 文字)，回傳路徑。</summary>
     Public Shared Function 活頁簿(工作表 As Dictionary(Of String, Dictionary(Of String, String))) As String
-        Dim 目錄 = Path.Combine(測試環境.資料夾, 代號("xl"))
+        Dim 目錄 = Path.Combine(測試環境.資料夾, 唯一("xl"))
         Dim ns = "xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main"""
         Dim pkg = "http://schemas.openxmlformats.org/package/2006/relationships"
         Dim rel = "http://schemas.openxmlformats.org/officeDocument/2006/relationships"
@@ -111,15 +73,4 @@ Public NotInheritable Class 樣品測試
         Return 目錄 & ".xlsx"
     End Function
 
-    ''' <summary>一張 2×2 的 PNG。</summary>
-    Public Shared Function 圖片() As Byte()
-        Using 圖 As New Bitmap(2, 2), 串流 As New MemoryStream
-            圖.Save(串流, Imaging.ImageFormat.Png)
-            Return 串流.ToArray
-        End Using
-    End Function
-
-    Public Shared Function 最新活頁簿() As Microsoft.Office.Interop.Excel.Workbook
-        Return Microsoft.Office.Interop.Excel.Application.Instances.Last.Workbooks(1)
-    End Function
 End Class

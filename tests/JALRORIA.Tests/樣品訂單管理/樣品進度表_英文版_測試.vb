@@ -10,7 +10,7 @@ Public Class 樣品進度表_英文版_測試
 
     <Test>
     Public Sub 選季節客戶列出最新版次並填入部件()
-        Dim 季節 = 樣品測試.代號("S"), 客戶 = 樣品測試.代號("C"), SO = 樣品測試.代號("SO")
+        Dim 季節 = 唯一("S"), 客戶 = 唯一("C"), SO = 唯一("SO")
         樣品測試.部件(SO, "V01", 樣品測試.樣品單(SO, "V01", 季節, 客戶, "SALES", "EN1"), "A.1", "OLD")
         Dim 流水號 = 樣品測試.樣品單(SO, "V02", 季節, 客戶, "SALES", "EN1")
         樣品測試.部件(SO, "V02", 流水號, "A.1", "LEATHER", "BLACK", "SUP")
@@ -21,7 +21,7 @@ Public Class 樣品進度表_英文版_測試
         樣品測試.部件(SO, "V02", 流水號, "F.1", "LACE", "", "Y")
         登入.管理員().樣品進度表英文版SALESToolStripMenuItem.PerformClick()
         Dim 畫面 = Global.JALRORIA.My.MyProject.Forms.樣品進度表_英文版_
-        樣品測試.點選(畫面.季節客戶_dgv, "客戶", 客戶)
+        點選列(畫面.季節客戶_dgv, "客戶", 客戶)
 
         Assert.That(樣品測試.欄值(畫面.版本_dgv, "版次"), [Is].EqualTo({"V02", "V01"}))
         Assert.That(樣品測試.欄值(畫面.進度表_dgv, "版次"), [Is].EqualTo({"V02"}))

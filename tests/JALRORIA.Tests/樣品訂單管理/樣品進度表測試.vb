@@ -4,21 +4,21 @@ Imports Excel = Microsoft.Office.Interop.Excel
 <TestFixture>
 Public Class 樣品進度表測試
     Private 畫面 As 樣品進度表
-    Private 季節, 客戶, SO, 流水號 As String
+    Private 季節, 客戶, SO, 型體, 流水號 As String
 
     <SetUp>
     Public Sub 開啟()
-        季節 = 樣品測試.代號("S") : 客戶 = 樣品測試.代號("C") : SO = 樣品測試.代號("SO")
-        Dim 舊 = 樣品測試.樣品單(SO, "V01", 季節, 客戶, "DEVELOPMENT", "ST1")
+        季節 = 唯一("S") : 客戶 = 唯一("C") : SO = 唯一("SO") : 型體 = 唯一("ST")
+        Dim 舊 = 樣品測試.樣品單(SO, "V01", 季節, 客戶, "DEVELOPMENT", 型體)
         樣品測試.部件(SO, "V01", 舊, "A.1", "舊皮")
-        流水號 = 樣品測試.樣品單(SO, "V02", 季節, 客戶, "DEVELOPMENT", "ST1")
+        流水號 = 樣品測試.樣品單(SO, "V02", 季節, 客戶, "DEVELOPMENT", 型體)
         樣品測試.部件(SO, "V02", 流水號, "A.1", "牛皮", "黑")
         樣品測試.部件(SO, "V02", 流水號, "A.2", "")
         樣品測試.部件(SO, "V02", 流水號, "A.3", "PU", "", "X廠")
         樣品測試.部件(SO, "V02", 流水號, "F.1", "棉繩")
         登入.管理員().樣品進度表DEVELOPMENTToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.樣品進度表
-        樣品測試.點選(畫面.季節客戶_dgv, "季節", 季節)
+        點選列(畫面.季節客戶_dgv, "季節", 季節)
     End Sub
 
     <TearDown>
@@ -35,14 +35,14 @@ Public Class 樣品進度表測試
         Assert.That(列.Cells("UPPER").Value, [Is].EqualTo("1、A.1 - 牛皮-黑 " & vbCrLf & " 3、A.3 - PU-X廠"))
         Assert.That(列.Cells("OTHER").Value, [Is].EqualTo("1、F.1 - 棉繩"))
         Assert.That(列.Cells("LINING").Value, [Is].EqualTo(""))
-        Assert.That(列.Cells("STYLE").Value.ToString, Does.StartWith("ST1 ").And.EndsWith(SO))
+        Assert.That(列.Cells("STYLE").Value.ToString, Does.StartWith(型體 & " ").And.EndsWith(SO))
         Assert.That(樣品測試.欄值(畫面.部件F_dgv, "材料名稱"), [Is].EqualTo({"棉繩"}))
     End Sub
 
     <Test>
     Public Sub 重新讀取與查看歷史版次()
-        Dim SO2 = 樣品測試.代號("SO")
-        樣品測試.部件(SO2, "V01", 樣品測試.樣品單(SO2, "V01", 季節, 客戶, "DEVELOPMENT", "ST2"), "A.1", "布")
+        Dim SO2 = 唯一("SO")
+        樣品測試.部件(SO2, "V01", 樣品測試.樣品單(SO2, "V01", 季節, 客戶, "DEVELOPMENT", 型體 & "Z"), "A.1", "布")
         畫面.重新讀取_bt.PerformClick()
         Assert.That(樣品測試.欄值(畫面.進度表_dgv, "SO"), [Is].EqualTo({SO, SO2}))
         Assert.That(樣品測試.欄值(畫面.進度表_dgv, "序號"), [Is].EqualTo({"1", "2"}))
@@ -53,11 +53,11 @@ Public Class 樣品進度表測試
 
     <Test>
     Public Sub 全部選擇後列印並加框線()
-        測試環境.執行("INSERT INTO 鞋樣素描圖控制表 (型體編號, 型體名稱, 圖片) VALUES (N'ST1', N'ST1名', @P1)", 樣品測試.圖片())
+        測試環境.執行("INSERT INTO 鞋樣素描圖控制表 (型體編號, 型體名稱, 圖片) VALUES (@P1, @P2, @P3)", 型體, 型體 & "名", 圖檔())
         畫面.全部選擇_bt.PerformClick()
         畫面.全部列印自動框線_cb.Checked = True
         畫面.列印_bt.PerformClick()
-        Dim 表 As Excel.Worksheet = 樣品測試.最新活頁簿().Worksheets(1)
+        Dim 表 As Excel.Worksheet = 最新活頁簿().Worksheets(1)
         Assert.That(表.Cells(2, 10).Value, [Is].EqualTo("UPPER"))
         Assert.That(表.Cells(3, 3).Value.ToString, Does.EndWith(SO))
         Assert.That(表.Cells(3, 10).Value, [Is].EqualTo(畫面.進度表_dgv.Rows(0).Cells("UPPER").Value))

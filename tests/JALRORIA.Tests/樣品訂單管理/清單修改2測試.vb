@@ -6,7 +6,7 @@ Public Class 清單修改2測試
 
     <SetUp>
     Public Sub 開啟()
-        ATTN = 樣品測試.代號("ATTN")
+        ATTN = 唯一("ATTN")
         測試環境.執行("INSERT INTO INVOICE用客戶資料 (ATTN, TEL) VALUES (@P1, N'1')", ATTN)
         登入.管理員().樣品INVOICESALESToolStripMenuItem.PerformClick()
         發票 = Global.JALRORIA.My.MyProject.Forms.樣品INVOICE
@@ -18,7 +18,7 @@ Public Class 清單修改2測試
     End Sub
 
     Private Sub 編輯(步驟 As Action(Of 清單修改2))
-        樣品測試.在對話中(Of 清單修改2)(Sub() 發票.新增清單_bt.PerformClick(), 步驟)
+        在對話中(Of 清單修改2)(Sub() 發票.新增清單_bt.PerformClick(), 步驟)
     End Sub
 
     Private Function 電話(名稱 As String) As String()
@@ -27,7 +27,7 @@ Public Class 清單修改2測試
 
     <Test>
     Public Sub 新增後可在INVOICE選用()
-        Dim 新 = 樣品測試.代號("ATTN")
+        Dim 新 = 唯一("ATTN")
         編輯(Sub(清單)
                Assert.That(樣品測試.欄值(清單.清單_dgv, "ATTN"), Has.Member(ATTN))
                清單.ATTN_tb.Text = 新
@@ -41,15 +41,16 @@ Public Class 清單修改2測試
 
     <Test>
     Public Sub 修改與刪除()
-        Dim 新 = 樣品測試.代號("ATTN")
+        Dim 新 = 唯一("ATTN")
+        對話框.回答("OK", "OK", "OK", "OK")
         編輯(Sub(清單)
-               樣品測試.點選(清單.清單_dgv, "ATTN", ATTN)
+               點選列(清單.清單_dgv, "ATTN", ATTN)
                清單.ATTN_tb.Text = 新
                清單.TEL_tb.Text = "2"
                清單.修改_bt.PerformClick()
                Assert.That(電話(ATTN), [Is].Empty)
                Assert.That(電話(新), [Is].EqualTo({"2"}))
-               樣品測試.點選(清單.清單_dgv, "ATTN", 新)
+               點選列(清單.清單_dgv, "ATTN", 新)
                清單.刪除_bt.PerformClick()
            End Sub)
         Assert.That(電話(新), [Is].Empty)

@@ -56,6 +56,7 @@ Public Class FTP資料夾管理測試
         對話框.回答("Cancel")
         f.刪除_bt.PerformClick()
         Assert.AreEqual(1, 資料(名稱).Rows.Count)
+        對話框.回答("OK")
         f.刪除_bt.PerformClick()
         Assert.AreEqual(0, 資料(名稱).Rows.Count)
     End Sub

@@ -76,6 +76,7 @@ Public Class 系統使用者管理測試
         對話框.回答("Cancel")
         f.刪除_bt.PerformClick()
         Assert.IsNotNull(資料(帳號))
+        對話框.回答("OK")
         f.刪除_bt.PerformClick()
         Assert.IsNull(資料(帳號))
     End Sub
