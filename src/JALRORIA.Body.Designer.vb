@@ -983,20 +983,20 @@ Partial Public Class JALRORIA
         '
         'ComboBox3
         '
-        Me.ComboBox3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox3.Items.AddRange(New Object() {"主畫面", "系統運作流程邏輯01"})
-        Me.ComboBox3.Location = New System.Drawing.Point(12, 678)
+        Me.ComboBox3.Location = New System.Drawing.Point(1100, 706)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(160, 24)
+        Me.ComboBox3.Size = New System.Drawing.Size(150, 24)
         Me.ComboBox3.TabIndex = 0
         '
         'Button1
         '
-        Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.Button1.Location = New System.Drawing.Point(180, 677)
+        Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button1.Location = New System.Drawing.Point(1260, 679)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 26)
+        Me.Button1.Size = New System.Drawing.Size(80, 26)
         Me.Button1.TabIndex = 1
         Me.Button1.Text = "計算機"
         Me.ToolTip.SetToolTip(Me.Button1, "開啟計算機")
@@ -1014,7 +1014,7 @@ Partial Public Class JALRORIA
         '
         Me.合計_TSSL.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.合計_TSSL.AutoSize = True
-        Me.合計_TSSL.Location = New System.Drawing.Point(1180, 682)
+        Me.合計_TSSL.Location = New System.Drawing.Point(980, 710)
         Me.合計_TSSL.Name = "合計_TSSL"
         Me.合計_TSSL.Size = New System.Drawing.Size(60, 16)
         Me.合計_TSSL.TabIndex = 3

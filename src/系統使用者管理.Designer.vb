@@ -269,7 +269,6 @@ Partial Class 系統使用者管理
         '
         '主表單_dgv
         '
-        Me.主表單_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.主表單_dgv.ReadOnly = True
         Me.主表單_dgv.RowHeadersVisible = False
         Me.主表單_dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect

@@ -24,11 +24,11 @@ Public Module 畫面操作
         End Try
     End Sub
 
-    ''' <summary>把檔案拖放到 框（DragEnter 再 DragDrop）。</summary>
+    ''' <summary>把檔案拖到 框：先 DragEnter；畫面接受放下（Effect 不為 None）時才 DragDrop。</summary>
     Public Sub 拖放(框 As Control, 路徑 As String)
-        Dim 資料 As New DataObject(DataFormats.FileDrop, New String() {路徑})
-        呼叫(框, "OnDragEnter", New DragEventArgs(資料, 0, 0, 0, DragDropEffects.All, DragDropEffects.None))
-        呼叫(框, "OnDragDrop", New DragEventArgs(資料, 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy))
+        Dim 拖入 As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {路徑}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+        呼叫(框, "OnDragEnter", 拖入)
+        If 拖入.Effect <> DragDropEffects.None Then 呼叫(框, "OnDragDrop", New DragEventArgs(拖入.Data, 0, 0, 0, DragDropEffects.All, 拖入.Effect))
     End Sub
 
     ''' <summary>執行 開啟（其中 ShowDialog 開出 T），在 T 的訊息迴圈內執行 步驟 後關閉 T；步驟的例外在返回後拋出。</summary>

@@ -46,6 +46,7 @@ Public Class 一般物料請購單一覽表測試
         Assert.AreEqual({"筆:20.00", "紙:50.00"}, 支付.Rows.Cast(Of DataRow).Select(Function(r) r("用途") & ":" & Format(r("金額"), "0.00")))
         f.轉請款_bt.PerformClick()
         Assert.That(對話框.訊息, Has.Member("該請購單已轉請款"))
+        f.Close()
         登入.管理員().零用金支付申請ToolStripMenuItem1.PerformClick()
         Dim 零用金 = Global.JALRORIA.My.MyProject.Forms.零用金支付申請
         零用金.帳本名稱_cb.Text = 帳名

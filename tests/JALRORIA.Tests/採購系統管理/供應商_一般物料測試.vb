@@ -71,8 +71,6 @@ Public Class 供應商_一般物料測試
     Public Sub 列印供應商資料表到Excel()
         Dim 編號 = 既有供應商("印表公司")
         Dim f = 開啟()
-        Dim mc = Global.JALRORIA.My.MyProject.Forms.JALRORIA.Controls.OfType(Of MdiClient).First
-        Console.WriteLine("MDI " & String.Join(",", mc.Controls.Cast(Of Control).Select(Function(x) x.GetType.Name & ":" & x.IsDisposed & ":" & x.Visible)))
         在對話中(Of 列印_供應商資料表)(Sub() f.列印_bt.PerformClick(), Sub(p) p.Button11.PerformClick())
         Dim 表 = 最新活頁簿().ActiveSheet
         Dim 列 = Enumerable.Range(3, 1000).First(Function(r) 表.Cells(r, 1).Value IsNot Nothing AndAlso 表.Cells(r, 1).Value.ToString = 編號)

@@ -1,26 +1,5 @@
-''' <summary>採購、人事與品保測試的基底類別：Mono 重畫已釋放畫面的處理、列出表格欄值、拖入檔案、放檔到 FTP、造員工與單據。</summary>
+''' <summary>採購、人事與品保測試的基底類別：列出表格欄值、拖入檔案、放檔到 FTP、造員工與單據。</summary>
 Public MustInherit Class 採購人事測試
-    Shared Sub New()
-        AddHandler Application.ThreadException, AddressOf 執行緒例外
-    End Sub
-
-    ''' <summary>Mono 會替已釋放的畫面送出重畫而擲出 ObjectDisposedException；未處理時 Mono 呼叫 Application.Exit，
-    ''' 關掉正開著的對話框，略過不管又會卡在重畫佇列。這裡清掉已無控制項的視窗的待重畫狀態後繼續；其他例外照常擲出。</summary>
-    Private Shared Sub 執行緒例外(sender As Object, e As Threading.ThreadExceptionEventArgs)
-        If Not TypeOf e.Exception Is ObjectDisposedException Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Exception).Throw()
-        Dim 旗標 = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
-        Dim 類別 = GetType(Control).Assembly.GetType("System.Windows.Forms.Hwnd")
-        Dim 全部 = CType(類別.GetField("windows", 旗標).GetValue(Nothing), Collections.Hashtable)
-        For Each 視窗 In 全部.Values.Cast(Of Object).Distinct.ToList
-            Dim 控制項 = Control.FromHandle(CType(類別.GetProperty("Handle", 旗標).GetValue(視窗), IntPtr))
-            If 控制項 IsNot Nothing AndAlso Not 控制項.IsDisposed Then Continue For
-            類別.GetField("expose_pending", 旗標).SetValue(視窗, False)
-            類別.GetField("nc_expose_pending", 旗標).SetValue(視窗, False)
-            Dim 佇列 = 類別.GetProperty("Queue", 旗標).GetValue(視窗)
-            If 佇列 IsNot Nothing Then 佇列.Paint.Remove(視窗)
-        Next
-    End Sub
-
     Protected Shared Function 列值(表格 As DataGridView, 欄 As String) As List(Of String)
         Return 表格.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(欄).Value.ToString).ToList
     End Function

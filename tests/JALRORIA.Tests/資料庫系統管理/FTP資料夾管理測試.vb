@@ -4,8 +4,6 @@ Public Class FTP資料夾管理測試
     <TearDown>
     Public Sub 關閉()
         Global.JALRORIA.My.MyProject.Forms.FTP資料夾管理.Close()
-        Application.DoEvents()
-        Global.JALRORIA.My.MyProject.Forms.FTP資料夾管理 = Nothing
         對話框.清除()
     End Sub
 

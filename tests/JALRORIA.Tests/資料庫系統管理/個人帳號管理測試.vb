@@ -13,8 +13,6 @@ Public Class 個人帳號管理測試
     <TearDown>
     Public Sub 關閉()
         Global.JALRORIA.My.MyProject.Forms.個人帳號管理.Close()
-        Application.DoEvents()
-        Global.JALRORIA.My.MyProject.Forms.個人帳號管理 = Nothing
         Global.JALRORIA.My.MyProject.Forms.JALRORIA.Close()
         對話框.清除()
     End Sub

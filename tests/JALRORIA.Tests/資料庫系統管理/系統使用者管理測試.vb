@@ -4,8 +4,6 @@ Public Class 系統使用者管理測試
     <TearDown>
     Public Sub 關閉()
         Global.JALRORIA.My.MyProject.Forms.系統使用者管理.Close()
-        Application.DoEvents()
-        Global.JALRORIA.My.MyProject.Forms.系統使用者管理 = Nothing
         對話框.清除()
     End Sub
 

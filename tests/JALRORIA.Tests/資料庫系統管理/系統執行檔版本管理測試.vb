@@ -4,8 +4,6 @@ Public Class 系統執行檔版本管理測試
     <TearDown>
     Public Sub 關閉()
         Global.JALRORIA.My.MyProject.Forms.系統執行檔版本管理.Close()
-        Application.DoEvents()
-        Global.JALRORIA.My.MyProject.Forms.系統執行檔版本管理 = Nothing
         測試環境.執行("UPDATE 版本號管理 SET 系統認證版本號 = @P1", 版本)
         對話框.清除()
     End Sub

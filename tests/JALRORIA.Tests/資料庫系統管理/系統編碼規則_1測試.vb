@@ -4,8 +4,6 @@ Public Class 系統編碼規則_1測試
     <TearDown>
     Public Sub 關閉()
         Global.JALRORIA.My.MyProject.Forms.系統編碼規則_1.Close()
-        Application.DoEvents()
-        Global.JALRORIA.My.MyProject.Forms.系統編碼規則_1 = Nothing
         對話框.清除()
     End Sub
 

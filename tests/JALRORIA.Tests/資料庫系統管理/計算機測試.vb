@@ -4,8 +4,6 @@ Public Class 計算機測試
     <TearDown>
     Public Sub 關閉()
         Global.JALRORIA.My.MyProject.Forms.計算機.Close()
-        Application.DoEvents()
-        Global.JALRORIA.My.MyProject.Forms.計算機 = Nothing
     End Sub
 
     Private Function 按(ParamArray 鍵() As String) As String
