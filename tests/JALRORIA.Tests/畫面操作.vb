@@ -15,6 +15,11 @@ Public Module 畫面操作
         Return 列.Index
     End Function
 
+    ''' <summary>表格中 欄 的每一列的值（文字）。</summary>
+    Public Function 欄值(表格 As DataGridView, 欄 As String) As List(Of String)
+        Return 表格.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(欄).Value.ToString).ToList
+    End Function
+
     ''' <summary>執行控制項受保護的事件方法（如 OnCellClick、OnDragDrop），例外原樣拋出。</summary>
     Public Sub 呼叫(控制項 As Control, 方法 As String, 參數 As EventArgs)
         Try

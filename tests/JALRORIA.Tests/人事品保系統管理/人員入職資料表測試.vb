@@ -31,7 +31,7 @@ Public Class 人員入職資料表測試
         Dim f = 開啟()
         點選列(f.未建檔_dgv, "系統登入姓名", 姓名)
         f.姓名_tb.Text = "陳新人"
-        拖入檔案(f.檔案名稱_tb, 檔)
+        拖放(f.檔案名稱_tb, 檔)
         Assert.AreEqual(Path.GetFileName(檔), f.檔案名稱_tb.Text)
         f.人事資料建檔_bt.PerformClick()
         Dim 列 = 人事資料(姓名).Rows(0)
@@ -39,7 +39,7 @@ Public Class 人員入職資料表測試
         Assert.AreEqual(圖檔(), 列("人事表圖片"))
         Assert.AreEqual(列("員工編號"), 測試環境.查詢("SELECT 員工編號 FROM 使用者權限管理表 WHERE 姓名 = @P1", 姓名).Rows(0)(0))
         Assert.IsFalse(File.Exists(檔))
-        Assert.That(列值(f.在職人員_dgv, "系統登入姓名"), Has.Member(姓名))
+        Assert.That(欄值(f.在職人員_dgv, "系統登入姓名"), Has.Member(姓名))
     End Sub
 
     <Test>
@@ -49,7 +49,7 @@ Public Class 人員入職資料表測試
         Dim f = 開啟()
         點選列(f.未建檔_dgv, "系統登入姓名", 姓名)
         f.姓名_tb.Text = "文件"
-        拖入檔案(f.檔案名稱_tb, 檔)
+        拖放(f.檔案名稱_tb, 檔)
         f.人事資料建檔_bt.PerformClick()
         Assert.AreEqual(0, 人事資料(姓名).Rows.Count)
         Assert.IsFalse(File.Exists(檔))
@@ -63,7 +63,7 @@ Public Class 人員入職資料表測試
         Dim 檔 = 放入FTP(14, 唯一("p") & ".png", 圖檔(Color.Blue))
         Dim f = 開啟()
         點選列(f.在職人員_dgv, "系統登入姓名", 姓名)
-        拖入檔案(f.檔案名稱_tb, 檔)
+        拖放(f.檔案名稱_tb, 檔)
         f.人事資料圖片修改存檔_bt.PerformClick()
         Assert.AreEqual(圖檔(Color.Blue), 人事資料(姓名).Rows(0)("人事表圖片"))
         Assert.IsFalse(File.Exists(檔))
@@ -81,6 +81,6 @@ Public Class 人員入職資料表測試
         f.DateTimePicker2.Value = New Date(2024, 6, 30)
         f.日期確定_bt.PerformClick()
         Assert.AreEqual("2024/06/30", 人事資料(姓名).Rows(0)("離職日期"))
-        Assert.That(列值(f.在職人員_dgv, "系統登入姓名"), Has.No.Member(姓名))
+        Assert.That(欄值(f.在職人員_dgv, "系統登入姓名"), Has.No.Member(姓名))
     End Sub
 End Class

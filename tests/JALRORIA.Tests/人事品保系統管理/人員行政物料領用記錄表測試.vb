@@ -56,7 +56,7 @@ Public Class 人員行政物料領用記錄表測試
             f.新增_bt.PerformClick()
         Next
         f.篩選_ch.Checked = True
-        Assert.AreEqual({乙}, 列值(f.紀錄_dgv, "物料"))
+        Assert.AreEqual({乙}, 欄值(f.紀錄_dgv, "物料"))
         f.刪除_bt.PerformClick()
         Assert.That(對話框.訊息, Has.Member("未選擇需要刪除的資料"))
         點選列(f.紀錄_dgv, "物料", 乙)

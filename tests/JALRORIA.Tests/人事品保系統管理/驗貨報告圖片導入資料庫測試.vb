@@ -32,9 +32,9 @@ Public Class 驗貨報告圖片導入資料庫測試
         Dim f = 開啟()
         對話框.回答(單)
         f.查詢_bt.PerformClick()
-        Assert.AreEqual({單}, 列值(f.主表單_dgv, "客戶訂單號"))
+        Assert.AreEqual({單}, 欄值(f.主表單_dgv, "客戶訂單號"))
         點選列(f.主表單_dgv, "客戶訂單號", 單)
-        拖入檔案(f.檔案名稱_tb, 檔)
+        拖放(f.檔案名稱_tb, 檔)
         f.確認儲存_bt.PerformClick()
         Dim 列 = 報告(單).Rows.Cast(Of DataRow).Single
         Assert.That(列("驗貨報告編號").ToString, Does.Match("^QC\d{8}$"))
@@ -43,7 +43,7 @@ Public Class 驗貨報告圖片導入資料庫測試
         Dim 單列 = 測試環境.查詢("SELECT 驗貨報告圖片, 驗報圖庫, 驗貨時間 FROM 訂單控制表 WHERE 客戶訂單號 = @P1", 單).Rows(0)
         Assert.AreEqual({列("驗貨報告編號"), "BRINOMEX-PIC-01", Format(Today, "yyyy/MM/dd")}, 單列.ItemArray)
         Assert.IsFalse(File.Exists(檔))
-        Assert.That(列值(f.主表單_dgv, "客戶訂單號"), Has.No.Member(單))
+        Assert.That(欄值(f.主表單_dgv, "客戶訂單號"), Has.No.Member(單))
     End Sub
 
     <Test>
@@ -53,12 +53,12 @@ Public Class 驗貨報告圖片導入資料庫測試
         Dim 圖 = 放入FTP(13, 唯一("r") & ".png", 圖檔()), 非圖 = 放入FTP(13, 唯一("r") & ".pdf", New Byte() {1})
         Dim f = 開啟()
         點選列(f.主表單_dgv, "客戶訂單號", 重複)
-        拖入檔案(f.檔案名稱_tb, 圖)
+        拖放(f.檔案名稱_tb, 圖)
         f.確認儲存_bt.PerformClick()
         Assert.That(對話框.訊息, Has.Member("資料重複，請從新輸入或檢查"))
         Assert.IsTrue(File.Exists(圖))
         點選列(f.主表單_dgv, "客戶訂單號", 文件)
-        拖入檔案(f.檔案名稱_tb, 非圖)
+        拖放(f.檔案名稱_tb, 非圖)
         f.確認儲存_bt.PerformClick()
         Assert.AreEqual(0, 報告(文件).Rows.Count)
         Assert.IsFalse(File.Exists(非圖))

@@ -37,7 +37,7 @@ Public Class 驗貨報告資料庫測試
         Dim f = 開啟()
         對話框.回答(單)
         f.查詢_bt.PerformClick()
-        Assert.AreEqual({編號}, 列值(f.主表單_dgv, "驗貨報告編號"))
+        Assert.AreEqual({編號}, 欄值(f.主表單_dgv, "驗貨報告編號"))
     End Sub
 
     <Test>
@@ -59,7 +59,7 @@ Public Class 驗貨報告資料庫測試
         Dim f = 開啟()
         Dim 檔 = 放入FTP(13, 唯一("r") & ".png", 圖檔(Color.Green))
         點選列(f.主表單_dgv, "驗貨報告編號", 編號)
-        拖入檔案(f.檔案名稱_tb, 檔)
+        拖放(f.檔案名稱_tb, 檔)
         f.圖片修改存檔_bt.PerformClick()
         Assert.AreEqual(圖檔(Color.Green), 測試環境.查詢("SELECT 驗貨報告 FROM [BRINOMEX-PIC-01].dbo.驗貨報告圖庫 WHERE 驗貨報告編號 = @P1", 編號).Rows(0)(0))
         Assert.IsFalse(File.Exists(檔))

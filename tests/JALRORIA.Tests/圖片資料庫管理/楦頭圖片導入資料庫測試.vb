@@ -27,7 +27,7 @@ Public Class 楦頭圖片導入資料庫測試
         點選列(畫面.表單_dgv, "楦頭編號", 楦頭)
         Dim 內容 = 圖檔(Color.Red)
         Dim 路徑 = 放入FTP資料夾(13, 楦頭 & ".png", 內容)
-        拖入檔案(畫面.檔案名稱_tb, 路徑)
+        拖放(畫面.檔案名稱_tb, 路徑)
         畫面.確認儲存_bt.PerformClick()
         Dim 圖 = 測試環境.查詢("SELECT 楦頭圖片編號, 楦頭圖片 FROM 楦頭圖片庫 WHERE 楦頭編號 = @P1", 楦頭).Rows.Cast(Of DataRow).Single
         Assert.That(圖(1), [Is].EqualTo(內容))
@@ -41,7 +41,7 @@ Public Class 楦頭圖片導入資料庫測試
         Dim 楦頭 = 清單.Last(Function(x) x.StartsWith("H5I-"))
         測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號) VALUES (@P1, N'')", 楦頭)
         點選列(畫面.表單_dgv, "楦頭編號", 楦頭)
-        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5重複.png", 圖檔(Color.Red)))
+        拖放(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5重複.png", 圖檔(Color.Red)))
         畫面.確認儲存_bt.PerformClick()
         Assert.That(對話框.訊息, [Is].EqualTo({"資料重複，請從新輸入或檢查"}))
         Assert.That(測試環境.查詢("SELECT 1 FROM 楦頭圖片庫 WHERE 楦頭編號 = @P1", 楦頭).Rows.Count, [Is].EqualTo(1))
@@ -57,7 +57,7 @@ Public Class 楦頭圖片導入資料庫測試
         模擬點按(畫面.特殊模式_ch)
         Assert.That(畫面.楦頭編號_tb.Enabled, [Is].True)
         畫面.楦頭編號_tb.Text = "WL003"
-        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5參考.png", 圖檔(Color.Blue)))
+        拖放(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5參考.png", 圖檔(Color.Blue)))
         畫面.確認儲存_bt.PerformClick()
         Assert.That(測試環境.查詢("SELECT 楦頭圖片編號 FROM 楦頭圖片庫 WHERE 楦頭編號 = N'WL003'").Rows.Count, [Is].EqualTo(1))
     End Sub

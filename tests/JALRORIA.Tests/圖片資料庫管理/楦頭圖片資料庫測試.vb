@@ -41,7 +41,7 @@ Public Class 楦頭圖片資料庫測試
         點選列(畫面.主表單_dgv, "楦頭編號", "H5P-2")
         Dim 新圖 = 圖檔(Color.Yellow)
         Dim 路徑 = 放入FTP資料夾(13, "h5楦替換.png", 新圖)
-        拖入檔案(畫面.檔案名稱_tb, 路徑)
+        拖放(畫面.檔案名稱_tb, 路徑)
         畫面.圖片修改存檔_bt.PerformClick()
         Assert.That(測試環境.查詢("SELECT 楦頭圖片 FROM 楦頭圖片庫 WHERE 楦頭圖片編號 = N'SP90000202'").Rows(0)(0), [Is].EqualTo(新圖))
         Assert.That(File.Exists(路徑), [Is].False)

@@ -64,7 +64,7 @@ Public Class 鞋型圖片資料庫測試
         點選列(畫面.主表單_dgv, "圖片編號", "PN90000101")
         Dim 新圖 = 圖檔(Color.Yellow)
         Dim 路徑 = 放入FTP資料夾(1, "h5替換.png", 新圖)
-        拖入檔案(畫面.檔案名稱_tb, 路徑)
+        拖放(畫面.檔案名稱_tb, 路徑)
         畫面.圖片修改存檔_bt.PerformClick()
         Assert.That(File.Exists(路徑), [Is].True)
         畫面.修改前確認_ch.Checked = True

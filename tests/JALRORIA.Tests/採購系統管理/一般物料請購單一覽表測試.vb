@@ -21,8 +21,8 @@ Public Class 一般物料請購單一覽表測試
         Dim 未核 = 請購單("")
         Dim f = 開啟()
         點選列(f.已審核_dgv, "請購單號", 單號)
-        Assert.That(列值(f.已審核_dgv, "請購單號"), Has.No.Member(未核))
-        Assert.AreEqual({"20.00", "50.00"}, 列值(f.明細_dgv, "金額").Select(Function(x) Format(CDec(x), "0.00")))
+        Assert.That(欄值(f.已審核_dgv, "請購單號"), Has.No.Member(未核))
+        Assert.AreEqual({"20.00", "50.00"}, 欄值(f.明細_dgv, "金額").Select(Function(x) Format(CDec(x), "0.00")))
         f.已採購_bt.PerformClick()
         Assert.AreEqual(True, 請購單控制表(單號).Rows(0)("已採購"))
         f.已採購_bt.PerformClick()
@@ -50,6 +50,6 @@ Public Class 一般物料請購單一覽表測試
         登入.管理員().零用金支付申請ToolStripMenuItem1.PerformClick()
         Dim 零用金 = Global.JALRORIA.My.MyProject.Forms.零用金支付申請
         零用金.帳本名稱_cb.Text = 帳名
-        Assert.That(列值(零用金.一級未審核_dgv, "流水號"), Has.Member(零用金單號))
+        Assert.That(欄值(零用金.一級未審核_dgv, "流水號"), Has.Member(零用金單號))
     End Sub
 End Class

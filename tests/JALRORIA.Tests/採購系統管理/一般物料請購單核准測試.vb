@@ -24,7 +24,7 @@ Public Class 一般物料請購單核准測試
         Assert.AreEqual(2, f.明細_dgv.Rows.Count)
         f.請購單核准_bt.PerformClick()
         Assert.AreEqual("系統管理員", 請購單控制表(單號).Rows(0)("核准人"))
-        Assert.That(列值(f.未審核_dgv, "請購單號"), Has.No.Member(單號))
+        Assert.That(欄值(f.未審核_dgv, "請購單號"), Has.No.Member(單號))
     End Sub
 
     <Test>
@@ -37,6 +37,6 @@ Public Class 一般物料請購單核准測試
         Assert.AreEqual("", 請購單控制表(單號).Rows(0)("核准人"))
         f.請購單作廢_bt.PerformClick()
         Assert.AreEqual("作廢-系統管理員", 請購單控制表(單號).Rows(0)("核准人"))
-        Assert.That(列值(f.作廢_dgv, "請購單號"), Has.Member(單號))
+        Assert.That(欄值(f.作廢_dgv, "請購單號"), Has.Member(單號))
     End Sub
 End Class

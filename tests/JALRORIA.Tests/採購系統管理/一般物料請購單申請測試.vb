@@ -31,7 +31,7 @@ Public Class 一般物料請購單申請測試
         Assert.AreEqual({"01", "02"}, 行.Rows.Cast(Of DataRow).Select(Function(r) r("項次").ToString))
         Assert.AreEqual("原子筆", 行.Rows(0)("品名"))
         Assert.AreEqual(37.5D, CDec(行.Rows(0)("數量")) * CDec(行.Rows(0)("單價")))
-        Assert.That(列值(f.未審核_dgv, "請購單號"), Has.Member(單號))
+        Assert.That(欄值(f.未審核_dgv, "請購單號"), Has.Member(單號))
         f.Close()
         Assert.AreEqual(1, 請購單控制表(單號).Rows.Count)
     End Sub
@@ -79,6 +79,6 @@ Public Class 一般物料請購單申請測試
         f.刪除1_bt.PerformClick()
         Assert.AreEqual(0, 請購單控制表(單號).Rows.Count)
         Assert.AreEqual(0, 請購單明細(單號).Rows.Count)
-        Assert.That(列值(f.未審核_dgv, "請購單號"), Has.No.Member(單號))
+        Assert.That(欄值(f.未審核_dgv, "請購單號"), Has.No.Member(單號))
     End Sub
 End Class

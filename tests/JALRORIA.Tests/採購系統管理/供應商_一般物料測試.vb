@@ -34,7 +34,7 @@ Public Class 供應商_一般物料測試
         Assert.AreEqual("辦公用品", 列("廠商"))
         Assert.AreEqual("02-3333", 列("公司傳真3"))
         Assert.AreEqual("王先生", 列("聯繫人1"))
-        Assert.That(列值(f.主表單_dgv, "供應商編碼"), Has.Member("GS90000"))
+        Assert.That(欄值(f.主表單_dgv, "供應商編碼"), Has.Member("GS90000"))
     End Sub
 
     <Test>
@@ -44,7 +44,7 @@ Public Class 供應商_一般物料測試
         Dim f = 開啟()
         對話框.回答(關鍵字)
         f.搜尋_bt.PerformClick()
-        Assert.AreEqual({編號}, 列值(f.主表單_dgv, "供應商編碼"))
+        Assert.AreEqual({編號}, 欄值(f.主表單_dgv, "供應商編碼"))
         點選列(f.主表單_dgv, "供應商編碼", 編號)
         f.供應商簡稱_tb.Text = "文具批發" : f.聯繫人2信箱_tb.Text = "c@x.tw"
         f.修改_bt.PerformClick()

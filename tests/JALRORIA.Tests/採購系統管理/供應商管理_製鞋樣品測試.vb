@@ -37,7 +37,7 @@ Public Class 供應商管理_製鞋樣品測試
         Assert.AreEqual("大底廠", 列("公司傳真3"))
         Assert.AreEqual("b@x.tw", 列("聯繫人2郵箱"))
         Assert.AreEqual(False, 列("停用"))
-        Assert.That(列值(f.主表單_dgv, "廠商"), Has.Member(簡稱))
+        Assert.That(欄值(f.主表單_dgv, "廠商"), Has.Member(簡稱))
     End Sub
 
     <Test>
@@ -72,7 +72,7 @@ Public Class 供應商管理_製鞋樣品測試
         Assert.AreEqual(1, 供應商(空名).Rows.Count)
         f.刪除_bt.PerformClick()
         Assert.AreEqual(0, 供應商(空名).Rows.Count)
-        Assert.That(列值(f.主表單_dgv, "供應商編碼"), Has.No.Member(空))
+        Assert.That(欄值(f.主表單_dgv, "供應商編碼"), Has.No.Member(空))
     End Sub
 
     <Test>
@@ -82,7 +82,7 @@ Public Class 供應商管理_製鞋樣品測試
         Dim f = 開啟()
         對話框.回答(關鍵字)
         f.搜尋_bt.PerformClick()
-        Assert.AreEqual({中}, 列值(f.主表單_dgv, "供應商編碼"))
+        Assert.AreEqual({中}, 欄值(f.主表單_dgv, "供應商編碼"))
         點選列(f.主表單_dgv, "供應商編碼", 中)
         Assert.AreEqual("面料廠", f.廠商類別_cb.Text)
     End Sub

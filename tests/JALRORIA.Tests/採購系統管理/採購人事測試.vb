@@ -1,14 +1,5 @@
 ''' <summary>採購、人事與品保測試的基底類別：列出表格欄值、拖入檔案、放檔到 FTP、造員工與單據。</summary>
 Public MustInherit Class 採購人事測試
-    Protected Shared Function 列值(表格 As DataGridView, 欄 As String) As List(Of String)
-        Return 表格.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(欄).Value.ToString).ToList
-    End Function
-
-    ''' <summary>把 路徑 的檔案拖到文字框上：只有 DragEnter，因為這些畫面的 DragEnter 不接受放下（Effect 為 None），DragDrop 不會發生。</summary>
-    Protected Shared Sub 拖入檔案(框 As TextBox, 路徑 As String)
-        畫面操作.呼叫(框, "OnDragEnter", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {路徑}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None))
-    End Sub
-
     Private Shared ReadOnly 亂數 As New Random
 
     ''' <summary>新增一位在職員工（帳號與附照片的人事資料），回傳員工編號；姓名即系統登入姓名。</summary>

@@ -20,7 +20,7 @@ Public Class 樣品物料調料單一覽表測試
         Dim 單號 = 調料單(簽, 調料供應商("大底廠"))
         Dim 未核 = 調料單("", 調料供應商("大底廠"))
         Dim f = 開啟()
-        Assert.That(列值(f.清單_dgv, "調料單號"), Has.No.Member(未核))
+        Assert.That(欄值(f.清單_dgv, "調料單號"), Has.No.Member(未核))
         點選列(f.清單_dgv, "調料單號", 單號)
         Assert.AreEqual(2, f.明細_dgv.Rows.Count)
         Assert.IsNotNull(f.PictureBox1.Image)

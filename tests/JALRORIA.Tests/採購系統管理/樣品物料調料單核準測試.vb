@@ -31,7 +31,7 @@ Public Class 樣品物料調料單核準測試
         f.核准_bt.PerformClick()
         Dim 頭 = 調料單抬頭(單號).Rows(0)
         Assert.AreEqual({簽, 驗證碼}, {頭("核准簽名"), 頭("驗證碼")})
-        Assert.That(列值(f.清單_dgv, "調料單號"), Has.No.Member(單號))
+        Assert.That(欄值(f.清單_dgv, "調料單號"), Has.No.Member(單號))
     End Sub
 
     <Test>

@@ -37,7 +37,7 @@ Public Class 樣品物料調料單申請測試
         Dim 行 = 調料單明細(單號)
         Assert.AreEqual({"01", "02"}, 行.Rows.Cast(Of DataRow).Select(Function(r) r("項次").ToString))
         Assert.AreEqual(10D, CDec(行.Rows(0)("數量")) * CDec(行.Rows(0)("單價")))
-        Assert.That(列值(f.清單_dgv, "調料單號"), Has.Member(單號))
+        Assert.That(欄值(f.清單_dgv, "調料單號"), Has.Member(單號))
         f.Close()
         Assert.AreEqual(1, 調料單抬頭(單號).Rows.Count)
     End Sub
@@ -75,7 +75,7 @@ Public Class 樣品物料調料單申請測試
         Dim f = 開啟()
         對話框.回答(單號)
         f.搜尋_bt.PerformClick()
-        Assert.AreEqual({單號}, 列值(f.清單_dgv, "調料單號"))
+        Assert.AreEqual({單號}, 欄值(f.清單_dgv, "調料單號"))
         點選列(f.清單_dgv, "調料單號", 單號)
         Assert.AreEqual("張三", f.提取人_cb.Text)
         f.修改_bt.PerformClick()

@@ -50,7 +50,7 @@ Public Class 模具開發控制表測試
         畫面.尺寸_tb.Text = "9"
         Dim 內容 = 圖檔(Color.Red)
         Dim 路徑 = 放入FTP資料夾(13, "h5模具.png", 內容)
-        拖入檔案(畫面.檔案名稱_tb, 路徑)
+        拖放(畫面.檔案名稱_tb, 路徑)
         畫面.儲存新增_bt.PerformClick()
         Dim 列 = 測試環境.查詢("SELECT 模具開發單號, 模具廠, 大底廠, 制表, 制表日期, 圖片 FROM 模具開發控制表 WHERE 模具編號 = N'H5MOLD-1'").Rows.Cast(Of DataRow).Single
         Assert.That({列(0), 列(1), 列(2), 列(3), 列(4)}, [Is].EqualTo({畫面.模具開發單編碼_tb.Text, "H5模具廠", "H5大底廠", "系統管理員", Format(Today, "yyyy/MM/dd")}))
@@ -72,7 +72,7 @@ Public Class 模具開發控制表測試
         畫面.模具編號_tb.Text = "H5MOLD-D"
         畫面.參考漾鞋編號_tb.Text = "R"
         畫面.尺寸_tb.Text = "9"
-        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5重複模具.png", 圖檔(Color.Red)))
+        拖放(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5重複模具.png", 圖檔(Color.Red)))
         畫面.儲存新增_bt.PerformClick()
         Assert.That(對話框.訊息.Last, [Is].EqualTo("資料重複，不予許新建"))
         Assert.That(測試環境.查詢("SELECT 1 FROM 模具開發控制表 WHERE 模具編號 = N'H5MOLD-D'").Rows.Count, [Is].EqualTo(1))
@@ -98,7 +98,7 @@ Public Class 模具開發控制表測試
         建立模具("MD90000003", "H5MOLD-F")
         Dim 新圖 = 圖檔(Color.Yellow)
         Dim 路徑 = 放入FTP資料夾(13, "h5模具替換.png", 新圖)
-        拖入檔案(畫面.檔案名稱_tb, 路徑)
+        拖放(畫面.檔案名稱_tb, 路徑)
         畫面.圖片修改存檔_bt.PerformClick()
         Assert.That(測試環境.查詢("SELECT 圖片 FROM 模具開發控制表 WHERE 模具開發單號 = N'MD90000003'").Rows(0)(0), [Is].EqualTo(新圖))
         Assert.That(File.Exists(路徑), [Is].False)

@@ -35,10 +35,6 @@ Public Module 製鞋畫面操作
         呼叫(控制項, "OnClick", EventArgs.Empty)
     End Sub
 
-    Public Sub 拖入檔案(框 As TextBox, 路徑 As String)
-        呼叫(框, "OnDragEnter", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {路徑}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None))
-    End Sub
-
     ''' <summary>把檔案放進 FTP 的 AA(編號) 資料夾（如同使用者上傳），回傳本機路徑。</summary>
     Public Function 放入FTP資料夾(編號 As Integer, 檔名 As String, 內容 As Byte()) As String
         Dim 路徑 = Path.Combine(測試環境.FTP資料夾, AA(編號), 檔名)

@@ -46,7 +46,7 @@ Public Class 鞋樣素描控制表測試
         選擇楦頭模具型體("H5S-LAST-01")
         Dim 內容 = 圖檔(Color.Red)
         Dim 路徑 = 放入FTP資料夾(13, "h5素描.png", 內容)
-        拖入檔案(畫面.檔案名稱_tb, 路徑)
+        拖放(畫面.檔案名稱_tb, 路徑)
         畫面.儲存新增_bt.PerformClick()
         Dim 列 = 測試環境.查詢("SELECT 品牌, 楦頭編號, 模具編號, 型體名稱, 圖片 FROM 鞋樣素描圖控制表 WHERE 鞋樣素描圖編號 = @P1", 編號).Rows.Cast(Of DataRow).Single
         Assert.That({列(0), 列(1), 列(2), 列(3)}, [Is].EqualTo({"H5素客", "H5S-LAST", "H5S-MOLD", "素描一"}))
@@ -61,7 +61,7 @@ Public Class 鞋樣素描控制表測試
         畫面.品牌_cb.SelectedItem = "H5素客"
         選擇楦頭模具型體("H5S-LAST-02")
         畫面.型體名稱_tb.Text = "素描"
-        拖入檔案(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5素描重複.png", 圖檔(Color.Red)))
+        拖放(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5素描重複.png", 圖檔(Color.Red)))
         畫面.儲存新增_bt.PerformClick()
         Assert.That(對話框.訊息.Last, [Is].EqualTo("資料重複，無法新增。"))
     End Sub
@@ -84,7 +84,7 @@ Public Class 鞋樣素描控制表測試
         建立素描("SS91000003", "H5S-LAST-01")
         Dim 新圖 = 圖檔(Color.Yellow)
         Dim 路徑 = 放入FTP資料夾(13, "h5素描替換.png", 新圖)
-        拖入檔案(畫面.檔案名稱_tb, 路徑)
+        拖放(畫面.檔案名稱_tb, 路徑)
         畫面.圖片修改存檔_bt.PerformClick()
         Assert.That(測試環境.查詢("SELECT 圖片 FROM 鞋樣素描圖控制表 WHERE 鞋樣素描圖編號 = N'SS91000003'").Rows(0)(0), [Is].EqualTo(新圖))
         Assert.That(File.Exists(路徑), [Is].False)
