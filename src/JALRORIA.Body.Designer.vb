@@ -6,6 +6,7 @@ Partial Public Class JALRORIA
         screenWidth = Screen.PrimaryScreen.Bounds.Width
         screenHeight = Screen.PrimaryScreen.Bounds.Height
         ds = New DataSet
+        AddHandler Controls.OfType(Of MdiClient).First.ControlAdded, AddressOf 子畫面加入
     End Sub
 
     'Form 覆寫 Dispose 以清除元件清單。

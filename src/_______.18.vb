@@ -206,6 +206,8 @@ Public Class 零用金支付申請
             PA = 零用金單號_tb.Text
             SQL_財務單據刪除()
             conn.Close()
+            SQL_刪除零用金支付明細1()
+            conn.Close()
         End If
     End Sub
     ''' <summary>

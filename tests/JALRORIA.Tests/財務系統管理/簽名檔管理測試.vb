@@ -15,11 +15,11 @@ Public Class 簽名檔管理測試
 
     <Test>
     Public Sub 拖放FTP上的圖檔後存入簽名檔並刪除FTP檔()
+        Dim f = 開啟()
         Dim 檔名 = 唯一("sig") & ".png"
         Dim 檔案 = Path.Combine(測試環境.FTP資料夾, AA(1), 檔名)
         Dim 圖 = 圖檔()
         File.WriteAllBytes(檔案, 圖)
-        Dim f = 開啟()
         拖放(f.檔案名稱_tb, "/home/user/ftp/" & 檔名)
         Assert.AreEqual(檔名, f.檔案名稱_tb.Text)
         f.簽名檔持有人_cb.Text = "系統管理員"

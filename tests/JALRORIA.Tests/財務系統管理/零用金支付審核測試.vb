@@ -26,6 +26,8 @@ Public Class 零用金支付審核測試
         f.審核_bt.PerformClick()
         Assert.AreEqual("系統管理員", 單頭(單號)("審核人"))
         Assert.That(單號們(f.一級未審核_dgv), Has.No.Member(單號))
+        f.Close()
+        MsgBox("")
         登入.管理員().零用金支付核准ToolStripMenuItem3.PerformClick()
         Assert.That(單號們(Global.JALRORIA.My.MyProject.Forms.零用金支付核准.二級未核准_dgv), Has.Member(單號))
     End Sub

@@ -56,6 +56,7 @@ Public Class 零用金支付申請測試
         Assert.AreEqual("第三行", 明細(單號).Rows(1)("用途"))
         f.Close()
         Assert.IsNull(單頭(單號))
+        Assert.AreEqual(0, 明細(單號).Rows.Count)
     End Sub
 
     <Test>
