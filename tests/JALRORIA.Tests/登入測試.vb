@@ -1,7 +1,7 @@
 ''' <summary>從 LoginForm1 登入：管理員進入主選單；錯誤密碼、不明帳號、缺權限、版本不符。</summary>
 <TestFixture>
 Public Class 登入測試
-    <TearDown>
+    <SetUp, TearDown>
     Public Sub 登出()
         Dim 主畫面 = Global.JALRORIA.My.MyProject.Forms.JALRORIA
         If 主畫面.Visible Then 主畫面.Close()

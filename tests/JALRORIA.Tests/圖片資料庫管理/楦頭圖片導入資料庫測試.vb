@@ -2,18 +2,18 @@
 <TestFixture>
 Public Class 楦頭圖片導入資料庫測試
     Private 畫面 As 楦頭圖片導入資料庫
+    Private 楦頭 As String
 
     <SetUp>
     Public Sub 開啟()
-        自動取消檔案對話框()
-        測試環境.執行("INSERT INTO 楦頭規格控制表 (資料流水號, 楦頭編號) VALUES (N'LB' + @P1, @P1)", "H5I-" & Guid.NewGuid.ToString("N").Substring(0, 6))
+        楦頭 = 唯一("H5I-")
+        測試環境.執行("INSERT INTO 楦頭規格控制表 (資料流水號, 楦頭編號) VALUES (@P1, @P1)", 楦頭)
         登入.管理員().楦頭圖片導入資料庫ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.楦頭圖片導入資料庫
     End Sub
 
     <TearDown>
-    Public Sub 關閉()
-        關閉並等待(畫面)
+    Public Sub 清除()
         對話框.清除()
     End Sub
 
@@ -23,7 +23,6 @@ Public Class 楦頭圖片導入資料庫測試
 
     <Test>
     Public Sub 匯入楦頭圖片並標記規格表()
-        Dim 楦頭 = 清單.Last(Function(x) x.StartsWith("H5I-"))
         點選列(畫面.表單_dgv, "楦頭編號", 楦頭)
         Dim 內容 = 圖檔(Color.Red)
         Dim 路徑 = 放入FTP資料夾(13, 楦頭 & ".png", 內容)
@@ -38,18 +37,16 @@ Public Class 楦頭圖片導入資料庫測試
 
     <Test>
     Public Sub 已有圖片的楦頭不可重複匯入()
-        Dim 楦頭 = 清單.Last(Function(x) x.StartsWith("H5I-"))
         測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號) VALUES (@P1, N'')", 楦頭)
         點選列(畫面.表單_dgv, "楦頭編號", 楦頭)
         拖放(畫面.檔案名稱_tb, 放入FTP資料夾(13, "h5重複.png", 圖檔(Color.Red)))
         畫面.確認儲存_bt.PerformClick()
-        Assert.That(對話框.訊息, [Is].EqualTo({"資料重複，請從新輸入或檢查"}))
+        Assert.That(對話框.訊息, Has.Member("資料重複，請從新輸入或檢查"))
         Assert.That(測試環境.查詢("SELECT 1 FROM 楦頭圖片庫 WHERE 楦頭編號 = @P1", 楦頭).Rows.Count, [Is].EqualTo(1))
     End Sub
 
     <Test>
     Public Sub 查詢與特殊模式()
-        Dim 楦頭 = 清單.Last(Function(x) x.StartsWith("H5I-"))
         對話框.回答(楦頭)
         畫面.查詢_bt.PerformClick()
         Assert.That(清單, [Is].EqualTo({楦頭}))

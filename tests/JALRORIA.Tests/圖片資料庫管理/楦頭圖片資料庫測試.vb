@@ -5,7 +5,6 @@ Public Class 楦頭圖片資料庫測試
 
     <SetUp>
     Public Sub 開啟()
-        自動取消檔案對話框()
         測試環境.執行("DELETE FROM 楦頭圖片庫 WHERE 楦頭編號 LIKE N'H5P-%'")
         測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'H5P-1', N'SP90000201', @P1), (N'H5P-2', N'SP90000202', @P1)", 圖檔(Color.Black))
         登入.管理員().楦頭圖片資料庫ToolStripMenuItem.PerformClick()
@@ -13,8 +12,7 @@ Public Class 楦頭圖片資料庫測試
     End Sub
 
     <TearDown>
-    Public Sub 關閉()
-        關閉並等待(畫面)
+    Public Sub 清除()
         對話框.清除()
     End Sub
 

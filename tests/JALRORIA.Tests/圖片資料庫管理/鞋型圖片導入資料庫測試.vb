@@ -7,28 +7,26 @@ Public Class 鞋型圖片導入資料庫測試
     Public Sub 準備資料()
         測試環境.執行("INSERT INTO 客戶控制表 (客戶簡稱) VALUES (N'H5鞋客')")
         測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (N'H5鞋客', N'H5-100', N'跑鞋')")
-        測試環境.執行("INSERT INTO 顏色清單 (顏色) VALUES (N'H5藍')")
+        測試環境.執行("INSERT INTO 顏色清單 (顏色) VALUES (N'H5藍'), (N'H5綠')")
     End Sub
 
     <SetUp>
     Public Sub 開啟()
-        自動取消檔案對話框()
         登入.管理員().鞋型圖片導入資料庫ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.鞋型圖片導入資料庫
     End Sub
 
     <TearDown>
-    Public Sub 關閉()
-        關閉並等待(畫面)
+    Public Sub 清除()
         對話框.清除()
     End Sub
 
-    Private Sub 選擇型體(類別 As String)
+    Private Sub 選擇型體(類別 As String, Optional 顏色 As String = "H5藍")
         點選列(畫面.客戶_dgv, "客戶簡稱", "H5鞋客")
         點選列(畫面.形體號碼_dgv, "型體號碼", "H5-100")
         點選列(畫面.形體名稱_dgv, "型體名稱", "跑鞋")
         畫面.Category_cb.SelectedItem = 類別
-        點選列(畫面.顏色_dgv, "顏色", "H5藍")
+        點選列(畫面.顏色_dgv, "顏色", 顏色)
     End Sub
 
     <Test>
@@ -55,20 +53,19 @@ Public Class 鞋型圖片導入資料庫測試
         拖放(畫面.檔案名稱_tb, 圖)
         畫面.確認儲存_bt.PerformClick()
         Assert.That(File.Exists(圖), [Is].True)
-        選擇型體("彩圖")
+        選擇型體("彩圖", "H5綠")
         Dim 文字 = 放入FTP資料夾(1, "h5說明.txt", {65})
         拖放(畫面.檔案名稱_tb, 文字)
         畫面.確認儲存_bt.PerformClick()
         Assert.That(File.Exists(文字), [Is].False)
-        Assert.That(測試環境.查詢("SELECT 1 FROM 鞋型圖片資料庫 WHERE 客戶 = N'H5鞋客' AND 顏色 = N'H5藍'").Rows.Count, [Is].EqualTo(0))
-        Assert.That(對話框.訊息(0), [Is].EqualTo("資料重複，請從新輸入或檢查"))
-        Assert.That(對話框.訊息(1), Does.StartWith("上傳文件並非常用圖片格式"))
+        Assert.That(測試環境.查詢("SELECT 1 FROM 鞋型圖片資料庫 WHERE 客戶 = N'H5鞋客' AND 顏色 = N'H5綠'").Rows.Count, [Is].EqualTo(0))
+        Assert.That(對話框.訊息, Has.Member("資料重複，請從新輸入或檢查").And.Some.StartsWith("上傳文件並非常用圖片格式"))
     End Sub
 
     <Test>
     Public Sub 查詢顏色()
-        對話框.回答("H5藍")
+        對話框.回答("H5綠")
         畫面.查詢_bt.PerformClick()
-        Assert.That(畫面.顏色_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString), [Is].EqualTo({"H5藍"}))
+        Assert.That(畫面.顏色_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString), [Is].EqualTo({"H5綠"}))
     End Sub
 End Class

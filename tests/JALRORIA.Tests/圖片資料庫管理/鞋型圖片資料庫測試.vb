@@ -5,7 +5,6 @@ Public Class 鞋型圖片資料庫測試
 
     <SetUp>
     Public Sub 開啟()
-        自動取消檔案對話框()
         測試環境.執行("DELETE FROM 鞋型圖片資料庫 WHERE 客戶 = N'H5庫客'")
         For Each 列 In {({"PN90000101", "彩圖"}), ({"PN90000102", "設計圖"})}
             測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 類別, 入圖者, 圖片編號, 圖片) VALUES (N'H5庫客', N'H5-200', N'休閒', N'黑', @P1, N'x', @P2, @P3)",
@@ -16,8 +15,7 @@ Public Class 鞋型圖片資料庫測試
     End Sub
 
     <TearDown>
-    Public Sub 關閉()
-        關閉並等待(畫面)
+    Public Sub 清除()
         對話框.清除()
     End Sub
 

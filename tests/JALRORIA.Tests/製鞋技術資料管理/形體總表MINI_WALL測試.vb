@@ -1,5 +1,3 @@
-Imports Excel = Microsoft.Office.Interop.Excel
-
 ''' <summary>形體總表MINI_WALL：建立主題、加入勾選的楦頭與素描、儲存選擇、刪除主題／楦頭／素描、列印 MINI WALL、編輯季節清單。</summary>
 <TestFixture>
 Public Class 形體總表MINI_WALL測試
@@ -14,28 +12,21 @@ Public Class 形體總表MINI_WALL測試
                   "(N'SS92000001', N'H5牆客', N'H5W-LAST', N'H5W-M', N'H5W-S', N'牆鞋', @P1), (N'SS92000002', N'H5牆客', N'H5W-LAST', N'H5W-M', N'H5W-S2', N'牆鞋二', @P1)", 圖檔(Color.Blue))
     End Sub
 
-    <SetUp>
-    Public Sub 開啟()
+    Private Sub 開啟()
         登入.管理員().形體總表MINIWALLToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.形體總表MINI_WALL
     End Sub
 
     <TearDown>
-    Public Sub 關閉()
-        關閉並等待(畫面)
+    Public Sub 清除()
         對話框.清除()
     End Sub
 
-    ''' <summary>建一面牆（楦頭 H5W-LAST 與兩張素描，選擇 未勾）並在畫面上選它。</summary>
-    Private Sub 建立牆(編號 As String)
+    ''' <summary>建一面牆（楦頭 H5W-LAST，製造 H5廠，素描 SS92000001 與 SS92000002；選 為楦頭與第一張素描的 選擇），開啟畫面並選它。</summary>
+    Private Sub 建立牆(編號 As String, Optional 選 As Integer = 0)
         測試環境.執行("INSERT INTO MINI_WALL_控制表 (MW編號, 季節, 品牌) VALUES (@P1, N'FW25', N'H5牆客')", 編號)
-        測試環境.執行("INSERT INTO MINI_WALL_明細表 (MW編號, 楦頭編號, 製造, 選擇) VALUES (@P1, N'H5W-LAST', N'', 0)", 編號)
-        測試環境.執行("INSERT INTO MINI_WALL_草圖明細 (MW編號, 楦頭編號, 鞋樣素描圖編號, 選擇) VALUES (@P1, N'H5W-LAST', N'SS92000001', 0), (@P1, N'H5W-LAST', N'SS92000002', 0)", 編號)
-        選牆(編號)
-    End Sub
-
-    Private Sub 選牆(編號 As String)
-        關閉並等待(畫面)
+        測試環境.執行("INSERT INTO MINI_WALL_明細表 (MW編號, 楦頭編號, 製造, 選擇) VALUES (@P1, N'H5W-LAST', N'H5廠', @P2)", 編號, 選)
+        測試環境.執行("INSERT INTO MINI_WALL_草圖明細 (MW編號, 楦頭編號, 鞋樣素描圖編號, 選擇) VALUES (@P1, N'H5W-LAST', N'SS92000001', @P2), (@P1, N'H5W-LAST', N'SS92000002', 0)", 編號, 選)
         開啟()
         點選列(畫面.清單_dgv, "MW編號", 編號)
         點選列(畫面.楦頭清單_dgv, "楦頭編號", "H5W-LAST")
@@ -47,6 +38,7 @@ Public Class 形體總表MINI_WALL測試
 
     <Test>
     Public Sub 建立MINIWALL並加入勾選的楦頭與素描()
+        開啟()
         畫面.季節_cb.SelectedItem = "FW25"
         畫面.品牌_cb.SelectedItem = "H5牆客"
         畫面.新增MINIWALL主題_bt.PerformClick()
@@ -64,6 +56,7 @@ Public Class 形體總表MINI_WALL測試
     <Test>
     Public Sub 未選楦頭或素描不加入()
         AASS = ""
+        開啟()
         畫面.新增楦頭_bt.PerformClick()
         畫面.品牌_cb.SelectedItem = "H5牆客"
         點選列(畫面.資料完備的楦頭清單_dgv, "楦頭編號", "H5W-LAST")
@@ -75,11 +68,11 @@ Public Class 形體總表MINI_WALL測試
     Public Sub 儲存楦頭與素描的選擇()
         建立牆("MW92000001")
         畫面.全部選擇_bt.PerformClick()
-        畫面.楦頭清單_dgv.Rows(0).Cells("製造").Value = "H5廠"
+        畫面.楦頭清單_dgv.Rows(0).Cells("製造").Value = "H5新廠"
         畫面.楦頭存檔_bt.PerformClick()
         畫面.全部選擇1_bt.PerformClick()
         畫面.鞋樣素描存檔_bt.PerformClick()
-        Assert.That(測試環境.查詢("SELECT 製造, 選擇 FROM MINI_WALL_明細表 WHERE MW編號 = N'MW92000001'").Rows(0).ItemArray, [Is].EqualTo({"H5廠", True}))
+        Assert.That(測試環境.查詢("SELECT 製造, 選擇 FROM MINI_WALL_明細表 WHERE MW編號 = N'MW92000001'").Rows(0).ItemArray, [Is].EqualTo({"H5新廠", True}))
         Assert.That(筆數("SELECT 1 FROM MINI_WALL_草圖明細 WHERE MW編號 = @P1 AND 選擇 = 1", "MW92000001"), [Is].EqualTo(2))
     End Sub
 
@@ -101,19 +94,17 @@ Public Class 形體總表MINI_WALL測試
 
     <Test>
     Public Sub 列印MINIWALL()
-        建立牆("MW92000003")
-        測試環境.執行("UPDATE MINI_WALL_明細表 SET 選擇 = 1, 製造 = N'H5廠' WHERE MW編號 = N'MW92000003'")
-        測試環境.執行("UPDATE MINI_WALL_草圖明細 SET 選擇 = 1 WHERE MW編號 = N'MW92000003' AND 鞋樣素描圖編號 = N'SS92000001'")
-        選牆("MW92000003")
+        建立牆("MW92000003", 1)
         畫面.列印_cb.Checked = True
         畫面.列印_bt.PerformClick()
-        Dim 表 As Excel.Worksheet = Excel.Application.Instances.Last.Workbooks(1).Worksheets(1)
+        Dim 表 = 最新活頁簿().Worksheets(1)
         Assert.That({表.Cells(1, 1).Value, 表.Cells(3, 2).Value, 表.Cells(8, 2).Value, 表.Cells(11, 2).Value, 表.Cells(14, 2).Value},
                     [Is].EqualTo({"H5牆客 - FW25 - MINI WALL", "H5廠", "牆楦", "H5W-S", "H5W-M"}))
     End Sub
 
     <Test>
     Public Sub 編輯季節清單()
+        開啟()
         在對話中(Of 清單修改)(Sub() 畫面.新增季節清單_bt.PerformClick(),
                           Sub(清單)
                               清單.TextBox1.Text = "H5季"

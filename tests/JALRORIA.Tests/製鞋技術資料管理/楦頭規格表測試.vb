@@ -8,28 +8,24 @@ Public Class 楦頭規格表測試
         測試環境.執行("INSERT INTO 楦頭縮寫管理 (縮寫) VALUES (N'HA')")
     End Sub
 
-    <SetUp>
-    Public Sub 開啟()
-        自動取消檔案對話框()
+    Private Sub 開啟()
         登入.管理員().楦頭規格表ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.楦頭規格表
     End Sub
 
     <TearDown>
-    Public Sub 關閉()
-        關閉並等待(畫面)
+    Public Sub 清除()
         對話框.清除()
     End Sub
 
     Private Sub 建立楦頭(流水號 As String, 楦頭 As String)
         測試環境.執行("INSERT INTO 楦頭規格控制表 (資料流水號, 楦頭編號, 楦頭名, 級放基準碼數, 楦頭直量長度, 楦底長度, 著地點寬度, 著地奌圍度, 腰圍, 腳背圍, 男鞋女鞋) " &
                   "VALUES (@P1, @P2, N'結構A', N'9.0', N'250', N'240', N'90', N'230', N'235', N'245', 0)", 流水號, 楦頭)
-        關閉()
-        開啟()
     End Sub
 
     <Test>
     Public Sub 依編碼原則新增楦頭規格表()
+        開啟()
         畫面.新增楦頭規格表_bt.PerformClick()
         Assert.That(畫面.GroupBox2.Visible, [Is].True)
         畫面.客戶編碼_cb.SelectedItem = "HA"
@@ -51,6 +47,7 @@ Public Class 楦頭規格表測試
     <Test>
     Public Sub 手動流水號須四碼且楦頭編號不可重複()
         建立楦頭("LA00000001", "HA0007")
+        開啟()
         畫面.新增楦頭規格表_bt.PerformClick()
         畫面.客戶編碼_cb.SelectedItem = "HA"
         畫面.手動輸入_cb.Checked = True
@@ -72,6 +69,7 @@ Public Class 楦頭規格表測試
         建立楦頭("LA00000011", "QX-771")
         建立楦頭("LA00000012", "QY-772")
         對話框.回答("QX-")
+        開啟()
         畫面.楦頭規格清單_bt.PerformClick()
         Dim 楦頭們 = 畫面.楦頭_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("楦頭編號").Value.ToString).ToList
         Assert.That(楦頭們, [Is].EqualTo({"QX-771"}))
@@ -83,6 +81,7 @@ Public Class 楦頭規格表測試
         測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size, 楦頭直量長度, 楦底板長度, 楦底掌寬度, 掌圍, 腰圍, 背圍) VALUES (N'LA00000021', N'9.0', 1, 1, 1, 1, 1, 1)")
         測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'HM-PIC', N'SP95021000', @P1)", 圖檔(Color.Red))
         測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 類別, 圖片編號, 圖片) VALUES (N'H5客', N'HM-S1', N'鞋款', N'紅', N'彩圖', N'PN95021000', @P1)", 圖檔(Color.Blue))
+        開啟()
         點選列(畫面.楦頭_dgv, "楦頭編號", "HM-021")
         Assert.That(畫面.結構名_tb.Text, [Is].EqualTo("結構A"))
         Assert.That(畫面.尺寸_dgv.Rows.Count, [Is].EqualTo(1))
@@ -107,6 +106,7 @@ Public Class 楦頭規格表測試
         建立楦頭("LA00000031", "HD-031")
         測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA00000031', N'8.0')")
         測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'HD-031', N'SP95031000', @P1)", 圖檔(Color.Red))
+        開啟()
         點選列(畫面.楦頭_dgv, "楦頭編號", "HD-031")
         對話框.回答("OK")
         畫面.刪除楦頭規格表_bt.PerformClick()
@@ -119,6 +119,7 @@ Public Class 楦頭規格表測試
     <Test>
     Public Sub 級放計算範圍內各碼()
         建立楦頭("LA00000041", "HG-041")
+        開啟()
         點選列(畫面.楦頭_dgv, "楦頭編號", "HG-041")
         畫面.修改楦頭規格表_bt.PerformClick()
         畫面.級放計算1_bt.PerformClick()
@@ -141,6 +142,7 @@ Public Class 楦頭規格表測試
 
     <Test>
     Public Sub 級放範圍最多兩端且可重新選擇()
+        開啟()
         畫面.級放計算1_bt.Enabled = True
         畫面.級放計算1_bt.PerformClick()
         畫面.級放計算_bt.PerformClick()
@@ -166,6 +168,7 @@ Public Class 楦頭規格表測試
             測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (@P1, @P2, @P3)", "ML00" & i, "SP9000000" & i, 圖檔(Color.Green))
         Next
         建立楦頭("LA00000051", "HR-051")
+        開啟()
         點選列(畫面.楦頭_dgv, "楦頭編號", "HR-051")
         畫面.修改楦頭規格表_bt.PerformClick()
         模擬點按(畫面.男鞋_rb)
@@ -176,18 +179,19 @@ Public Class 楦頭規格表測試
 
     <Test>
     Public Sub 開啟四個圖片分頁()
+        開啟()
         Dim 按鈕們 = {畫面.開啟楦頭圖片導入分頁_bt, 畫面.開啟楦頭圖片資料庫_bt, 畫面.開啟鞋型圖片導入分頁1_bt, 畫面.開啟鞋型圖片資料庫_bt}
         Dim 表單 = Global.JALRORIA.My.MyProject.Forms
         Dim 分頁們 As Func(Of Form)() = {Function() 表單.楦頭圖片導入資料庫, Function() 表單.楦頭圖片資料庫, Function() 表單.鞋型圖片導入資料庫, Function() 表單.鞋型圖片資料庫}
         For i = 0 To 3
             按鈕們(i).PerformClick()
             Assert.That(分頁們(i)().Visible, [Is].True)
-            關閉並等待(分頁們(i)())
         Next
     End Sub
 
     <Test>
     Public Sub 編號新增修改楦頭縮寫清單()
+        開啟()
         畫面.新增楦頭規格表_bt.PerformClick()
         在對話中(Of 清單修改)(Sub() 畫面.編號新增_bt.PerformClick(),
                           Sub(清單)

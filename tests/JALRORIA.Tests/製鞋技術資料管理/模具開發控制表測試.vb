@@ -1,5 +1,3 @@
-Imports Excel = Microsoft.Office.Interop.Excel
-
 ''' <summary>模具開發控制表：清單與選單、查詢、新單號、帶 FTP 圖片新增、修改、替換圖片、列印模具表、開啟供應商與楦頭規格表、編輯結構與材質清單。</summary>
 <TestFixture>
 Public Class 模具開發控制表測試
@@ -12,29 +10,26 @@ Public Class 模具開發控制表測試
         測試環境.執行("INSERT INTO 楦頭規格控制表 (資料流水號, 楦頭編號) VALUES (N'LC00000001', N'H5M-LAST')")
     End Sub
 
-    <SetUp>
-    Public Sub 開啟()
-        自動取消檔案對話框()
+    Private Sub 開啟()
         登入.管理員().模具開發控制表ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.模具開發控制表
     End Sub
 
     <TearDown>
-    Public Sub 關閉()
-        關閉並等待(畫面)
+    Public Sub 清除()
         對話框.清除()
     End Sub
 
     Private Sub 建立模具(單號 As String, 模具編號 As String)
         測試環境.執行("INSERT INTO 模具開發控制表 (模具開發單號, 模具廠, 結構, 材質, 楦頭編號, 模具編號, 參考原樣鞋編號, 品牌, 大底廠, 尺寸, 季節, 備註1, 制表, 制表日期, CN, 圖片) " &
                   "VALUES (@P1, N'H5模具廠', N'大底', N'EVA', N'H5M-LAST', @P2, N'REF', N'H5品牌', N'H5大底廠', N'9', N'SS25', N'備', N'x', N'2020/01/01', N'', @P3)", 單號, 模具編號, 圖檔(Color.Gray))
-        關閉並等待(畫面)
         開啟()
         點選列(畫面.清單_dgv, "模具開發單號", 單號)
     End Sub
 
     <Test>
     Public Sub 新增模具並匯入FTP圖片()
+        開啟()
         Assert.That(畫面.楦頭編號_cb.Items.Contains("H5M-LAST") And 畫面.結構_cb.Items.Count > 0 And 畫面.季節_cb.Items.Count > 0, [Is].True)
         畫面.新增_bt.PerformClick()
         Assert.That(畫面.模具開發單編碼_tb.Text Like "MD########", [Is].True)
@@ -108,23 +103,23 @@ Public Class 模具開發控制表測試
     Public Sub 列印模具開發表()
         建立模具("MD90000004", "H5MOLD-P")
         畫面.列印_bt.PerformClick()
-        Dim 表 As Excel.Worksheet = Excel.Application.Instances.Last.Workbooks(1).Worksheets(1)
+        Dim 表 = 最新活頁簿().Worksheets(1)
         Assert.That({表.Cells(2, 2).Value, 表.Cells(6, 2).Value, 表.Cells(3, 4).Value, 表.Cells(8, 4).Value}, [Is].EqualTo({"H5模具廠", "H5MOLD-P", "H5品牌", "備"}))
     End Sub
 
     <Test>
     Public Sub 開啟供應商與楦頭規格表()
         Dim 表單 = Global.JALRORIA.My.MyProject.Forms
+        開啟()
         畫面.新增模具廠_bt.PerformClick()
         Assert.That(表單.供應商管理_製鞋樣品.Visible, [Is].True)
-        關閉並等待(表單.供應商管理_製鞋樣品)
         畫面.新增楦頭編號_bt.PerformClick()
         Assert.That(表單.楦頭規格表.Visible, [Is].True)
-        關閉並等待(表單.楦頭規格表)
     End Sub
 
     <Test>
     Public Sub 編輯結構與材質清單()
+        開啟()
         在對話中(Of 清單修改)(Sub() 畫面.新增結構清單_bt.PerformClick(),
                           Sub(清單)
                               清單.TextBox1.Text = "H5結構"

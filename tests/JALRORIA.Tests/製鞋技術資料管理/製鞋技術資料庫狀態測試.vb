@@ -19,8 +19,7 @@ Public Class 製鞋技術資料庫狀態測試
     End Sub
 
     <TearDown>
-    Public Sub 關閉()
-        關閉並等待(畫面)
+    Public Sub 清除()
         對話框.清除()
     End Sub
 
@@ -49,9 +48,10 @@ Public Class 製鞋技術資料庫狀態測試
 
     <Test>
     Public Sub 自動比對後存入模具CN()
+        畫面.TabControl1.SelectedTab = 畫面.TabPage4
         畫面.自動比對_bt.PerformClick()
         Dim 列 = 畫面.楦模轉換_dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("模具開發單號").Value.ToString = "MD93000001")
-        Assert.That(列.Cells("選擇").Value, [Is].True)
+        Assert.That(CBool(列.Cells("選擇").Value), [Is].True)
         畫面.存檔_bt.PerformClick()
         Assert.That(測試環境.查詢("SELECT CN FROM 模具開發控制表 WHERE 模具開發單號 = N'MD93000001'").Rows(0)(0), [Is].EqualTo("H5X-OCN"))
     End Sub

@@ -12,14 +12,12 @@ Public Class 鞋樣素描控制表測試
 
     <SetUp>
     Public Sub 開啟()
-        自動取消檔案對話框()
         登入.管理員().鞋樣素描控制表ToolStripMenuItem.PerformClick()
         畫面 = Global.JALRORIA.My.MyProject.Forms.鞋樣素描控制表
     End Sub
 
     <TearDown>
-    Public Sub 關閉()
-        關閉並等待(畫面)
+    Public Sub 清除()
         對話框.清除()
     End Sub
 

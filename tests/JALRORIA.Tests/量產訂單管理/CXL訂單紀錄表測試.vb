@@ -32,7 +32,7 @@ Public Class CXL訂單紀錄表測試
         畫面.開啟訂單明細表_bt.PerformClick()
         Assert.That(對話框.訊息, [Is].EqualTo({"請先選擇訂單資料"}))
         點選列(畫面.主表單_dgv, "訂單流水號", 訂單)
-        準備明細表()
+        Global.JALRORIA.My.MyProject.Forms.量產訂單明細表 = Nothing
         畫面.開啟訂單明細表_bt.PerformClick()
         Dim 明細 = Global.JALRORIA.My.MyProject.Forms.量產訂單明細表
         Try

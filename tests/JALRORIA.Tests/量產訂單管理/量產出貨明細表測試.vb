@@ -76,7 +76,7 @@ Public Class 量產出貨明細表測試
         對話框.回答(訂單)
         畫面.搜尋_bt.PerformClick()
         點選列(畫面.主表單_dgv, "資料流水號", 訂單 & "-1")
-        準備明細表()
+        Global.JALRORIA.My.MyProject.Forms.量產訂單明細表 = Nothing
         畫面.開啟訂單明細表_bt.PerformClick()
         Dim 明細 = Global.JALRORIA.My.MyProject.Forms.量產訂單明細表
         Try

@@ -18,7 +18,7 @@ Public Class 量產訂單明細表測試
     End Sub
 
     Private Sub 打開()
-        Global.JALRORIA.My.MyProject.Forms.量產訂單明細表 = Nothing
+        準備明細表()
         PA = 訂單
         畫面 = Global.JALRORIA.My.MyProject.Forms.量產訂單明細表
         畫面.Show()

@@ -1,0 +1,13 @@
+Partial Class 形體總表MINI_WALL
+    ''' <summary>Mono 的 DataGridView 不替 Byte() 欄自動產生欄位：補上圖片欄，讓依欄位順序的設定與圖片顯示照常。</summary>
+    Private Sub 補圖片欄(sender As Object, e As EventArgs) Handles 楦頭清單_dgv.DataSourceChanged, 鞋樣素描圖清單_dgv.DataSourceChanged
+        Dim 表格 As DataGridView = sender
+        Dim 表 = TryCast(表格.DataSource, DataTable)
+        If 表 Is Nothing Then Exit Sub
+        For Each 欄 As DataColumn In 表.Columns
+            If 欄.DataType Is GetType(Byte()) AndAlso Not 表格.Columns.Contains(欄.ColumnName) Then
+                表格.Columns.Insert(欄.Ordinal, New DataGridViewImageColumn With {.Name = 欄.ColumnName, .DataPropertyName = 欄.ColumnName, .HeaderText = 欄.ColumnName})
+            End If
+        Next
+    End Sub
+End Class
