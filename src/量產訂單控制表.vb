@@ -44,8 +44,6 @@ Public Class 量產訂單控制表
             Exit Sub
         End If
         PA = 訂單流水號_tb.Text
-        ' 先指定主畫面：明細表在 Load 裡才設定時，Mono 會重建視窗，已有最大化的子視窗時會卡住。
-        量產訂單明細表.MdiParent = JALRORIA
         量產訂單明細表.Show()
         量產訂單明細表.WindowState = FormWindowState.Maximized
     End Sub

@@ -1,7 +1,9 @@
 Partial Public Class 量產訂單明細表
 
-    ''' <summary>日期欄先設為空白格式（Text = " " 代表沒有日期），載入或選了日期才改回 Short。</summary>
+    ''' <summary>要載入訂單（PA 有值）時，日期欄先設為空白格式（Text = " " 代表沒有日期），載入或選了日期才改回 Short。
+    ''' Mono 在 Load 裡設定 MdiParent 會重建視窗、再跑一次 Load（那時 PA 已清空），已載入的日期不能再清掉。</summary>
     Private Sub Set_格式設定1()
+        If PA = "" Then Exit Sub
         For Each 日期 In {日期_dtp, 日期1_dtp, 日期3_dtp, 日期4_dtp, 日期5_dtp, 日期6_dtp, 日期7_dtp}
             日期.Format = DateTimePickerFormat.Custom
             日期.CustomFormat = " "

@@ -4,7 +4,7 @@ Imports NUnit.Framework.Interfaces
 
 ''' <summary>
 ''' 每個測試之後關閉還開著的畫面（主畫面與登入畫面除外）：Mono 在另一個最大化的子畫面開著時開新子畫面會卡住，
-''' 失敗的測試也不該把畫面留給下一個測試。
+''' 失敗的測試也不該把畫面留給下一個測試。測試改過的地區文化也還原。
 ''' </summary>
 <AttributeUsage(AttributeTargets.Assembly)>
 Public NotInheritable Class 收拾畫面Attribute
@@ -17,7 +17,10 @@ Public NotInheritable Class 收拾畫面Attribute
         End Get
     End Property
 
+    Private 文化 As Globalization.CultureInfo
+
     Public Sub BeforeTest(test As ITest) Implements ITestAction.BeforeTest
+        文化 = Threading.Thread.CurrentThread.CurrentCulture
     End Sub
 
     Public Sub AfterTest(test As ITest) Implements ITestAction.AfterTest
@@ -27,6 +30,10 @@ Public NotInheritable Class 收拾畫面Attribute
             Application.DoEvents()
             畫面.Close()
         Next
-        Application.DoEvents()
+        For i = 1 To 10
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
+        Threading.Thread.CurrentThread.CurrentCulture = 文化
     End Sub
 End Class

@@ -26,8 +26,6 @@ Public Class 樣品報價控制表測試
 
     <TearDown>
     Public Sub 關閉()
-        Global.JALRORIA.My.MyProject.Forms.樣品報價控制表.Close()
-        MsgBox("") ' Mono：讓已關閉畫面殘留的視窗訊息在對話框答覆的模態迴圈中處理掉
         對話框.清除()
     End Sub
 

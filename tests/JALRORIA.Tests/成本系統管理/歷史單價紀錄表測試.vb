@@ -26,10 +26,18 @@ Public Class 歷史單價紀錄表測試
         Return 測試環境.查詢("SELECT * FROM 歷史單價紀錄表 WHERE 流水號 = @P1", 編號)
     End Function
 
+    Private 原文化 As Globalization.CultureInfo
+
+    ''' <summary>日期欄以 yyyy/MM/dd 寫入 DateTimePicker.Text：程式在 zh-TW 下執行，Mono 依目前文化的短日期格式解析。</summary>
+    <SetUp>
+    Public Sub 台灣文化()
+        原文化 = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("zh-TW")
+    End Sub
+
     <TearDown>
     Public Sub 關閉()
-        Global.JALRORIA.My.MyProject.Forms.歷史單價紀錄表.Close()
-        MsgBox("") ' Mono：讓已關閉畫面殘留的視窗訊息在對話框答覆的模態迴圈中處理掉
+        Threading.Thread.CurrentThread.CurrentCulture = 原文化
         對話框.清除()
     End Sub
 
@@ -127,5 +135,17 @@ Public Class 歷史單價紀錄表測試
         Dim f = 開啟()
         點選列(f.主表單_dgv, "流水號", 編號)
         Assert.IsNotNull(f.PictureBox1.Image)
+    End Sub
+
+    <Test>
+    Public Sub 經清單修改新增工廠後重新載入工廠清單()
+        Dim 工廠 = 唯一("廠")
+        Dim f = 開啟()
+        在對話中(Of 清單修改)(Sub() f.新增工廠清單_bt.PerformClick(), Sub(d)
+                                                                   d.TextBox1.Text = 工廠
+                                                                   d.Button2.PerformClick()
+                                                               End Sub)
+        Assert.That(f.工廠_cb.Items.Cast(Of Object).Select(Function(o) o.ToString), Has.Member(工廠))
+        Assert.IsFalse(工廠清單修改)
     End Sub
 End Class

@@ -16,8 +16,6 @@ Public Class 零用金支付_對帳表測試
 
     <TearDown>
     Public Sub 關閉()
-        Global.JALRORIA.My.MyProject.Forms.零用金支付_對帳表.Close()
-        MsgBox("") ' Mono：讓已關閉畫面殘留的視窗訊息在對話框答覆的模態迴圈中處理掉
         對話框.清除()
     End Sub
 

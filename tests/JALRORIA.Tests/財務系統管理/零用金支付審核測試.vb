@@ -11,9 +11,6 @@ Public Class 零用金支付審核測試
 
     <TearDown>
     Public Sub 關閉()
-        Global.JALRORIA.My.MyProject.Forms.零用金支付審核.Close()
-        Global.JALRORIA.My.MyProject.Forms.零用金支付核准.Close()
-        MsgBox("") ' Mono：讓已關閉畫面殘留的視窗訊息在對話框答覆的模態迴圈中處理掉
         對話框.清除()
     End Sub
 
@@ -26,8 +23,6 @@ Public Class 零用金支付審核測試
         f.審核_bt.PerformClick()
         Assert.AreEqual("系統管理員", 單頭(單號)("審核人"))
         Assert.That(單號們(f.一級未審核_dgv), Has.No.Member(單號))
-        f.Close()
-        MsgBox("")
         登入.管理員().零用金支付核准ToolStripMenuItem3.PerformClick()
         Assert.That(單號們(Global.JALRORIA.My.MyProject.Forms.零用金支付核准.二級未核准_dgv), Has.Member(單號))
     End Sub

@@ -18,7 +18,7 @@ Public Class 量產訂單明細表測試
     End Sub
 
     Private Sub 打開()
-        準備明細表()
+        Global.JALRORIA.My.MyProject.Forms.量產訂單明細表 = Nothing
         PA = 訂單
         畫面 = Global.JALRORIA.My.MyProject.Forms.量產訂單明細表
         畫面.Show()
@@ -99,7 +99,7 @@ Public Class 量產訂單明細表測試
         File.WriteAllBytes(路徑, 內容)
         在對話中(Of Form)(Sub() 畫面.訂單附件導入_bt.PerformClick(), Sub(資料夾) Return)
         Assert.That(畫面.TextBox3.Text, [Is].EqualTo("V01"))
-        呼叫(畫面.TextBox4, "OnDragEnter", New DragEventArgs(New DataObject(DataFormats.FileDrop, {路徑}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None))
+        拖放(畫面.TextBox4, 路徑)
         Assert.That(畫面.TextBox4.Text, [Is].EqualTo(訂單 & ".png"))
         畫面.Button9.PerformClick()
         Assert.That(測試環境.查詢("SELECT 圖片 FROM 訂單附件資料 WHERE 訂單流水號 = @P1 AND 附件數 = N'V01'", 訂單).Rows(0)(0), [Is].EqualTo(內容))
