@@ -48,14 +48,14 @@ Public Class 樣品INVOICE測試
         選樣品("4")
         Assert.That(畫面.可寄出數_tb.Text, [Is].EqualTo("10.0"))
         畫面.新增1_bt.PerformClick()
-        Assert.That(樣品測試.欄值(畫面.表單1_dgv, "Upper Material"), [Is].EqualTo({"Leather"}))
-        Assert.That(樣品測試.欄值(畫面.表單1_dgv, "Outsole Material"), [Is].EqualTo({"Rubber"}))
+        Assert.That(欄值(畫面.表單1_dgv, "Upper Material"), [Is].EqualTo({"Leather"}))
+        Assert.That(欄值(畫面.表單1_dgv, "Outsole Material"), [Is].EqualTo({"Rubber"}))
         Assert.That(寄出(), [Is].EqualTo(0))
         畫面.資料存檔_bt.PerformClick()
         Dim 列 = 測試環境.查詢("SELECT ATTN, CARTON, G_S_F, PAIRS, HTS_CODE, 狀態 FROM INVOICE樣品單 WHERE UPS = @P1 AND 對應流水號 = @P2", UPS, 流水號).Rows(0)
         Assert.That(列.ItemArray, [Is].EqualTo({ATTN, "2 CARTONS", "WS 5#", 4D, "6403990090", "DEVELOPMENT"}))
         Assert.That(寄出(), [Is].EqualTo(4))
-        Assert.That(樣品測試.欄值(畫面.表單2_dgv, "UPS"), Has.Member(UPS))
+        Assert.That(欄值(畫面.表單2_dgv, "UPS"), Has.Member(UPS))
     End Sub
 
     <Test>

@@ -15,11 +15,11 @@ Public Class 樣品單資料庫除錯_1測試
         對話框.回答("OK", "OK", "OK")
         在對話中(Of 樣品單資料庫除錯_1)(Sub() 登入.管理員().樣品單資料庫除錯1ToolStripMenuItem.PerformClick(),
             Sub(畫面)
-                刪除前 = 樣品測試.欄值(畫面.除錯_dgv, "SO")
+                刪除前 = 欄值(畫面.除錯_dgv, "SO")
                 畫面.刪除_bt.PerformClick()
                 點選列(畫面.除錯_dgv, "SO", SO)
                 畫面.刪除_bt.PerformClick()
-                刪除後 = 樣品測試.欄值(畫面.除錯_dgv, "SO")
+                刪除後 = 欄值(畫面.除錯_dgv, "SO")
             End Sub)
         Assert.That(刪除前, Has.Member(SO).And.No.Member(好))
         Assert.That(刪除後, Has.No.Member(SO))

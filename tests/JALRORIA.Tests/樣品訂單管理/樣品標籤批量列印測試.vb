@@ -31,10 +31,10 @@ Public Class 樣品標籤批量列印測試
 
     <Test>
     Public Sub 列出樣品單並帶出面料與大底()
-        Assert.That(樣品測試.欄值(畫面.主表單_dgv, "型體號碼"), [Is].EqualTo({型體 & "1", 型體 & "2"}))
-        Assert.That(樣品測試.欄值(畫面.主表單_dgv, "面料"), [Is].EqualTo({"KID SUEDE", ""}))
-        Assert.That(樣品測試.欄值(畫面.主表單_dgv, "大底"), [Is].EqualTo({"TPR", ""}))
-        Assert.That(樣品測試.欄值(畫面.主表單_dgv, "楦頭編號"), [Is].EqualTo({"LAST-1", "LAST-1"}))
+        Assert.That(欄值(畫面.主表單_dgv, "型體號碼"), [Is].EqualTo({型體 & "1", 型體 & "2"}))
+        Assert.That(欄值(畫面.主表單_dgv, "面料"), [Is].EqualTo({"KID SUEDE", ""}))
+        Assert.That(欄值(畫面.主表單_dgv, "大底"), [Is].EqualTo({"TPR", ""}))
+        Assert.That(欄值(畫面.主表單_dgv, "楦頭編號"), [Is].EqualTo({"LAST-1", "LAST-1"}))
     End Sub
 
     <Test>

@@ -28,10 +28,6 @@ Public NotInheritable Class 樣品測試
         對話框.清除()
     End Sub
 
-    Public Shared Function 欄值(表格 As DataGridView, 欄 As String) As List(Of String)
-        Return 表格.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(欄).Value.ToString).ToList
-    End Function
-
     ''' <summary>下一個開出的檔案對話框（Mono 的 DialogForm）填入 路徑 後按開啟。</summary>
     Public Shared Sub 選檔(路徑 As String)
         Dim 計時 As New Timer With {.Interval = 50}

@@ -17,10 +17,10 @@ Public Class 樣品進度表FOR_ZENBEVIK_PAG導入測試
         Dim 畫面 = Global.JALRORIA.My.MyProject.Forms.樣品進度表FOR_ZENBEVIK_PAG導入
         畫面.SEASON_cb.Text = "SS25"
         畫面.CUST_cb.Text = 客戶
-        Assert.That(樣品測試.欄值(畫面.主表單_dgv, "Style"), [Is].EqualTo({"M-A", "M-A", "M-B"}))
-        Assert.That(樣品測試.欄值(畫面.主表單_dgv, "序號"), [Is].EqualTo({"1", "1", "2"}))
+        Assert.That(欄值(畫面.主表單_dgv, "Style"), [Is].EqualTo({"M-A", "M-A", "M-B"}))
+        Assert.That(欄值(畫面.主表單_dgv, "序號"), [Is].EqualTo({"1", "1", "2"}))
         新增("M-C", "C04")
         畫面.重新讀取_bt.PerformClick()
-        Assert.That(樣品測試.欄值(畫面.主表單_dgv, "序號"), [Is].EqualTo({"1", "1", "2", "3"}))
+        Assert.That(欄值(畫面.主表單_dgv, "序號"), [Is].EqualTo({"1", "1", "2", "3"}))
     End Sub
 End Class

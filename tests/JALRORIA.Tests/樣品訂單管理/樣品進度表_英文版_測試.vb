@@ -23,8 +23,8 @@ Public Class 樣品進度表_英文版_測試
         Dim 畫面 = Global.JALRORIA.My.MyProject.Forms.樣品進度表_英文版_
         點選列(畫面.季節客戶_dgv, "客戶", 客戶)
 
-        Assert.That(樣品測試.欄值(畫面.版本_dgv, "版次"), [Is].EqualTo({"V02", "V01"}))
-        Assert.That(樣品測試.欄值(畫面.進度表_dgv, "版次"), [Is].EqualTo({"V02"}))
+        Assert.That(欄值(畫面.版本_dgv, "版次"), [Is].EqualTo({"V02", "V01"}))
+        Assert.That(欄值(畫面.進度表_dgv, "版次"), [Is].EqualTo({"V02"}))
         Dim 列 = 畫面.進度表_dgv.Rows(0)
         Assert.That(列.Cells("UPPER").Value, [Is].EqualTo("1、A.1 - LEATHER-BLACK-SUP " & vbCrLf & " 2、A.2 - MESH"))
         Assert.That(列.Cells("LINING").Value, [Is].EqualTo("1、B.1 - PIGSKIN"))

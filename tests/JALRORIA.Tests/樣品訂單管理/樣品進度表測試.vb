@@ -29,14 +29,14 @@ Public Class 樣品進度表測試
 
     <Test>
     Public Sub 選季節客戶列出各SO最新版次與部件()
-        Assert.That(樣品測試.欄值(畫面.版本_dgv, "版次"), [Is].EqualTo({"V02", "V01"}))
-        Assert.That(樣品測試.欄值(畫面.進度表_dgv, "版次"), [Is].EqualTo({"V02"}))
+        Assert.That(欄值(畫面.版本_dgv, "版次"), [Is].EqualTo({"V02", "V01"}))
+        Assert.That(欄值(畫面.進度表_dgv, "版次"), [Is].EqualTo({"V02"}))
         Dim 列 = 畫面.進度表_dgv.Rows(0)
         Assert.That(列.Cells("UPPER").Value, [Is].EqualTo("1、A.1 - 牛皮-黑 " & vbCrLf & " 3、A.3 - PU-X廠"))
         Assert.That(列.Cells("OTHER").Value, [Is].EqualTo("1、F.1 - 棉繩"))
         Assert.That(列.Cells("LINING").Value, [Is].EqualTo(""))
         Assert.That(列.Cells("STYLE").Value.ToString, Does.StartWith(型體 & " ").And.EndsWith(SO))
-        Assert.That(樣品測試.欄值(畫面.部件F_dgv, "材料名稱"), [Is].EqualTo({"棉繩"}))
+        Assert.That(欄值(畫面.部件F_dgv, "材料名稱"), [Is].EqualTo({"棉繩"}))
     End Sub
 
     <Test>
@@ -44,10 +44,10 @@ Public Class 樣品進度表測試
         Dim SO2 = 唯一("SO")
         樣品測試.部件(SO2, "V01", 樣品測試.樣品單(SO2, "V01", 季節, 客戶, "DEVELOPMENT", 型體 & "Z"), "A.1", "布")
         畫面.重新讀取_bt.PerformClick()
-        Assert.That(樣品測試.欄值(畫面.進度表_dgv, "SO"), [Is].EqualTo({SO, SO2}))
-        Assert.That(樣品測試.欄值(畫面.進度表_dgv, "序號"), [Is].EqualTo({"1", "2"}))
+        Assert.That(欄值(畫面.進度表_dgv, "SO"), [Is].EqualTo({SO, SO2}))
+        Assert.That(欄值(畫面.進度表_dgv, "序號"), [Is].EqualTo({"1", "2"}))
         畫面.查看歷史進度表資料_bt.PerformClick()
-        Assert.That(樣品測試.欄值(畫面.進度表_dgv, "版次"), [Is].EqualTo({"V02", "V01", "V01"}))
+        Assert.That(欄值(畫面.進度表_dgv, "版次"), [Is].EqualTo({"V02", "V01", "V01"}))
         Assert.That(畫面.進度表_dgv.Rows(1).Cells("UPPER").Value, [Is].EqualTo("1、A.1 - 舊皮"))
     End Sub
 

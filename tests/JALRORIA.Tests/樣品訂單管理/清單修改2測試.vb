@@ -29,11 +29,11 @@ Public Class 清單修改2測試
     Public Sub 新增後可在INVOICE選用()
         Dim 新 = 唯一("ATTN")
         編輯(Sub(清單)
-               Assert.That(樣品測試.欄值(清單.清單_dgv, "ATTN"), Has.Member(ATTN))
+               Assert.That(欄值(清單.清單_dgv, "ATTN"), Has.Member(ATTN))
                清單.ATTN_tb.Text = 新
                清單.TEL_tb.Text = "03-555"
                清單.新增_bt.PerformClick()
-               Assert.That(樣品測試.欄值(清單.清單_dgv, "ATTN"), Has.Member(新))
+               Assert.That(欄值(清單.清單_dgv, "ATTN"), Has.Member(新))
            End Sub)
         Assert.That(電話(新), [Is].EqualTo({"03-555"}))
         Assert.That(發票.ATTN_cb.Items, Has.Member(新))
