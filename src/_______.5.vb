@@ -254,7 +254,7 @@ Public Class 列印_樣品貼標
         Call Me.Close()
     End Sub
 
-    Private Sub AA(ByVal myExcel As Excel.Application, ByVal xlSheet As Excel.Worksheet)
+    Friend Shared Sub AA(ByVal myExcel As Excel.Application, ByVal xlSheet As Excel.Worksheet)
         ' Each Select must come before the Selection property it sets, or the format lands on the
         ' wrong range.
         xlSheet.Cells.Select()

@@ -97,48 +97,11 @@ Public Class 樣品標籤批量列印
             xlSheet.Cells(2, 6) = 列.Cells("顏色").Value
             xlSheet.Cells(7, 6) = 列.Cells("ETD").Value
             xlSheet.Cells(8, 6) = 列.Cells("SO").Value
-            標籤版面()
+            列印_樣品貼標.AA(xlApp, xlSheet)
             xlSheet.PageSetup.PrintArea = ""
             xlSheet.Range("B1").Select()
         Next
         xlApp.Application.WindowState = Excel.XlWindowState.xlMinimized
         MsgBox("列印完成")
-    End Sub
-
-    ''' <summary>一張標籤的版面，同 列印_樣品貼標 的 AA：A–F 欄寬、8 列各 25 點、B2:D2 與 B3–B6 到 F 欄合併、標籤紙一頁。</summary>
-    Private Sub 標籤版面()
-        xlSheet.Cells.Select()
-        xlApp.Selection.Font.Name = "微軟正黑體"
-        xlApp.Selection.Font.Size = 10
-        xlSheet.Columns("A:A").Select()
-        xlApp.Selection.ColumnWidth = 12
-        xlSheet.Columns("B:E").Select()
-        xlApp.Selection.ColumnWidth = 8
-        xlSheet.Columns("F:F").Select()
-        xlApp.Selection.ColumnWidth = 9
-        xlSheet.Rows("1:8").Select()
-        xlApp.Selection.RowHeight = 25
-        For Each 範圍 In {"B2:D2", "B3:F3", "B4:F4", "B5:F5", "B6:F6"}
-            xlSheet.Range(範圍).Select()
-            xlApp.Selection.Merge()
-            xlApp.Selection.HorizontalAlignment = Excel.Constants.xlLeft
-            xlApp.Selection.VerticalAlignment = Excel.Constants.xlCenter
-            xlApp.Selection.WrapText = True
-        Next
-        xlApp.ActiveWindow.DisplayGridlines = False
-        With xlApp.ActiveSheet.PageSetup
-            .LeftMargin = xlApp.InchesToPoints(0.236220472440945)
-            .RightMargin = xlApp.InchesToPoints(0.078740157480315)
-            .TopMargin = xlApp.InchesToPoints(0.078740157480315)
-            .BottomMargin = xlApp.InchesToPoints(0.078740157480315)
-            .HeaderMargin = 0
-            .FooterMargin = 0
-            .CenterHorizontally = True
-            .CenterVertically = True
-            .PaperSize = 262
-            .Zoom = False
-            .FitToPagesWide = 1
-            .FitToPagesTall = 1
-        End With
     End Sub
 End Class
