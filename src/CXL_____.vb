@@ -140,6 +140,7 @@ Public Class CXL訂單紀錄表
         ' PA carries the order number to 量產訂單明細表; the search also uses PA, so both share one
         ' value.
         PA = 單號_tb.Text
+        量產訂單明細表.MdiParent = JALRORIA
         量產訂單明細表.Show()
         量產訂單明細表.WindowState = FormWindowState.Maximized
     End Sub

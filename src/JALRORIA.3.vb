@@ -264,6 +264,7 @@ Partial Public Class JALRORIA
     Private Sub 個人帳號管理ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 個人帳號管理ToolStripMenuItem.Click
 
         PA = ""
+        個人帳號管理.MdiParent = Me
         個人帳號管理.Show()
 
         個人帳號管理.BringToFront()
@@ -273,6 +274,7 @@ Partial Public Class JALRORIA
     Private Sub FTP資料夾管理ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FTP資料夾管理ToolStripMenuItem.Click
         PA = ""
 
+        FTP資料夾管理.MdiParent = Me
         FTP資料夾管理.Show()
         FTP資料夾管理.BringToFront()
 
@@ -280,6 +282,7 @@ Partial Public Class JALRORIA
 
     Private Sub 系統執行檔版本管理ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 系統執行檔版本管理ToolStripMenuItem.Click
         PA = ""
+        系統執行檔版本管理.MdiParent = Me
         系統執行檔版本管理.Show()
         系統執行檔版本管理.BringToFront()
 
@@ -289,6 +292,7 @@ Partial Public Class JALRORIA
     Private Sub 系統使用者管理ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 系統使用者管理ToolStripMenuItem.Click
 
         PA = ""
+        系統使用者管理.MdiParent = Me
         系統使用者管理.Show()
         系統使用者管理.BringToFront()
 
@@ -297,6 +301,7 @@ Partial Public Class JALRORIA
     Private Sub 歷史單價紀錄表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 歷史單價紀錄表ToolStripMenuItem.Click
 
         PA = ""
+        歷史單價紀錄表.MdiParent = Me
         歷史單價紀錄表.Show()
         歷史單價紀錄表.BringToFront()
 
@@ -305,6 +310,7 @@ Partial Public Class JALRORIA
     Private Sub 鞋型圖片導入資料庫ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 鞋型圖片導入資料庫ToolStripMenuItem.Click
 
         PA = ""
+        鞋型圖片導入資料庫.MdiParent = Me
         鞋型圖片導入資料庫.Show()
         鞋型圖片導入資料庫.BringToFront()
 
@@ -314,6 +320,7 @@ Partial Public Class JALRORIA
     Private Sub 鞋型圖片資料庫ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 鞋型圖片資料庫ToolStripMenuItem.Click
 
         PA = ""
+        鞋型圖片資料庫.MdiParent = Me
         鞋型圖片資料庫.Show()
         鞋型圖片資料庫.BringToFront()
     End Sub
@@ -329,6 +336,7 @@ Partial Public Class JALRORIA
     Private Sub 系統編碼規則1ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 系統編碼規則1ToolStripMenuItem.Click
 
         PA = ""
+        系統編碼規則_1.MdiParent = Me
         系統編碼規則_1.Show()
         系統編碼規則_1.BringToFront()
 
@@ -336,6 +344,7 @@ Partial Public Class JALRORIA
 
     Private Sub 零用金支付申請ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 零用金支付申請ToolStripMenuItem1.Click
         PA = ""
+        零用金支付申請.MdiParent = Me
         零用金支付申請.Show()
         零用金支付申請.BringToFront()
 
@@ -344,6 +353,7 @@ Partial Public Class JALRORIA
     Private Sub 零用金支付審核ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles 零用金支付審核ToolStripMenuItem2.Click
 
         PA = ""
+        零用金支付審核.MdiParent = Me
         零用金支付審核.Show()
         零用金支付審核.BringToFront()
     End Sub
@@ -352,6 +362,7 @@ Partial Public Class JALRORIA
     Private Sub 零用金支付核准ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles 零用金支付核准ToolStripMenuItem3.Click
 
         PA = ""
+        零用金支付核准.MdiParent = Me
         零用金支付核准.Show()
         零用金支付核准.BringToFront()
 
@@ -360,6 +371,7 @@ Partial Public Class JALRORIA
     Private Sub 零用金支付單列印ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles 零用金支付單列印ToolStripMenuItem4.Click
 
         PA = ""
+        零用金支付單一覽表.MdiParent = Me
         零用金支付單一覽表.Show()
         零用金支付單一覽表.BringToFront()
 
@@ -368,6 +380,7 @@ Partial Public Class JALRORIA
     Private Sub 簽名檔管理ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 簽名檔管理ToolStripMenuItem.Click
         PA = ""
 
+        簽名檔管理.MdiParent = Me
         簽名檔管理.Show()
         簽名檔管理.BringToFront()
 
@@ -376,6 +389,7 @@ Partial Public Class JALRORIA
     Private Sub 樣品報價控制表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 樣品報價控制表ToolStripMenuItem.Click
 
         PA = ""
+        樣品報價控制表.MdiParent = Me
         樣品報價控制表.Show()
         樣品報價控制表.BringToFront()
 
@@ -534,6 +548,7 @@ Partial Public Class JALRORIA
     Private Sub 供應商管理ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 供應商管理ToolStripMenuItem.Click
         PA = ""
 
+        供應商管理_製鞋樣品.MdiParent = Me
         供應商管理_製鞋樣品.Show()
         供應商管理_製鞋樣品.BringToFront()
 
@@ -549,6 +564,7 @@ Partial Public Class JALRORIA
     Private Sub 楦頭規格表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 楦頭規格表ToolStripMenuItem.Click
         PA = ""
 
+        楦頭規格表.MdiParent = Me
         楦頭規格表.Show()
         楦頭規格表.BringToFront()
 
@@ -556,6 +572,7 @@ Partial Public Class JALRORIA
 
     Private Sub 楦頭圖片導入資料庫ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 楦頭圖片導入資料庫ToolStripMenuItem.Click
         PA = ""
+        楦頭圖片導入資料庫.MdiParent = Me
         楦頭圖片導入資料庫.Show()
         楦頭圖片導入資料庫.BringToFront()
 
@@ -563,6 +580,7 @@ Partial Public Class JALRORIA
 
     Private Sub 楦頭圖片資料庫ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 楦頭圖片資料庫ToolStripMenuItem.Click
         PA = ""
+        楦頭圖片資料庫.MdiParent = Me
         楦頭圖片資料庫.Show()
         楦頭圖片資料庫.BringToFront()
 
@@ -572,6 +590,7 @@ Partial Public Class JALRORIA
     Private Sub 一般物料供應商資料管理ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 一般物料供應商資料管理ToolStripMenuItem.Click
         PA = ""
 
+        供應商_一般物料.MdiParent = Me
         供應商_一般物料.Show()
         供應商_一般物料.BringToFront()
 
@@ -580,6 +599,7 @@ Partial Public Class JALRORIA
     Private Sub 零用金支付對帳表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 零用金支付對帳表ToolStripMenuItem.Click
         PA = ""
 
+        零用金支付_對帳表.MdiParent = Me
         零用金支付_對帳表.Show()
         零用金支付_對帳表.BringToFront()
 
@@ -588,6 +608,7 @@ Partial Public Class JALRORIA
     Private Sub 一般物料請購單申請ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 一般物料請購單申請ToolStripMenuItem.Click
         PA = ""
 
+        一般物料請購單申請.MdiParent = Me
         一般物料請購單申請.Show()
         一般物料請購單申請.BringToFront()
     End Sub
@@ -595,6 +616,7 @@ Partial Public Class JALRORIA
     Private Sub 一般物料請購單核准ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 一般物料請購單核准ToolStripMenuItem.Click
         PA = ""
 
+        一般物料請購單核准.MdiParent = Me
         一般物料請購單核准.Show()
 
         一般物料請購單核准.BringToFront()
@@ -605,6 +627,7 @@ Partial Public Class JALRORIA
     Private Sub 一般物料請購單一覽表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 一般物料請購單一覽表ToolStripMenuItem.Click
 
         PA = ""
+        一般物料請購單一覽表.MdiParent = Me
         一般物料請購單一覽表.Show()
         一般物料請購單一覽表.BringToFront()
 
@@ -613,6 +636,7 @@ Partial Public Class JALRORIA
     Private Sub 人員考勤明細表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 人員考勤明細表ToolStripMenuItem.Click
         PA = ""
 
+        人員考勤明細表.MdiParent = Me
         人員考勤明細表.Show()
         人員考勤明細表.BringToFront()
     End Sub
@@ -623,6 +647,7 @@ Partial Public Class JALRORIA
     Private Sub 請假申請ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 請假申請ToolStripMenuItem.Click
         PA = ""
 
+        人事請假申請.MdiParent = Me
         人事請假申請.Show()
         人事請假申請.BringToFront()
     End Sub
@@ -630,6 +655,7 @@ Partial Public Class JALRORIA
     Private Sub 人員入職資料表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 人員入職資料表ToolStripMenuItem.Click
         PA = ""
 
+        人員入職資料表.MdiParent = Me
         人員入職資料表.Show()
         人員入職資料表.BringToFront()
 
@@ -638,6 +664,7 @@ Partial Public Class JALRORIA
     Private Sub 請假核准ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 請假核准ToolStripMenuItem.Click
         PA = ""
 
+        人事請假核准.MdiParent = Me
         人事請假核准.Show()
         人事請假核准.BringToFront()
 
@@ -654,6 +681,7 @@ Partial Public Class JALRORIA
     Private Sub 考勤打卡資料補登ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 考勤打卡資料補登ToolStripMenuItem.Click
         PA = ""
 
+        考勤打卡資料補登.MdiParent = Me
         考勤打卡資料補登.Show()
         考勤打卡資料補登.BringToFront()
 
@@ -665,6 +693,7 @@ Partial Public Class JALRORIA
     Private Sub 樣品物料調料單申請ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 樣品物料調料單申請ToolStripMenuItem.Click
 
         PA = ""
+        樣品物料調料單申請.MdiParent = Me
         樣品物料調料單申請.Show()
         樣品物料調料單申請.BringToFront()
 

@@ -9,12 +9,14 @@ Partial Public Class JALRORIA
         ' Every handler clears PA before opening its screen, so a value left by a screen opened
         ' earlier does not carry into this one.
         PA = ""
+        樣品物料調料單核準.MdiParent = Me
         樣品物料調料單核準.Show()
         樣品物料調料單核準.BringToFront()
     End Sub
 
     Private Sub 樣品物料調料單一覽表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 樣品物料調料單一覽表ToolStripMenuItem.Click
         PA = ""
+        樣品物料調料單一覽表.MdiParent = Me
         樣品物料調料單一覽表.Show()
         樣品物料調料單一覽表.BringToFront()
     End Sub
@@ -40,18 +42,21 @@ Partial Public Class JALRORIA
 
     Private Sub 量產訂單控制表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 量產訂單控制表ToolStripMenuItem.Click
         PA = ""
+        量產訂單控制表.MdiParent = Me
         量產訂單控制表.Show()
         量產訂單控制表.BringToFront()
     End Sub
 
     Private Sub 模具開發控制表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 模具開發控制表ToolStripMenuItem.Click
         PA = ""
+        模具開發控制表.MdiParent = Me
         模具開發控制表.Show()
         模具開發控制表.BringToFront()
     End Sub
 
     Private Sub 試穿訂料授權書ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 試穿訂料授權書ToolStripMenuItem1.Click
         PA = ""
+        試穿_訂料授權書.MdiParent = Me
         試穿_訂料授權書.Show()
         試穿_訂料授權書.BringToFront()
     End Sub
@@ -67,6 +72,7 @@ Partial Public Class JALRORIA
         樣品進度表分類3 = "DEVELOPMENT"
         樣品備註 = ""
         樣品單控制表.Close()
+        樣品單控制表.MdiParent = Me
         樣品單控制表.Show()
         樣品單控制表.BringToFront()
     End Sub
@@ -76,6 +82,7 @@ Partial Public Class JALRORIA
         樣品進度表分類3 = "SHOW"
         樣品備註 = ""
         樣品單控制表.Close()
+        樣品單控制表.MdiParent = Me
         樣品單控制表.Show()
         樣品單控制表.BringToFront()
     End Sub
@@ -85,6 +92,7 @@ Partial Public Class JALRORIA
         樣品進度表分類3 = "SALES"
         樣品備註 = ""
         樣品單控制表.Close()
+        樣品單控制表.MdiParent = Me
         樣品單控制表.Show()
         樣品單控制表.BringToFront()
     End Sub
@@ -96,6 +104,7 @@ Partial Public Class JALRORIA
         樣品進度表分類3 = "CONFIRMATION"
         樣品備註 = "AUDREY  6M (STYLE NAME： 型体更改）LEATHER UPPER BALANCE MANMADE MATERIAL MADE IN CHINA "
         樣品單控制表.Close()
+        樣品單控制表.MdiParent = Me
         樣品單控制表.Show()
         樣品單控制表.BringToFront()
     End Sub
@@ -105,24 +114,28 @@ Partial Public Class JALRORIA
         樣品進度表分類3 = "FITTING"
         樣品備註 = "AUDREY  6M (STYLE NAME： 型体更改）LEATHER UPPER BALANCE MANMADE MATERIAL MADE IN CHINA "
         樣品單控制表.Close()
+        樣品單控制表.MdiParent = Me
         樣品單控制表.Show()
         樣品單控制表.BringToFront()
     End Sub
 
     Private Sub 鞋樣素描控制表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 鞋樣素描控制表ToolStripMenuItem.Click
         PA = ""
+        鞋樣素描控制表.MdiParent = Me
         鞋樣素描控制表.Show()
         鞋樣素描控制表.BringToFront()
     End Sub
 
     Private Sub 形體總表MINIWALLToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 形體總表MINIWALLToolStripMenuItem.Click
         PA = ""
+        形體總表MINI_WALL.MdiParent = Me
         形體總表MINI_WALL.Show()
         形體總表MINI_WALL.BringToFront()
     End Sub
 
     Private Sub 人員行政物料領用記錄表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 人員行政物料領用記錄表ToolStripMenuItem.Click
         PA = ""
+        人員行政物料領用記錄表.MdiParent = Me
         人員行政物料領用記錄表.Show()
         人員行政物料領用記錄表.BringToFront()
     End Sub
@@ -130,12 +143,14 @@ Partial Public Class JALRORIA
 
     Private Sub METOO專用PAGE導入ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles METOO專用PAGE導入ToolStripMenuItem.Click
         PA = ""
+        METOO專用PAGE導入.MdiParent = Me
         METOO專用PAGE導入.Show()
         METOO專用PAGE導入.BringToFront()
     End Sub
 
     Private Sub 樣品進度表FORMETOOPAG導入ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 樣品進度表FORMETOOPAG導入ToolStripMenuItem.Click
         PA = ""
+        樣品進度表FOR_ZENBEVIK_PAG導入.MdiParent = Me
         樣品進度表FOR_ZENBEVIK_PAG導入.Show()
         樣品進度表FOR_ZENBEVIK_PAG導入.BringToFront()
     End Sub
@@ -154,6 +169,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類1 = "DEVELOPMENT"
         樣品進度表.Close()
+        樣品進度表.MdiParent = Me
         樣品進度表.Show()
         樣品進度表.BringToFront()
     End Sub
@@ -162,6 +178,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類1 = "SHOW"
         樣品進度表.Close()
+        樣品進度表.MdiParent = Me
         樣品進度表.Show()
         樣品進度表.BringToFront()
     End Sub
@@ -170,6 +187,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類1 = "SALES"
         樣品進度表.Close()
+        樣品進度表.MdiParent = Me
         樣品進度表.Show()
         樣品進度表.BringToFront()
     End Sub
@@ -178,6 +196,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類1 = "CONFIRMATION"
         樣品進度表.Close()
+        樣品進度表.MdiParent = Me
         樣品進度表.Show()
         樣品進度表.BringToFront()
     End Sub
@@ -190,6 +209,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類1 = "FITTING"
         樣品進度表.Close()
+        樣品進度表.MdiParent = Me
         樣品進度表.Show()
         樣品進度表.BringToFront()
     End Sub
@@ -202,6 +222,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類2 = "DEVELOPMENT"
         樣品進度表_英文版_.Close()
+        樣品進度表_英文版_.MdiParent = Me
         樣品進度表_英文版_.Show()
         樣品進度表_英文版_.BringToFront()
     End Sub
@@ -210,6 +231,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類2 = "SHOW"
         樣品進度表_英文版_.Close()
+        樣品進度表_英文版_.MdiParent = Me
         樣品進度表_英文版_.Show()
         樣品進度表_英文版_.BringToFront()
     End Sub
@@ -218,6 +240,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類2 = "SALES"
         樣品進度表_英文版_.Close()
+        樣品進度表_英文版_.MdiParent = Me
         樣品進度表_英文版_.Show()
         樣品進度表_英文版_.BringToFront()
     End Sub
@@ -226,30 +249,35 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類2 = "CONFIRMATION"
         樣品進度表_英文版_.Close()
+        樣品進度表_英文版_.MdiParent = Me
         樣品進度表_英文版_.Show()
         樣品進度表_英文版_.BringToFront()
     End Sub
 
     Private Sub 量產CXL訂單紀錄表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 量產CXL訂單紀錄表ToolStripMenuItem.Click
         PA = ""
+        CXL訂單紀錄表.MdiParent = Me
         CXL訂單紀錄表.Show()
         CXL訂單紀錄表.BringToFront()
     End Sub
 
     Private Sub 驗貨報告圖片導入資料庫ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 驗貨報告圖片導入資料庫ToolStripMenuItem.Click
         PA = ""
+        驗貨報告圖片導入資料庫.MdiParent = Me
         驗貨報告圖片導入資料庫.Show()
         驗貨報告圖片導入資料庫.BringToFront()
     End Sub
 
     Private Sub 驗貨報告資料庫ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 驗貨報告資料庫ToolStripMenuItem.Click
         PA = ""
+        驗貨報告資料庫.MdiParent = Me
         驗貨報告資料庫.Show()
         驗貨報告資料庫.BringToFront()
     End Sub
 
     Private Sub 量產進度表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 量產進度表ToolStripMenuItem.Click
         PA = ""
+        量產生產進度表.MdiParent = Me
         量產生產進度表.Show()
         量產生產進度表.BringToFront()
     End Sub
@@ -262,6 +290,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類4 = "DEVELOPMENT"
         樣品INVOICE.Close()
+        樣品INVOICE.MdiParent = Me
         樣品INVOICE.Show()
         樣品INVOICE.BringToFront()
     End Sub
@@ -270,6 +299,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類4 = "SHOW"
         樣品INVOICE.Close()
+        樣品INVOICE.MdiParent = Me
         樣品INVOICE.Show()
         樣品INVOICE.BringToFront()
     End Sub
@@ -278,6 +308,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類4 = "SALES"
         樣品INVOICE.Close()
+        樣品INVOICE.MdiParent = Me
         樣品INVOICE.Show()
         樣品INVOICE.BringToFront()
     End Sub
@@ -286,6 +317,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類4 = "CONFIRMATION"
         樣品INVOICE.Close()
+        樣品INVOICE.MdiParent = Me
         樣品INVOICE.Show()
         樣品INVOICE.BringToFront()
     End Sub
@@ -298,6 +330,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類5 = "DEVELOPMENT"
         樣品標籤批量列印.Close()
+        樣品標籤批量列印.MdiParent = Me
         樣品標籤批量列印.Show()
         樣品標籤批量列印.BringToFront()
     End Sub
@@ -306,6 +339,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類5 = "SHOW"
         樣品標籤批量列印.Close()
+        樣品標籤批量列印.MdiParent = Me
         樣品標籤批量列印.Show()
         樣品標籤批量列印.BringToFront()
     End Sub
@@ -314,6 +348,7 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類5 = "SALES"
         樣品標籤批量列印.Close()
+        樣品標籤批量列印.MdiParent = Me
         樣品標籤批量列印.Show()
         樣品標籤批量列印.BringToFront()
     End Sub
@@ -322,12 +357,14 @@ Partial Public Class JALRORIA
         PA = ""
         樣品進度表分類5 = "CONFIRMATION"
         樣品標籤批量列印.Close()
+        樣品標籤批量列印.MdiParent = Me
         樣品標籤批量列印.Show()
         樣品標籤批量列印.BringToFront()
     End Sub
 
     Private Sub 量產出貨明細表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 量產出貨明細表ToolStripMenuItem.Click
         PA = ""
+        量產出貨明細表.MdiParent = Me
         量產出貨明細表.Show()
         量產出貨明細表.BringToFront()
     End Sub
@@ -342,18 +379,21 @@ Partial Public Class JALRORIA
 
     Private Sub 製鞋技術資料庫除錯1ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 製鞋技術資料庫除錯1ToolStripMenuItem.Click
         PA = ""
+        製鞋技術資料庫狀態.MdiParent = Me
         製鞋技術資料庫狀態.Show()
         製鞋技術資料庫狀態.BringToFront()
     End Sub
 
     Private Sub 量產訂單輸入ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 量產訂單輸入ToolStripMenuItem.Click
         PA = ""
+        量產訂單輸入.MdiParent = Me
         量產訂單輸入.Show()
         量產訂單輸入.BringToFront()
     End Sub
 
     Private Sub 訂單價格利潤明細表ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 訂單價格利潤明細表ToolStripMenuItem.Click
         PA = ""
+        訂單價格利潤明細表.MdiParent = Me
         訂單價格利潤明細表.Show()
         訂單價格利潤明細表.BringToFront()
     End Sub

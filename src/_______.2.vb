@@ -278,6 +278,7 @@ Public Class 量產出貨明細表
 
             ' PA is set to the selected 流水號 before the detail form is shown.
             PA = 流水號_tb.Text
+            量產訂單明細表.MdiParent = JALRORIA
             量產訂單明細表.Show()
             量產訂單明細表.WindowState = FormWindowState.Maximized
 

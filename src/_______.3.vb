@@ -832,16 +832,19 @@ Public Class 模具開發控制表
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles 新增模具廠_bt.Click
         ' PA is cleared so no keyword from an earlier search carries over.
         PA = ""
+        供應商管理_製鞋樣品.MdiParent = JALRORIA
         供應商管理_製鞋樣品.Show()
         供應商管理_製鞋樣品.BringToFront()
     End Sub
     Private Sub Button13_Click(sender As Object, e As EventArgs) Handles 新增大底廠_bt.Click
         PA = ""
+        供應商管理_製鞋樣品.MdiParent = JALRORIA
         供應商管理_製鞋樣品.Show()
         供應商管理_製鞋樣品.BringToFront()
     End Sub
     Private Sub Button12_Click(sender As Object, e As EventArgs) Handles 新增楦頭編號_bt.Click
         PA = ""
+        楦頭規格表.MdiParent = JALRORIA
         楦頭規格表.Show()
         楦頭規格表.BringToFront()
     End Sub

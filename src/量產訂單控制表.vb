@@ -44,6 +44,7 @@ Public Class 量產訂單控制表
             Exit Sub
         End If
         PA = 訂單流水號_tb.Text
+        量產訂單明細表.MdiParent = JALRORIA
         量產訂單明細表.Show()
         量產訂單明細表.WindowState = FormWindowState.Maximized
     End Sub

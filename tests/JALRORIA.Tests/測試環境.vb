@@ -34,7 +34,6 @@ Public Class 測試環境
         FTP程序 = 啟動程序("/usr/bin/python3", $"-m pyftpdlib -i 127.0.0.1 -p {FTP埠} -d ""{FTP資料夾}"" -u jalroria -P jalroria -w", FTP埠)
         執行("UPDATE FTP資料庫管理 SET FTP地址 = @P1", $"ftp://127.0.0.1:{FTP埠}/")
         Global.JALRORIA.My.MySettings.Default.伺服器IP = "127.0.0.1," & 連接埠
-        AddHandler Application.ThreadException, AddressOf 執行緒例外
         對話框.清除()
     End Sub
 
@@ -45,22 +44,6 @@ Public Class 測試環境
             程序?.WaitForExit(5000)
         Next
         Directory.Delete(資料夾, True)
-    End Sub
-
-    ''' <summary>Mono 會替已釋放的畫面送出重畫而擲出 ObjectDisposedException；未處理時 Mono 呼叫 Application.Exit，關掉主畫面。
-    ''' 這裡清掉已無控制項的視窗的待重畫狀態後繼續；其他例外照常擲出。</summary>
-    Private Shared Sub 執行緒例外(sender As Object, e As ThreadExceptionEventArgs)
-        If Not TypeOf e.Exception Is ObjectDisposedException Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Exception).Throw()
-        Dim 旗標 = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
-        Dim 類別 = GetType(Control).Assembly.GetType("System.Windows.Forms.Hwnd")
-        For Each 視窗 In CType(類別.GetField("windows", 旗標).GetValue(Nothing), Collections.Hashtable).Values.Cast(Of Object).Distinct.ToList
-            Dim 控制項 = Control.FromHandle(CType(類別.GetProperty("Handle", 旗標).GetValue(視窗), IntPtr))
-            If 控制項 IsNot Nothing AndAlso Not 控制項.IsDisposed Then Continue For
-            類別.GetField("expose_pending", 旗標).SetValue(視窗, False)
-            類別.GetField("nc_expose_pending", 旗標).SetValue(視窗, False)
-            Dim 佇列 = 類別.GetProperty("Queue", 旗標).GetValue(視窗)
-            If 佇列 IsNot Nothing Then 佇列.Paint.Remove(視窗)
-        Next
     End Sub
 
     Private Shared Function 空閒連接埠() As Integer

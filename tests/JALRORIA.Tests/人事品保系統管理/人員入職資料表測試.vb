@@ -83,4 +83,37 @@ Public Class 人員入職資料表測試
         Assert.AreEqual("2024/06/30", 人事資料(姓名).Rows(0)("離職日期"))
         Assert.That(欄值(f.在職人員_dgv, "系統登入姓名"), Has.No.Member(姓名))
     End Sub
+
+    ''' <summary>
+    ''' The menu opens the screen as a child of the main window before its window exists: one window and one Load, the
+    ''' panel that Load hid shows in that window, and closing leaves no message for the disposed screen.
+    ''' </summary>
+    <Test>
+    Public Sub 由選單開啟只建一個視窗且關閉後訊息迴圈無例外()
+        Dim 姓名 = 唯一("離職")
+        新員工(姓名)
+        Dim 畫面 = Global.JALRORIA.My.MyProject.Forms.人員入職資料表
+        Dim 載入 = 0, 視窗 = 0
+        Dim 例外 As New List(Of Exception)
+        Dim 記錄 As Threading.ThreadExceptionEventHandler = Sub(s, e) 例外.Add(e.Exception)
+        AddHandler 畫面.Load, Sub() 載入 += 1
+        AddHandler 畫面.HandleCreated, Sub() 視窗 += 1
+        AddHandler Application.ThreadException, 記錄
+        Try
+            Dim f = 開啟()
+            點選列(f.在職人員_dgv, "系統登入姓名", 姓名)
+            f.人員離職_bt.PerformClick()
+            Application.DoEvents()
+            Assert.IsTrue(f.GroupBox1.IsHandleCreated)
+            f.Close()
+            For i = 1 To 20
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Next
+            Assert.AreEqual({1, 1}, {載入, 視窗})
+            Assert.IsEmpty(例外)
+        Finally
+            RemoveHandler Application.ThreadException, 記錄
+        End Try
+    End Sub
 End Class

@@ -21,6 +21,7 @@ Public Class 量產訂單明細表測試
         Global.JALRORIA.My.MyProject.Forms.量產訂單明細表 = Nothing
         PA = 訂單
         畫面 = Global.JALRORIA.My.MyProject.Forms.量產訂單明細表
+        畫面.MdiParent = 登入.管理員()
         畫面.Show()
     End Sub
 
