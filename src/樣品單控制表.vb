@@ -378,6 +378,8 @@ Partial Public Class 樣品單控制表
         Call SQL_新增樣品訂單控制表()
         conn.Close()
         Call 複製明細()
+        ' PA is shared by the routines above; Set_清單 reads it as the search word, so it is cleared first.
+        PA = ""
         Call Set_清單()
         Call Set_明細()
         MsgBox("複製新增完成，新單號 " & SO_tb.Text)
@@ -404,6 +406,7 @@ Partial Public Class 樣品單控制表
         conn.Close()
         版次_tb.Text = 新版次
         Call 複製明細()
+        PA = ""
         Call Set_清單()
         Call Set_明細()
         MsgBox("改版完成，新版次 " & 新版次)
@@ -465,6 +468,7 @@ Partial Public Class 樣品單控制表
         End If
         新增文件 = False
         Call 編輯狀態(False)
+        PA = ""
         Call Set_清單()
         Call Set_明細()
         MsgBox("存檔完成")
@@ -480,6 +484,7 @@ Partial Public Class 樣品單控制表
         Call SQL_刪除樣品訂單控制表()
         conn.Close()
         Call 清空表頭()
+        PA = ""
         Call Set_清單()
         Call Set_明細()
         MsgBox("刪除完成")

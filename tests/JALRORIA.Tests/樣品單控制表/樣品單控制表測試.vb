@@ -64,6 +64,7 @@ Public Class 樣品單控制表測試
         f.存檔_bt.PerformClick()
         Dim 表頭 = 測試環境.查詢("SELECT 狀態, 版次, 客戶 FROM 樣品訂單控制表 WHERE SO = @P1", SO)
         Assert.That(表頭.Rows(0).ItemArray, [Is].EqualTo({"DEVELOPMENT", "V01", "客戶乙"}))
+        Assert.That(欄值(f.樣品單_dgv, "SO"), Does.Contain(SO), "the list shows the orders again after the save")
         Assert.That(f.明細2_dgv.Rows.Count, [Is].EqualTo(1))
         f.新增1_cb.Text = "A.面料"
         f.新增1_bt.PerformClick()
@@ -95,6 +96,7 @@ Public Class 樣品單控制表測試
         f.複製新增_bt.PerformClick()
         Dim 新單 = f.SO_tb.Text
         Assert.That(新單, [Is].Not.EqualTo(SO))
+        Assert.That(欄值(f.樣品單_dgv, "SO"), Does.Contain(新單).And.Contain(SO))
         Assert.That(測試環境.查詢("SELECT 型體號碼 FROM 樣品訂單控制表 WHERE SO = @P1 AND 版次 = N'V01'", 新單).Rows(0)(0), [Is].EqualTo("ST-1"))
         Assert.That(筆數("SELECT 顏色 FROM 樣品訂單清單 WHERE SO = @P1", 新單), [Is].EqualTo(2))
         Assert.That(筆數("SELECT p.部件 FROM 樣品訂單部件表 p JOIN 樣品訂單清單 l ON p.流水號 = l.流水號 WHERE p.SO = @P1 AND l.SO = @P1", 新單), [Is].EqualTo(4))
