@@ -63,6 +63,9 @@ Public Class Picture
     Public Property Left As Double
     Public Property Top As Double
 
+    ''' <summary>The picture's font record, as Excel's Picture has: the program bolds the selection after a paste.</summary>
+    Public ReadOnly Property Font As New Font
+
     ''' <summary>The picture itself: the program sizes and moves it through ShapeRange.</summary>
     Public ReadOnly Property ShapeRange As Picture
         Get
