@@ -58,4 +58,25 @@ Public Class 楦頭圖片導入資料庫測試
         畫面.確認儲存_bt.PerformClick()
         Assert.That(測試環境.查詢("SELECT 楦頭圖片編號 FROM 楦頭圖片庫 WHERE 楦頭編號 = N'WL003'").Rows.Count, [Is].EqualTo(1))
     End Sub
+
+    ''' <summary>A file name that is not in the FTP folder: the database error reaches the application's handler from
+    ''' the message loop (a click posted to the button), its message is shown and the program goes on.</summary>
+    <Test>
+    Public Sub 檔案不在FTP資料夾時顯示錯誤並繼續執行()
+        Dim 程式 = Global.JALRORIA.My.MyProject.Application
+        點選列(畫面.表單_dgv, "楦頭編號", 楦頭)
+        畫面.檔案名稱_tb.Text = 唯一("不存在") & ".png"
+        Dim 視窗系統 = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim 送出 = 視窗系統.GetMethod("PostMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static, Nothing,
+                                      {GetType(IntPtr), 視窗系統.Assembly.GetType("System.Windows.Forms.Msg"), GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        For Each 訊息碼 In {&H201, &H202}  ' WM_LBUTTONDOWN, WM_LBUTTONUP at (5, 5) of the button
+            送出.Invoke(Nothing, {畫面.確認儲存_bt.Handle, [Enum].ToObject(送出.GetParameters(1).ParameterType, 訊息碼), New IntPtr(1), New IntPtr(5 << 16 Or 5)})
+        Next
+        For i = 1 To 50
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
+        Assert.That(對話框.訊息, Has.Some.Contains("Cannot bulk load"))
+        Assert.That(登入.管理員().Visible And 畫面.Visible, [Is].True)
+    End Sub
 End Class
