@@ -644,6 +644,8 @@ Partial Public Class 量產訂單明細表
 
 
         GroupBox1.Visible = True
+        ' The box lies over 表單2_dgv and 表單3_dgv, which come before it in Controls: it is brought in front of them.
+        GroupBox1.BringToFront()
 
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
 

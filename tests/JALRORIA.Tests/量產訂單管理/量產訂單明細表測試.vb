@@ -100,6 +100,7 @@ Public Class 量產訂單明細表測試
         File.WriteAllBytes(路徑, 內容)
         在對話中(Of Form)(Sub() 畫面.訂單附件導入_bt.PerformClick(), Sub(資料夾) Return)
         Assert.That(畫面.TextBox3.Text, [Is].EqualTo("V01"))
+        Assert.That(畫面.Controls.GetChildIndex(畫面.GroupBox1), [Is].LessThan(畫面.Controls.GetChildIndex(畫面.表單2_dgv)), "the import box is in front of the grids")
         拖放(畫面.TextBox4, 路徑)
         Assert.That(畫面.TextBox4.Text, [Is].EqualTo(訂單 & ".png"))
         畫面.Button9.PerformClick()
