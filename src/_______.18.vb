@@ -416,6 +416,7 @@ Public Class 零用金支付申請
         新增_bt.Enabled = False
         刪除_bt.Enabled = False
 
+        明細_dgv.EndEdit() ' commit a cell still being edited so 存檔 saves it
         存檔()
 
         零用金單號_tb.Text = ""

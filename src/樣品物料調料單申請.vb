@@ -43,7 +43,8 @@ Public Class 樣品物料調料單申請
     Private Sub 清空()
         樣品物料調料單單號_tb.Text = ""
         項次_tb.Text = ""
-        明細_dgv.DataSource = Nothing
+        ' Empty the rows but keep the columns: Mono's paint fails when a scrolled grid loses its columns.
+        CType(明細_dgv.DataSource, DataTable).Clear()
     End Sub
 
     Private Sub 樣品物料調料單申請_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -145,6 +146,7 @@ Public Class 樣品物料調料單申請
             MsgBox("請選擇供應商")
             Exit Sub
         End If
+        明細_dgv.EndEdit() ' commit a cell still being edited so 存檔 saves it
         Call 存檔()
         Call 按鈕狀態(False)
         Call 清空()
