@@ -1,5 +1,5 @@
 Namespace DGV進度條
-    ''' <summary>進度條欄：以繫結值對 分母 的比例畫出長條，並顯示數值與 進度條後墜。</summary>
+    ''' <summary>Progress-bar column: draws a bar for the bound value's ratio to 分母, and shows the value with 進度條後墜.</summary>
     Public Class DataGridViewProgressColumn
         Inherits DataGridViewColumn
 
@@ -9,7 +9,7 @@ Namespace DGV進度條
     End Class
 
     ''' <summary>
-    ''' 進度條格：比例低於 分段1 為綠色，達 分段1 為黃色，達 分段3 為紅色（分段2、分段4 為前一段的上限）。
+    ''' Progress-bar cell: green below 分段1, yellow from 分段1, red from 分段3 (分段2 and 分段4 are the upper bound of the band before).
     ''' </summary>
     Public Class DataGridViewProgressCell
         Inherits DataGridViewTextBoxCell

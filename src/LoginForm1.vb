@@ -6,8 +6,8 @@ Public Class LoginForm1
     End Sub
 
     ''' <summary>
-    ''' 登入：連上所選區域的伺服器，核對版本、帳號與密碼（或 ID卡號），
-    ''' 讀入權限、員工編號、FTP 與圖片資料庫設定後開啟主畫面。
+    ''' Login: connects to the server of the chosen region, checks the version, account and password (or ID card number),
+    ''' loads the permissions, employee number, FTP and picture-database settings, then opens the main window.
     ''' </summary>
     Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
         登入人IP = My.Settings.伺服器IP

@@ -1,6 +1,6 @@
 ''' <summary>
-''' 共用資料存取：一條共用連線 conn、一個共用命令 cmd、DataAdapter da 與讀取器 dr。
-''' 每個 SQL_ 程序先 ConnOpen，寫入 SQL1，再以 CmdSet_For_dr 或 CmdSet_For_DGV 收尾。
+''' Shared data access: one shared connection conn, one shared command cmd, DataAdapter da and reader dr.
+''' Each SQL_ routine calls ConnOpen first, writes SQL1, then ends with CmdSet_For_dr or CmdSet_For_DGV.
 ''' </summary>
 Module SQL_Module
     Public conn As New SqlClient.SqlConnection
@@ -11,12 +11,12 @@ Module SQL_Module
     Public ConString As String
     Public ConString2 As String
 
-    ''' <summary>開啟主資料庫連線；已開啟時沿用，開在圖片資料庫上時改回主資料庫。</summary>
+    ''' <summary>Opens the main database connection; reuses it when already open, and switches back to the main database when it is open on the picture database.</summary>
     Public Sub ConnOpen()
         連線開啟(ConString)
     End Sub
 
-    ''' <summary>開啟圖片資料庫（ConString2）連線；連線開在其他資料庫時先關閉再切換。</summary>
+    ''' <summary>Opens the picture database (ConString2) connection; a connection open on another database is closed first, then switched.</summary>
     Public Sub ConnOpen_工程圖庫SQL()
         連線開啟(ConString2)
     End Sub
@@ -33,7 +33,7 @@ Module SQL_Module
         If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
     End Sub
 
-    ''' <summary>以共用 cmd 執行 SQL1，結果放入 dr；新增、修改、刪除也經由這裡。</summary>
+    ''' <summary>Runs SQL1 on the shared cmd and puts the result in dr; inserts, updates and deletes also go through here.</summary>
     Public Sub CmdSet_For_dr()
         讀取器關閉()
         cmd.Connection = conn
@@ -41,7 +41,7 @@ Module SQL_Module
         dr = cmd.ExecuteReader()
     End Sub
 
-    ''' <summary>把共用 cmd 交給 da.SelectCommand，由呼叫端 da.Fill。</summary>
+    ''' <summary>Hands the shared cmd to da.SelectCommand; the caller runs da.Fill.</summary>
     Public Sub CmdSet_For_DGV()
         讀取器關閉()
         cmd.Connection = conn

@@ -1,5 +1,5 @@
 Partial Module SQL_基本資料管理
-    ''' <summary>系統執行檔版本管理NEW 的版本號存檔：把畫面上的舊版本號改成新版本號。</summary>
+    ''' <summary>Saves the version number of 系統執行檔版本管理NEW: changes the old version number on the screen to the new one.</summary>
     Friend Sub SQL_修改版本號管理1()
         ConnOpen()
         SQL1 = "UPDATE 版本號管理 SET 系統認證版本號 = @P1 WHERE (系統認證版本號 = @P2)"

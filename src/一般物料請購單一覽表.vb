@@ -1,4 +1,4 @@
-''' <summary>已核准的一般物料請購單：查看明細、標記已採購、轉成零用金支付單。</summary>
+''' <summary>Approved general-material purchase requests: view the details, mark as purchased, turn into a petty-cash payment slip.</summary>
 Public Class 一般物料請購單一覽表
 
     Private Sub Set_審核清單()
@@ -55,7 +55,7 @@ Public Class 一般物料請購單一覽表
         MsgBox("單據  " & 一般物料請購單號_tb.Text & "  已採購")
     End Sub
 
-    ''' <summary>以 PC-日期-序號 開一張零用金支付單，請購明細逐項寫成支付明細，並在請購單記下單號。</summary>
+    ''' <summary>Opens a petty-cash payment slip numbered PC-date-sequence, writes each request line as a payment line, and records the slip number on the request.</summary>
     Private Sub 轉請款_bt_Click(sender As Object, e As EventArgs) Handles 轉請款_bt.Click
         If 一般物料請購單號_tb.Text = "" Or 帳本編號_cb.Text = "" Then
             MsgBox("請選擇請購單據與帳本編號")

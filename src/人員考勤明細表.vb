@@ -1,4 +1,4 @@
-''' <summary>人員考勤明細表：選人員與年月，看每日打卡、請假、補登與工時，或看整年。</summary>
+''' <summary>人員考勤明細表: pick a person and a year and month to see each day's clock-ins, leave, make-up entries and hours, or see the whole year.</summary>
 Public Class 人員考勤明細表
 
     Private Sub Set_人員清單()
@@ -26,7 +26,7 @@ Public Class 人員考勤明細表
         日期_dgv.Columns("員工編號").Visible = False
     End Sub
 
-    ''' <summary>上午以上班打卡到 12:00、下午以 13:30 到下班打卡計工時，寫入上午／下午／整日工時欄。</summary>
+    ''' <summary>Counts morning hours from the clock-in to 12:00 and afternoon hours from 13:30 to the clock-out, and writes the morning/afternoon/whole-day hour columns.</summary>
     Friend Shared Sub 計算工時(表 As DataTable)
         For Each 列 As DataRow In 表.Rows
             Dim 合計 As Integer = 0
@@ -46,7 +46,7 @@ Public Class 人員考勤明細表
         Next
     End Sub
 
-    ''' <summary>秒數寫成「3時44分30秒」，為零的時、分省略。</summary>
+    ''' <summary>Writes seconds as "3時44分30秒", leaving out hours and minutes that are zero.</summary>
     Private Shared Function 時分秒(秒 As Integer) As String
         Return If(秒 \ 3600 = 0, "", 秒 \ 3600 & "時") & If((秒 Mod 3600) \ 60 = 0, "", (秒 Mod 3600) \ 60 & "分") & 秒 Mod 60 & "秒"
     End Function
@@ -64,7 +64,7 @@ Public Class 人員考勤明細表
         conn.Close()
         年份_cb.Text = Year(Today)
         月份_cb.SelectedIndex = Month(Today) - 1
-        ' 沒有 CC(49) 的人只能看自己的考勤。
+        ' Users without CC(49) can only see their own attendance.
         編號 = ""
         If CC(49) = False Then
             員工_dgv.Enabled = False

@@ -1,4 +1,4 @@
-''' <summary>人員行政物料領用記錄表：選人員列出領用紀錄（可只列所選物料），新增領用、修改數量與單位、刪除，並維護行政物料清單。</summary>
+''' <summary>人員行政物料領用記錄表: pick a person to list the issue records (optionally only the chosen material), add an issue, change quantity and unit, delete, and maintain the office-supply list.</summary>
 Public Class 人員行政物料領用記錄表
 
     Private Sub Set_領用紀錄()
@@ -75,7 +75,7 @@ Public Class 人員行政物料領用記錄表
         Call Set_領用紀錄()
     End Sub
 
-    ''' <summary>把表上每一筆的數量與單位寫回。</summary>
+    ''' <summary>Writes back the quantity and unit of every row in the table.</summary>
     Private Sub 存檔_bt_Click(sender As Object, e As EventArgs) Handles 存檔_bt.Click
         For Each 列 As DataGridViewRow In 紀錄_dgv.Rows
             PA = Val(列.Cells("數量").Value.ToString)

@@ -1,4 +1,4 @@
-''' <summary>一般物料供應商清單：查詢、新增、修改、刪除與列印。</summary>
+''' <summary>General-material supplier list: search, add, edit, delete and print.</summary>
 Public Class 供應商_一般物料
 
     Private Function 欄位() As Control()
@@ -24,7 +24,7 @@ Public Class 供應商_一般物料
 
     Private Sub 主表單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 主表單_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
-        ' 欄位() 的順序即查詢的欄位順序。
+        ' The order of 欄位() is the order of the query's columns.
         Dim 欄 = 欄位()
         For i = 0 To 欄.Length - 1
             欄(i).Text = 主表單_dgv.Item(i, e.RowIndex).Value.ToString

@@ -1,4 +1,4 @@
-''' <summary>製鞋樣品供應商清單：查詢、新增、修改、刪除（已用於樣品單部件者不可刪）與列印。</summary>
+''' <summary>Shoe-sample supplier list: search, add, edit, delete (not for suppliers used in sample-order parts) and print.</summary>
 Public Class 供應商管理_製鞋樣品
 
     Private Function 欄位() As Control()
@@ -34,7 +34,7 @@ Public Class 供應商管理_製鞋樣品
 
     Private Sub 主表單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 主表單_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
-        ' 欄位() 的順序即查詢的欄位順序，第 22 欄是停用。
+        ' The order of 欄位() is the order of the query's columns; column 22 is the disabled flag.
         Dim 欄 = 欄位()
         For i = 0 To 欄.Length - 1
             欄(i).Text = 主表單_dgv.Item(i, e.RowIndex).Value.ToString

@@ -5,7 +5,7 @@ Public Class 個人帳號管理
         帳號_tb.Text = LoginForm1.UsernameTextBox.Text
     End Sub
 
-    ''' <summary>以目前使用者的姓名更改自己的帳號與密碼。</summary>
+    ''' <summary>Changes the current user's own account and password, found by the user's name.</summary>
     Private Sub 修改_bt_Click(sender As Object, e As EventArgs) Handles 修改_bt.Click
         If 帳號_tb.Text = "" Or 密碼_tb.Text = "" Then
             MsgBox("資料有缺或有誤，請重新檢查")

@@ -1,5 +1,5 @@
 ''' <summary>
-''' 全域變數：登入時填入的使用者與 FTP 資料、各畫面之間傳遞的查詢參數、列印交接值與清單修改旗標。
+''' Global variables: the user and FTP data filled in at login, query parameters passed between screens, print hand-over values and list-edit flags.
 ''' </summary>
 Module 全域變數
 #Region "登入與連線"
@@ -53,7 +53,7 @@ Module 全域變數
     Public 進度條後墜 As String
 
     Public Class MyModule1
-        ''' <summary>迴圈每跑一筆呼叫一次：最終數加一，主畫面的進度列顯示 最終數 / 資料數。</summary>
+        ''' <summary>Called once per record of a loop: adds one to 最終數, and the main window's progress bar shows 最終數 / 資料數.</summary>
         Public Shared Sub 進度條()
             最終數 += 1
             If 資料數 > 0 Then My.Forms.JALRORIA.ToolStripProgressBar1.Value = Math.Min(100, 最終數 * 100 \ 資料數)

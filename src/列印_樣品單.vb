@@ -8,7 +8,7 @@ Partial Public Class 列印_樣品單
     Private ww1, ww2 As Boolean
     Private ReadOnly ds3 As New DataSet
 
-    ''' <summary>表頭，取自 DataGridView1 第一列。</summary>
+    ''' <summary>The header, taken from the first row of DataGridView1.</summary>
     Private Sub 列印1()
         樣品單列印格式.表頭(xlSheet, DataGridView1.Rows(0).Cells("狀態").Value & " SAMPLE ORDER (樣品單)", DataGridView1.Rows(0),
                       "SO", "版次", "季節", "客戶", "工廠", "型體號碼", "型體名稱", "國家", "狀態", "ISS_DATE", "ETA", "數量", "REQ")

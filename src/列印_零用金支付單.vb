@@ -5,7 +5,7 @@ Public Class 列印_零用金支付單
     Dim xlBook As Excel.Workbook
     Dim xlSheet As Excel.Worksheet
 
-    ''' <summary>列印用SQL 為單號、列印用SQL2 為明細的查詢、簽核圖片編號 為核准簽名檔，皆由零用金支付單一覽表設定。</summary>
+    ''' <summary>列印用SQL is the query for the slip number, 列印用SQL2 the one for the details, 簽核圖片編號 the approval signature; all set by 零用金支付單一覽表.</summary>
     Private Sub 列印_零用金支付單_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormBorderStyle = FormBorderStyle.SizableToolWindow
         ControlBox = False

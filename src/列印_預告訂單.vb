@@ -8,7 +8,7 @@ Partial Public Class 列印_預告訂單
     Private ww1, ww2 As Boolean
     Private ReadOnly ds3 As New DataSet
 
-    ''' <summary>表頭，取自 DataGridView1 第一列。</summary>
+    ''' <summary>The header, taken from the first row of DataGridView1.</summary>
     Private Sub 列印1()
         樣品單列印格式.表頭(xlSheet, "PRE-ADVICE ORDER (預告訂單)", DataGridView1.Rows(0),
                       "PAO", "版次", "SO", "季節", "客戶", "BUYER", "工廠", "型體號碼", "型體名稱", "總數量", "ETD", "ISSUE_DATE", "FOB")

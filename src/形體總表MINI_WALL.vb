@@ -1,5 +1,5 @@
 Partial Class 形體總表MINI_WALL
-    ''' <summary>Mono 的 DataGridView 不替 Byte() 欄自動產生欄位：補上圖片欄，讓依欄位順序的設定與圖片顯示照常。</summary>
+    ''' <summary>Mono's DataGridView makes no column for a Byte() field: the picture column is added, so settings by column order and the picture display work as usual.</summary>
     Private Sub 補圖片欄(sender As Object, e As EventArgs) Handles 楦頭清單_dgv.DataSourceChanged, 鞋樣素描圖清單_dgv.DataSourceChanged
         Dim 表格 As DataGridView = sender
         Dim 表 = TryCast(表格.DataSource, DataTable)

@@ -1,6 +1,6 @@
 Imports System.IO
 ''' <summary>
-''' 楦頭規格表的清單、新增、修改、刪除、圖片連動與級放計算；資料存取經由 SQL_製鞋系統管理。
+''' List, add, edit, delete, linked pictures and grading calculation of 楦頭規格表; data access goes through SQL_製鞋系統管理.
 ''' </summary>
 Partial Public Class 楦頭規格表
 
@@ -12,7 +12,7 @@ Partial Public Class 楦頭規格表
         ds3 = New DataSet
     End Sub
 
-    ''' <summary>規格欄位與 楦頭規格控制表 欄名的對照（同 SQL_更改楦頭規格控制表）。</summary>
+    ''' <summary>Map of the spec fields to the column names of 楦頭規格控制表 (as in SQL_更改楦頭規格控制表).</summary>
     Private Function 規格欄位() As Control()
         Return New Control() {組別_tb, 後卡編號_tb, 前卡編號_tb, 楦底板編號_tb, 涼鞋腳床_tb, 活動中底編號_cb, 鞋底厚度_tb, 中皮軟墊厚度_tb, 後楦體寬度_tb, 楦後跟高度_tb,
                 鞋頭翹度_tb, 鞋頭厚度_tb, 第四趾圖_tb, 第五指圖_tb, 地點圍度_tb, 腰圍1_tb, 腳背圖1_tb, 長跟周長1_tb, 楦底長度_tb, 前掌寬度_tb,
@@ -22,7 +22,7 @@ Partial Public Class 楦頭規格表
                 "鞋頭翹度", "鞋頭厚度", "第四趾圍", "第五指圍", "著地奌圍度", "腰圍", "腳背圍", "長跟周長", "楦底長度", "前掌寬度1",
                 "前掌寬度2", "著地點寬度", "跟座寬度", "備註", "意見", "楦頭名", "級放基準碼數", "楦頭直量長度"}
 
-    ''' <summary>碼數勾選框，依代碼 1（4.5）到 22（15.0）排列。</summary>
+    ''' <summary>The size check boxes, ordered by code 1 (4.5) to 22 (15.0).</summary>
     Private Function 碼數框() As CheckBox()
         Return {四點五_ch, 五_ch, 五點五_ch, 六_ch, 六點五_ch, 七_ch, 七點五_ch, 八_ch, 八點五_ch, 九_ch, 九點五_ch,
                 十_ch, 十點五_ch, 十一_ch, 十一點五_ch, 十二_ch, 十二點五_ch, 十三_ch, 十三點五_ch, 十四_ch, 十四點五_ch, 十五_ch}
@@ -80,7 +80,7 @@ Partial Public Class 楦頭規格表
         conn.Close()
     End Sub
 
-    ''' <summary>ComboBox2 顯示形體號、形體名與顏色；隱藏的 ComboBox3 以相同順序存放圖片編號。</summary>
+    ''' <summary>ComboBox2 shows the style number, style name and color; the hidden ComboBox3 holds the picture numbers in the same order.</summary>
     Private Sub ComboBox2下拉表單資料載入()
         SQL_讀取下拉2()
         ComboBox2.Items.Clear()
@@ -101,7 +101,7 @@ Partial Public Class 楦頭規格表
         conn.Close()
     End Sub
 
-    ''' <summary>讀取 dr 的第一欄圖片放入圖框；有第二欄時把編號寫入編號框。</summary>
+    ''' <summary>Reads the picture in dr's first column into the picture box; when there is a second column, writes the number into the number box.</summary>
     Private Sub 顯示圖片(圖框 As PictureBox, Optional 編號框 As TextBox = Nothing)
         圖框.Image = Nothing
         While dr.Read
@@ -112,7 +112,7 @@ Partial Public Class 楦頭規格表
         圖框.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
 
-    ''' <summary>兩個級放界限都選定時勾選並鎖住其間的碼數；AA3、AA4 記下範圍的下限與上限。</summary>
+    ''' <summary>When both grading limits are chosen, checks and locks the sizes between them; AA3 and AA4 record the lower and upper bound of the range.</summary>
     Private Sub 級放範圍選擇邏輯()
         Dim 框 = 碼數框()
         Dim 兩端 As Boolean = AA1 <> 0 And AA2 <> 0
@@ -127,7 +127,7 @@ Partial Public Class 楦頭規格表
         重新選擇_bt.Enabled = AA4 <> 0
     End Sub
 
-    ''' <summary>4.5 到 12.5 的碼數框，與 13.0 以上各框相同的兩格選取規則。</summary>
+    ''' <summary>The size boxes from 4.5 to 12.5, with the same two-box selection rule as the boxes from 13.0 up.</summary>
     Private Sub 碼數_Click(sender As Object, e As EventArgs) Handles 四點五_ch.Click, 五_ch.Click, 五點五_ch.Click, 六_ch.Click, 六點五_ch.Click, 七_ch.Click,
             七點五_ch.Click, 八_ch.Click, 八點五_ch.Click, 九_ch.Click, 九點五_ch.Click, 十_ch.Click, 十點五_ch.Click, 十一_ch.Click, 十一點五_ch.Click, 十二_ch.Click, 十二點五_ch.Click
         Dim 框 As CheckBox = sender
@@ -150,7 +150,7 @@ Partial Public Class 楦頭規格表
         級放範圍選擇邏輯()
     End Sub
 
-    ''' <summary>以主畫面的基準碼量測值加上每半碼的級放量，重建範圍內各碼的規格表清單。直量長度與楦底板長度同步級放。</summary>
+    ''' <summary>Rebuilds the spec list of each size in the range from the main screen's base-size measurements plus the grading per half size. The straight length and the last-bottom length are graded alongside.</summary>
     Private Sub 級放計算()
         If 楦頭編號_tb.Text = "" Or 碼數_cb.SelectedIndex = -1 Then
             MsgBox("請先選擇楦頭及級放基準碼數")
@@ -215,7 +215,7 @@ Partial Public Class 楦頭規格表
         顯示圖片(PictureBox2, TextBox29)
     End Sub
 
-    ''' <summary>顯示所選性別的三張參考楦頭圖（楦頭編號 ML001–ML003 或 WL001–WL003）。</summary>
+    ''' <summary>Shows the three reference last pictures of the chosen gender (last numbers ML001-ML003 or WL001-WL003).</summary>
     Private Sub 男鞋女鞋_Click(sender As Object, e As EventArgs) Handles 男鞋_rb.Click, 女鞋_rb.Click
         Dim 前碼 As String = If(男鞋_rb.Checked, "ML00", "WL00")
         WWD1 = 參考圖片編號(前碼 & "1")
@@ -239,7 +239,7 @@ Partial Public Class 楦頭規格表
         conn.Close()
     End Function
 
-    ''' <summary>進入新增或修改：開放性別、圖片選擇、級放與指定的儲存鈕，鎖住清單與新增修改刪除。</summary>
+    ''' <summary>Enters add or edit: enables gender, picture choice, grading and the given save button; locks the list and add/edit/delete.</summary>
     Private Sub 編輯模式(儲存 As Button)
         For Each 控制項 As Control In New Control() {男鞋_rb, 女鞋_rb, ComboBox1, ComboBox2, 查詢_bt, 查詢1_bt, 重新讀取_bt, 重新讀取1_bt, 級放計算1_bt, 儲存}
             控制項.Enabled = True
@@ -272,7 +272,7 @@ Partial Public Class 楦頭規格表
         Next
     End Sub
 
-    ''' <summary>楦頭編號 = 客戶編碼 + 四碼流水（未手動輸入時取資料流水號末四碼）+ 楦頭後碼 + 擴充欄位。</summary>
+    ''' <summary>Last number = customer code + four-digit serial (the last four digits of 資料流水號 when not typed in) + last suffix + extension field.</summary>
     Private Sub 編碼完成_bt_Click(sender As Object, e As EventArgs) Handles 編碼完成_bt.Click
         If 客戶編碼_cb.Text.Trim = "" Then
             MsgBox("客戶編碼沒有選擇")
@@ -315,7 +315,7 @@ Partial Public Class 楦頭規格表
         編輯模式(儲存修改_bt)
     End Sub
 
-    ''' <summary>存回規格表，並把 尺寸_dgv 各列寫回 楦頭規格表清單。</summary>
+    ''' <summary>Saves back to the spec table, and writes each row of 尺寸_dgv back to 楦頭規格表清單.</summary>
     Private Sub 儲存修改_bt_Click(sender As Object, e As EventArgs) Handles 儲存修改_bt.Click
         全域變數.DTP = Format(DateTimePicker1.Value, "yyyy/MM/dd")
         SQL_更改楦頭規格控制表()

@@ -1,14 +1,14 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 
-''' <summary>列印_樣品單與列印_預告訂單共用的表頭與格式；兩張單的色塊只差起始列 (13 與 14)。</summary>
+''' <summary>Header and formats shared by 列印_樣品單 and 列印_預告訂單; the color blocks of the two sheets differ only in the starting row (13 and 14).</summary>
 Module 樣品單列印格式
 
-    ''' <summary>新增一張工作表 (加在作用中的工作表之前並成為作用中)。</summary>
+    ''' <summary>Adds a worksheet (before the active sheet, and it becomes the active one).</summary>
     Friend Function NewMethod(xlBook As Excel.Workbook) As Excel.Worksheet
         Return xlBook.Worksheets.Add
     End Function
 
-    ''' <summary>第 1 到 12 列的表頭 (每頁重複列印)：公司、標題，再把各欄名稱與值寫在第 5 列起，每 7 欄換一組。</summary>
+    ''' <summary>Header rows 1 to 12 (repeated on every page): company and title, then each column's name and value from row 5 on, a new group every 7 columns.</summary>
     Friend Sub 表頭(xlSheet As Excel.Worksheet, 標題 As String, 單 As DataGridViewRow, ParamArray 欄位() As String)
         xlSheet.Cells(1, 1) = "範例企業集團  Example Industries Group"
         xlSheet.Cells(1, 11) = 標題
@@ -24,18 +24,18 @@ Module 樣品單列印格式
         xlSheet.Range("A1:AH1").Font.Size = 14
     End Sub
 
-    ''' <summary>一個顏色的色塊：標題列、值列與部件標題列 (首列起三列)，標題粗體、值列下畫線。</summary>
+    ''' <summary>One color's block: title row, value row and part title row (three rows from the first), titles in bold, value row underlined.</summary>
     Friend Sub 色塊格式(xlSheet As Excel.Worksheet, 首列 As Integer)
         xlSheet.Range("A" & 首列 & ":AH" & 首列 & ",A" & 首列 + 2 & ":AH" & 首列 + 2).Font.Bold = True
         xlSheet.Range("A" & 首列 + 1 & ":AH" & 首列 + 1).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
     End Sub
 
-    ''' <summary>部件類別標題列：粗體。</summary>
+    ''' <summary>Part category title row: bold.</summary>
     Friend Sub 類別格式(xlSheet As Excel.Worksheet, 列 As Integer)
         xlSheet.Range("B" & 列 & ":AH" & 列).Font.Bold = True
     End Sub
 
-    ''' <summary>一列小部件：細下框線；材料名稱或備註過長時該欄自動換行並加高列高。</summary>
+    ''' <summary>A small-part row: thin bottom border; a long material name or remark wraps in its column and makes the row taller.</summary>
     Friend Sub 部件列格式(xlSheet As Excel.Worksheet, 列 As Integer, 長材料 As Boolean, 長備註 As Boolean)
         xlSheet.Range("A" & 列 & ":AA" & 列).Borders(Excel.XlBordersIndex.xlEdgeBottom).Weight = Excel.XlBorderWeight.xlHairline
         If 長材料 Then xlSheet.Range("H" & 列 & ":M" & 列).WrapText = True

@@ -24,10 +24,10 @@ Partial Public Class 樣品單控制表
         清單載入(廠商類別_cb, AddressOf SQL_樣品訂單管理.SQL_供應商清單4)
     End Sub
 
-    ''' <summary>明細2_dgv 加一個顏色下拉欄 (顏色清單，綁同一個「顏色」值) 放在第 3 欄。</summary>
+    ''' <summary>Adds a color drop-down column to 明細2_dgv (顏色清單, bound to the same "顏色" value) as column 3.</summary>
     Private Sub Set_DGV2下拉式清單1()
         If 明細2_dgv.Columns.Contains("顏色清單") Then
-            ' 已有綁「顏色」的下拉欄時，重新綁定不會再產生「顏色」欄，所以先拿掉再綁一次。
+            ' When a drop-down bound to "顏色" exists, rebinding makes no "顏色" column again, so it is removed and bound once more.
             明細2_dgv.Columns.Remove("顏色清單")
             明細2_dgv.DataSource = Nothing
             明細2_dgv.DataSource = ds1.Tables(0)
@@ -75,7 +75,7 @@ Partial Public Class 樣品單控制表
         conn.Close()
     End Sub
 
-    ''' <summary>清單修改 以指定旗標開啟；關閉後重新載入對應的下拉清單，保留已輸入的文字。</summary>
+    ''' <summary>Opens 清單修改 with the given flag; after it closes, reloads the matching drop-down list, keeping the text already typed.</summary>
     Private Sub 清單修改開啟(ByRef 旗標 As Boolean, 清單 As ComboBox, 查詢 As Action)
         清單修改.Close()
         旗標 = True
@@ -108,7 +108,7 @@ Partial Public Class 樣品單控制表
         清單修改開啟(部件清單修改, 新增1_cb, AddressOf SQL_部件清單1)
     End Sub
 
-    ''' <summary>顏色清單改過後，未在修改中時重新載入項次 (下拉欄隨之更新)。</summary>
+    ''' <summary>After the color list changes, reloads the lines when not editing (the drop-down column follows).</summary>
     Private Sub 新增顏色清單_bt_Click(sender As Object, e As EventArgs) Handles 新增顏色清單_bt.Click
         清單修改.Close()
         顏色清單修改 = True
@@ -119,7 +119,7 @@ Partial Public Class 樣品單控制表
 #End Region
 
 #Region "清單與明細"
-    ''' <summary>明細3_dgv：各項次的部件 (SQL_樣品訂單清單2)。</summary>
+    ''' <summary>明細3_dgv: the parts of each line (SQL_樣品訂單清單2).</summary>
     Private Sub Set_清單2()
         明細3_dgv.DataSource = Nothing
         ds2.Clear()
@@ -131,7 +131,7 @@ Partial Public Class 樣品單控制表
         明細3_dgv.Columns("流水號").Visible = False
     End Sub
 
-    ''' <summary>明細5_dgv：各項次的備註 (SQL_樣品訂單清單4)。</summary>
+    ''' <summary>明細5_dgv: the remarks of each line (SQL_樣品訂單清單4).</summary>
     Private Sub Set_清單3()
         明細5_dgv.DataSource = Nothing
         ds5.Clear()
@@ -147,12 +147,12 @@ Partial Public Class 樣品單控制表
         Call Set_清單3()
     End Sub
 
-    ''' <summary>字首加流水數字 (位數補零)：下一號("SO00000041", "SO", 8) = "SO00000042"。</summary>
+    ''' <summary>Prefix plus serial number (zero-padded): 下一號("SO00000041", "SO", 8) = "SO00000042".</summary>
     Private Shared Function 下一號(上一號 As String, 字首 As String, 位數 As Integer) As String
         Return 字首 & Format(Val(Mid(上一號, Len(字首) + 1)) + 1, New String("0"c, 位數))
     End Function
 
-    ''' <summary>新單號：最後一筆 SO 加一；算出的號碼已被使用 (最後一筆不是這個格式時) 就往下找。</summary>
+    ''' <summary>New order number: the last SO plus one; if that number is already used (when the last one has another format), searches onward.</summary>
     Private Sub 新SO準備()
         Call SQL_最後一筆SO號()
         SO_tb.Text = 下一號(If(dr.Read, dr("SO") & "", ""), "SO", 8)
@@ -168,7 +168,7 @@ Partial Public Class 樣品單控制表
         制表人_tb.Text = gUserName
     End Sub
 
-    ''' <summary>新項次的流水號 (新流水號1)：同樣由最後一筆加一並跳過已使用的。</summary>
+    ''' <summary>Serial number of a new line (新流水號1): likewise the last one plus one, skipping used ones.</summary>
     Private Sub 新流水號準備()
         Call SQL_最後一筆流水號2()
         新流水號1 = 下一號(If(dr.Read, dr("流水號") & "", ""), "SL", 10)
@@ -183,7 +183,7 @@ Partial Public Class 樣品單控制表
         conn.Close()
     End Sub
 
-    ''' <summary>新預告單號 (新流水號4)：PA + 4 位序號 + ComboBox10 年份末兩碼，序號接該年最後一張。</summary>
+    ''' <summary>New advance-order number (新流水號4): PA + 4-digit sequence + last two digits of the ComboBox10 year; the sequence follows that year's last order.</summary>
     Private Sub 轉預告單準備1()
         Dim 序號 As Integer = 0
         Call SQL_最後一筆PAO()
@@ -204,13 +204,13 @@ Partial Public Class 樣品單控制表
         新增文件 = False
     End Sub
 
-    ''' <summary>沒有日期時顯示空白，存檔時也寫入空白。</summary>
+    ''' <summary>Shows blank when there is no date, and saves blank too.</summary>
     Private Shared Sub 日期設定(日期 As DateTimePicker, 值 As Object)
         日期.CustomFormat = If(IsDate(值), "yyyy/MM/dd", " ")
         If IsDate(值) Then 日期.Value = CDate(值)
     End Sub
 
-    ''' <summary>修改中：存檔可按、明細可編輯、「資料尚未存檔」閃爍。</summary>
+    ''' <summary>Editing: save enabled, details editable, "資料尚未存檔" blinking.</summary>
     Private Sub 編輯狀態(編輯 As Boolean)
         存檔_bt.Enabled = 編輯
         Timer1.Enabled = 編輯
@@ -220,7 +220,7 @@ Partial Public Class 樣品單控制表
         明細5_dgv.ReadOnly = Not 編輯
     End Sub
 
-    ''' <summary>執行 查詢 並把第一張圖片放進 PictureBox1；有圖時回傳 True。</summary>
+    ''' <summary>Runs 查詢 and puts the first picture into PictureBox1; returns True when there is a picture.</summary>
     Private Function 讀圖片(查詢 As Action) As Boolean
         查詢()
         If dr.Read AndAlso Not IsDBNull(dr("圖片")) Then
@@ -250,7 +250,7 @@ Partial Public Class 樣品單控制表
         CType(sender, DateTimePicker).CustomFormat = "yyyy/MM/dd"
     End Sub
 
-    ''' <summary>日期格式:YYYY/MM/DD (未選日期的欄位為空白)；DTP3 為制單時間。</summary>
+    ''' <summary>Date format: YYYY/MM/DD (blank for fields with no date chosen); DTP3 is the order-making time.</summary>
     Private Sub Set_日期格式轉換()
         DTP1 = If(ISSUE_dtp.CustomFormat = " ", "", Format(ISSUE_dtp.Value, "yyyy/MM/dd"))
         DTP2 = If(ETD_dtp.CustomFormat = " ", "", Format(ETD_dtp.Value, "yyyy/MM/dd"))
@@ -285,7 +285,7 @@ Partial Public Class 樣品單控制表
         PA7 = CUST_cb.Text
         PA8 = STYLE_cb.Text
         PA9 = STYLEname_cb.Text
-        ' 依序找設計圖、同型體任一圖、鞋樣素描圖。
+        ' Looks in turn for a design picture, any picture of the same style, a sketch picture.
         If Not 讀圖片(AddressOf SQL_第一筆圖片) AndAlso Not 讀圖片(AddressOf SQL_第一筆圖片1) Then 讀圖片(AddressOf SQL_樣品訂單管理.SQL_圖片)
         Call Set_明細()
     End Sub
@@ -303,7 +303,7 @@ Partial Public Class 樣品單控制表
         筆資料中的_tb.Text = e.RowIndex + 1
     End Sub
 
-    ''' <summary>第 0 欄 (單號或項次) 與下一列不同時畫一條分隔線。</summary>
+    ''' <summary>Draws a divider line where column 0 (order number or line) differs from the next row.</summary>
     Private Sub 分組線_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 樣品單_dgv.RowPostPaint, 明細3_dgv.RowPostPaint
         Dim 表 = CType(sender, DataGridView)
         If e.RowIndex = 表.Rows.Count - 1 Then Exit Sub
@@ -343,7 +343,7 @@ Partial Public Class 樣品單控制表
         Call Set_明細()
     End Sub
 
-    ''' <summary>畫面上的各項次與其部件，以新流水號寫入目前的 SO_tb / 版次_tb。</summary>
+    ''' <summary>Writes the lines on the screen and their parts, under new serial numbers, into the current SO_tb / 版次_tb.</summary>
     Private Sub 複製明細()
         For i = 0 To 明細2_dgv.Rows.Count - 1
             Dim 列 = 明細2_dgv.Rows(i)
@@ -385,7 +385,7 @@ Partial Public Class 樣品單控制表
         MsgBox("複製新增完成，新單號 " & SO_tb.Text)
     End Sub
 
-    ''' <summary>以目前版次複製出下一版 (V01→V02)：表頭、各項次與部件。</summary>
+    ''' <summary>Copies the current version into the next one (V01->V02): header, lines and parts.</summary>
     Private Sub REVISED_bt_Click(sender As Object, e As EventArgs) Handles REVISED_bt.Click
         If 未選樣品單() Then Exit Sub
         If MsgBox("確定要將 " & SO_tb.Text & " 改版?", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
@@ -417,7 +417,7 @@ Partial Public Class 樣品單控制表
         Call 編輯狀態(True)
     End Sub
 
-    ''' <summary>新單寫入表頭與第一個項次；舊單更新表頭、各項次 (含備註) 與部件。</summary>
+    ''' <summary>A new order writes the header and the first line; an existing one updates the header, lines (with remarks) and parts.</summary>
     Private Sub 存檔_bt_Click(sender As Object, e As EventArgs) Handles 存檔_bt.Click
         If 必填欄空白() Then Exit Sub
         Call Set_日期格式轉換()
@@ -497,7 +497,7 @@ Partial Public Class 樣品單控制表
 #End Region
 
 #Region "項次與部件"
-    ''' <summary>新增一個項次，並帶入這張單已有的部件。</summary>
+    ''' <summary>Adds a line and brings in the parts this order already has.</summary>
     Private Sub 新增_bt_Click(sender As Object, e As EventArgs) Handles 新增_bt.Click
         If 未選樣品單() Then Exit Sub
         Call SQL_最後一筆項次()
@@ -539,7 +539,7 @@ Partial Public Class 樣品單控制表
         項_tb.Text = ""
     End Sub
 
-    ''' <summary>項次依目前順序重編為 01、02…</summary>
+    ''' <summary>Renumbers the lines in their current order as 01, 02...</summary>
     Private Sub 重新排序_bt_Click(sender As Object, e As EventArgs) Handles 重新排序_bt.Click
         If 未選樣品單() Then Exit Sub
         For i = 0 To 明細2_dgv.Rows.Count - 1
@@ -553,7 +553,7 @@ Partial Public Class 樣品單控制表
         Call Set_明細()
     End Sub
 
-    ''' <summary>把 新增1_cb 的部件加到每一個項次 (已有的部件不重複加)。</summary>
+    ''' <summary>Adds the part in 新增1_cb to every line (not again where it already is).</summary>
     Private Sub 新增1_bt_Click(sender As Object, e As EventArgs) Handles 新增1_bt.Click
         If 未選樣品單() Then Exit Sub
         If 新增1_cb.Text = "" Then

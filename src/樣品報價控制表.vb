@@ -3,7 +3,7 @@ Public Class 樣品報價控制表
     Dim 樣品流水號 As String = ""
     Dim 搜尋字 As String = ""
 
-    ''' <summary>樣品單清單：先把未標記的已報價補為 0，未勾選含已報價時只列未報價的樣品行。</summary>
+    ''' <summary>Sample-order list: unmarked 已報價 is set to 0 first; unless include-quoted is checked, only unquoted sample lines are listed.</summary>
     Private Sub Set_樣品清單()
         SQL_成本管理系統.SQL_修改樣品訂單清單2()
         conn.Close()
@@ -18,7 +18,7 @@ Public Class 樣品報價控制表
         樣品清單_dgv.Columns("流水號").Visible = False
     End Sub
 
-    ''' <summary>報價清單：搜尋字放入 PA 供 SQL_樣品報價控制表單2 篩選；只有報價欄位可修改。</summary>
+    ''' <summary>Quote list: the search text goes into PA for SQL_樣品報價控制表單2 to filter; only the quote fields are editable.</summary>
     Private Sub Set_報價清單()
         報價清單_dgv.DataSource = Nothing
         ds1.Clear()
@@ -33,7 +33,7 @@ Public Class 樣品報價控制表
         Next
     End Sub
 
-    ''' <summary>選定樣品行的部件；A 開頭的部件組成 MATERIALS，E 開頭的組成 OUTSOLE。</summary>
+    ''' <summary>Parts of the chosen sample line; parts starting with A make up MATERIALS, those starting with E make up OUTSOLE.</summary>
     Private Sub Set_部件清單()
         部件清單_dgv.DataSource = Nothing
         ds2.Clear()
@@ -111,7 +111,7 @@ Public Class 樣品報價控制表
         顯示圖片()
     End Sub
 
-    ''' <summary>建立報價：新增一筆樣品單價，並把該樣品行標記為已報價。</summary>
+    ''' <summary>Creates a quote: adds a sample unit price and marks that sample line as quoted.</summary>
     Private Sub 新增_bt_Click(sender As Object, e As EventArgs) Handles 新增_bt.Click
         If 樣品流水號 = "" Then
             MsgBox("請先從樣品單清單選擇一筆樣品")
@@ -132,7 +132,7 @@ Public Class 樣品報價控制表
         MsgBox("報價建立完成")
     End Sub
 
-    ''' <summary>把報價清單每一列的報價欄位寫回樣品單價控制表。</summary>
+    ''' <summary>Writes the quote fields of every row of the quote list back to 樣品單價控制表.</summary>
     Private Sub 修改_bt_Click(sender As Object, e As EventArgs) Handles 修改_bt.Click
         報價清單_dgv.EndEdit()
         For Each 列 As DataGridViewRow In 報價清單_dgv.Rows
@@ -152,7 +152,7 @@ Public Class 樣品報價控制表
         MsgBox("修改完成")
     End Sub
 
-    ''' <summary>刪除選定的報價，並取消該樣品行的已報價標記。</summary>
+    ''' <summary>Deletes the chosen quote and clears the quoted mark of that sample line.</summary>
     Private Sub 刪除_bt_Click(sender As Object, e As EventArgs) Handles 刪除_bt.Click
         If SO_tb.Text = "" Then
             MsgBox("請先從報價清單選擇一筆報價")
@@ -181,7 +181,7 @@ Public Class 樣品報價控制表
         Set_報價清單()
     End Sub
 
-    ''' <summary>列印選取的報價：條件以參數留在共用 cmd，供 列印_樣品報價單 執行 列印用SQL。</summary>
+    ''' <summary>Prints the selected quotes: the conditions stay as parameters on the shared cmd for 列印_樣品報價單 to run 列印用SQL.</summary>
     Private Sub 列印_bt_Click(sender As Object, e As EventArgs) Handles 列印_bt.Click
         Dim 列們 = 報價清單_dgv.SelectedCells.Cast(Of DataGridViewCell).Select(Function(c) c.OwningRow).Distinct.OrderBy(Function(r) r.Index).ToList
         If 列們.Count = 0 Then

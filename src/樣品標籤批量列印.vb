@@ -1,6 +1,6 @@
 Imports Microsoft.Office.Interop
 
-''' <summary>依季節、客戶列出樣品單（樣品進度表分類5），勾選後每筆印一張標籤，每張一個工作表，版面同 列印_樣品貼標。</summary>
+''' <summary>Lists sample orders by season and customer (樣品進度表分類5); each checked one prints a label on its own worksheet, laid out as 列印_樣品貼標.</summary>
 Public Class 樣品標籤批量列印
     Private ReadOnly ds As New DataSet
     Private xlApp As Excel.Application
@@ -25,7 +25,7 @@ Public Class 樣品標籤批量列印
         conn.Close()
     End Sub
 
-    ''' <summary>列出樣品單；面料、大底兩欄由查詢帶出 SO，先記入 SO 欄，再換成該列第一筆面料與大底的材料名稱。</summary>
+    ''' <summary>Lists the sample orders; the query brings the SO into the 面料 and 大底 columns, kept first in the SO column, then replaced by the material names of the row's first 面料 and 大底.</summary>
     Private Sub Set_清單()
         主表單_dgv.DataSource = Nothing
         ds.Clear()

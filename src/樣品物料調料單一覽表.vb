@@ -1,4 +1,4 @@
-''' <summary>樣品物料調料單一覽表：已核准的調料單與明細，附核准人簽名檔與供應商聯絡資料。</summary>
+''' <summary>樣品物料調料單一覽表: approved transfer slips and their details, with the approver's signature and the supplier's contact data.</summary>
 Public Class 樣品物料調料單一覽表
 
     Private Sub Set_清單()

@@ -1,4 +1,4 @@
-''' <summary>樣品物料調料單核準：列出待核准的調料單與明細，選核准人簽名檔並產生驗證碼後核准，或刪除調料單。</summary>
+''' <summary>樣品物料調料單核準: lists pending transfer slips and details; pick the approver's signature and make a verification code to approve, or delete the slip.</summary>
 Public Class 樣品物料調料單核準
 
     Private Sub Set_清單()
@@ -61,7 +61,7 @@ Public Class 樣品物料調料單核準
         conn.Close()
     End Sub
 
-    ''' <summary>顯示所選簽名檔，並產生一個其他調料單未用過的驗證碼。</summary>
+    ''' <summary>Shows the chosen signature and makes a verification code that no other transfer slip has used.</summary>
     Private Sub 簽名檔_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 簽名檔_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
         圖片編碼_tb.Text = 簽名檔_dgv.Item(0, e.RowIndex).Value.ToString

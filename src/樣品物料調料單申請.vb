@@ -1,4 +1,4 @@
-''' <summary>樣品物料調料單申請：開立新單、編輯抬頭與明細、刪除；開立後未完成的新單在關閉畫面時刪除。</summary>
+''' <summary>樣品物料調料單申請: open a new slip, edit header and details, delete; a new slip left unfinished is deleted when the screen closes.</summary>
 Public Class 樣品物料調料單申請
 
     Private Sub Set_調料單清單()
@@ -20,7 +20,7 @@ Public Class 樣品物料調料單申請
         明細_dgv.Columns("金額").ReadOnly = True
     End Sub
 
-    ''' <summary>先清空下拉清單，再以 讀取 查詢，把 欄 的值逐筆加入。</summary>
+    ''' <summary>Clears the drop-down list first, then runs query 讀取 and adds the values of 欄 one by one.</summary>
     Private Sub 載入清單(cb As ComboBox, 欄 As String, 讀取 As Action)
         cb.Items.Clear()
         讀取()
@@ -85,7 +85,7 @@ Public Class 樣品物料調料單申請
     End Sub
 
     Private Sub 清單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 清單_dgv.CellClick
-        ' 新單尚未完成時不換單，關閉時才刪得到正確的單號。
+        ' While a new slip is unfinished, no other slip is switched in, so closing deletes the right number.
         If e.RowIndex = -1 Or 申請完成_bt.Enabled Then Exit Sub
         Dim 列 = 清單_dgv.Rows(e.RowIndex)
         樣品物料調料單單號_tb.Text = 列.Cells("調料單號").Value.ToString
@@ -106,7 +106,7 @@ Public Class 樣品物料調料單申請
         項次_tb.Text = 明細_dgv.Item("項次", e.RowIndex).Value.ToString
     End Sub
 
-    ''' <summary>寫回抬頭（日期、發件人、提取人、客戶、供應商、SHOW年月）與每一行明細。</summary>
+    ''' <summary>Writes back the header (date, sender, picker, customer, supplier, SHOW年月) and every detail line.</summary>
     Private Sub 存檔()
         DTP = Format(Today, "yyyy/MM/dd")
         Call SQL_採購系統管理.SQL_修改樣品物料調料單抬頭()
@@ -125,7 +125,7 @@ Public Class 樣品物料調料單申請
         Next
     End Sub
 
-    ''' <summary>取 MR-日期-001 起第一個未用的單號，寫入空白抬頭。</summary>
+    ''' <summary>Takes the first unused number from MR-date-001 on and writes a blank header.</summary>
     Private Sub 開立_bt_Click(sender As Object, e As EventArgs) Handles 開立_bt.Click
         DTP = Format(Today, "yyyy/MM/dd")
         For i = 1 To 999
@@ -164,7 +164,7 @@ Public Class 樣品物料調料單申請
         Call Set_明細清單()
     End Sub
 
-    ''' <summary>刪除所選項次，其餘各行依序重編為 01、02…</summary>
+    ''' <summary>Deletes the chosen line and renumbers the other lines in order as 01, 02...</summary>
     Private Sub 刪除_bt_Click(sender As Object, e As EventArgs) Handles 刪除_bt.Click
         If 項次_tb.Text = "" Then
             MsgBox("未選擇需要刪除的資料")

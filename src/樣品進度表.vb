@@ -9,7 +9,7 @@ Partial Public Class 樣品進度表
     Private ReadOnly ds5 As New DataSet
     Private ReadOnly ds6 As New DataSet
     Private ReadOnly ds7 As New DataSet
-    ''' <summary>N1：進度表_dgv 的列計數；N2：版本_dgv 中所選版本的列號。</summary>
+    ''' <summary>N1: row count of 進度表_dgv; N2: row number of the chosen version in 版本_dgv.</summary>
     Private N1, N2 As Integer
     Private xlApp As Excel.Application
     Private xlSheet As Excel.Worksheet
@@ -24,7 +24,7 @@ Partial Public Class 樣品進度表
         季節客戶下拉載入()
     End Sub
 
-    ''' <summary>SEASON、CUST 下拉清單取自本分類的季節客戶表。</summary>
+    ''' <summary>The SEASON and CUST drop-down lists come from this category's season-customer table.</summary>
     Private Sub 季節客戶下拉載入()
         SEASON_cb.Items.Clear()
         CUST_cb.Items.Clear()
@@ -34,7 +34,7 @@ Partial Public Class 樣品進度表
         Next
     End Sub
 
-    ''' <summary>讀取所選季節、客戶的版次、進度表與 A–F 部件；歷史 = True 時每個版次都讀，否則各 SO 只讀最新版次。</summary>
+    ''' <summary>Reads the versions, progress table and A-F parts of the chosen season and customer; with 歷史 = True every version is read, otherwise only the latest of each SO.</summary>
     Private Sub 讀取進度表(Optional 歷史 As Boolean = False)
         If SEASON_cb.Text = "" Or CUST_cb.Text = "" Then Exit Sub
         Set_清單1()
@@ -62,7 +62,7 @@ Partial Public Class 樣品進度表
         Set_grid0()
     End Sub
 
-    ''' <summary>依流水號把部件表的材料寫入進度表的欄位，格式同英文版的 導入A類料：「n、部件 - 名稱-說明-備註-廠商」，空白欄位略過。</summary>
+    ''' <summary>Writes the part table's materials into the progress table's columns by serial number, in the format of the English version's 導入A類料: "n、部件 - 名稱-說明-備註-廠商", skipping blank fields.</summary>
     Private Sub 填入部件(欄 As String, 部件 As DataGridView)
         For Each 列 As DataGridViewRow In 進度表_dgv.Rows
             Dim 文字 As String = "", n As Integer = 1
@@ -77,7 +77,7 @@ Partial Public Class 樣品進度表
         Next
     End Sub
 
-    ''' <summary>Mono 的 DataGridView 不替位元組陣列欄自動產生欄：補上（不繫結的）圖片欄，欄位順序才與 SQL_進度表清單 相同。</summary>
+    ''' <summary>Mono's DataGridView makes no column for a byte-array field: an (unbound) picture column is added so the column order matches SQL_進度表清單.</summary>
     Private Sub 進度表_dgv_DataSourceChanged(sender As Object, e As EventArgs) Handles 進度表_dgv.DataSourceChanged
         Dim 表 = TryCast(進度表_dgv.DataSource, DataTable)
         If 表 Is Nothing Then
@@ -93,7 +93,7 @@ Partial Public Class 樣品進度表
 
     Private Sub 季節客戶_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 季節客戶_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
-        ' 先清空 CUST，季節改變時不會用舊客戶讀取
+        ' Clear CUST first, so a season change does not read with the old customer
         CUST_cb.SelectedIndex = -1
         SEASON_cb.Text = 季節客戶_dgv.Rows(e.RowIndex).Cells("季節").Value.ToString
         CUST_cb.Text = 季節客戶_dgv.Rows(e.RowIndex).Cells("客戶").Value.ToString
@@ -112,7 +112,7 @@ Partial Public Class 樣品進度表
     End Sub
 
     Private Sub 全部選擇_bt_Click(sender As Object, e As EventArgs) Handles 全部選擇_bt.Click, 全部取消_bt.Click
-        ' 先離開編輯中的儲存格，否則結束編輯時會把舊值寫回
+        ' Leave the cell being edited first, or ending the edit would write the old value back
         進度表_dgv.CurrentCell = Nothing
         For Each 列 As DataGridViewRow In 進度表_dgv.Rows
             列.Cells("選擇").Value = sender Is 全部選擇_bt
@@ -131,7 +131,7 @@ Partial Public Class 樣品進度表
         畫分隔線(部件F_dgv, e, "流水號")
     End Sub
 
-    ''' <summary>該列與下一列的 欄 不同時，在列下畫一條藍線分隔群組。</summary>
+    ''' <summary>Where 欄 differs between the row and the next, draws a blue line under the row to separate the groups.</summary>
     Private Shared Sub 畫分隔線(格 As DataGridView, e As DataGridViewRowPostPaintEventArgs, 欄 As String)
         If e.RowIndex = 格.Rows.Count - 1 Then Exit Sub
         If 格.Rows(e.RowIndex).Cells(欄).Value.ToString <> 格.Rows(e.RowIndex + 1).Cells(欄).Value.ToString Then
@@ -141,7 +141,7 @@ Partial Public Class 樣品進度表
         End If
     End Sub
 
-    ''' <summary>把勾選的列印到新的 Excel 工作表：第 1 列標題、第 2 列欄名，每列一筆，圖片貼在 B 欄。</summary>
+    ''' <summary>Prints the checked rows to a new Excel worksheet: title in row 1, column names in row 2, one row each, pictures pasted in column B.</summary>
     Private Sub 列印_bt_Click(sender As Object, e As EventArgs) Handles 列印_bt.Click
         進度表_dgv.EndEdit()
         Dim 選擇列 = 進度表_dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) True.Equals(r.Cells("選擇").Value)).ToList
@@ -178,7 +178,7 @@ Partial Public Class 樣品進度表
         MsgBox("列印完成")
     End Sub
 
-    ''' <summary>型體號碼（SSDD）的鞋樣素描圖經剪貼簿貼到 B 欄該列；沒有圖片時不貼。</summary>
+    ''' <summary>Pastes the sketch picture of the style number (SSDD) through the clipboard into column B of the row; nothing when there is no picture.</summary>
     Private Sub 圖片貼上(列 As Integer)
         SQL_圖片導入2()
         PictureBox2.Image = Nothing

@@ -1,5 +1,5 @@
 Partial Public Class 樣品進度表_英文版_
-    ''' <summary>ds 進度表、ds1 版次、ds2–ds7 部件 A–F、ds8 季節客戶。</summary>
+    ''' <summary>ds progress table, ds1 versions, ds2-ds7 parts A-F, ds8 season-customers.</summary>
     Private ReadOnly ds As New DataSet
     Private ReadOnly ds1 As New DataSet
     Private ReadOnly ds2 As New DataSet
@@ -18,7 +18,7 @@ Partial Public Class 樣品進度表_英文版_
         Set_季節客戶()
     End Sub
 
-    ''' <summary>本分類的季節客戶表，SEASON、CUST 下拉清單取自它。</summary>
+    ''' <summary>This category's season-customer table, the source of the SEASON and CUST drop-down lists.</summary>
     Private Sub Set_季節客戶()
         季節客戶_dgv.DataSource = Nothing
         ds8.Clear()
@@ -34,7 +34,7 @@ Partial Public Class 樣品進度表_英文版_
         Next
     End Sub
 
-    ''' <summary>讀取版次、英文進度表與 A–F 部件（各 SO 只讀最新版次，同中文版），再把部件寫入 UPPER、LINING、BUCKLE、SOCK LINING、OTHER。</summary>
+    ''' <summary>Reads the versions, the English progress table and A-F parts (only the latest version of each SO, as in the Chinese version), then writes the parts into UPPER, LINING, BUCKLE, SOCK LINING, OTHER.</summary>
     Private Sub 讀取進度表()
         If SEASON_cb.Text = "" Or CUST_cb.Text = "" Then Exit Sub
         Dim 格 = {版本_dgv, 進度表_dgv, 部件A_dgv, 部件B_dgv, 部件C_dgv, 部件D_dgv, 部件E_dgv, 部件F_dgv}
@@ -57,7 +57,7 @@ Partial Public Class 樣品進度表_英文版_
                 da.Fill(表(i))
                 conn.Close()
             Next
-            ' V03 之後的兩列是同一 SO 的 V02、V01，略過
+            ' The two rows after V03 are the same SO's V02 and V01: skipped
             If PA1 <> "V01" Then N += Val(Microsoft.VisualBasic.Right(PA1, 2)) - 1
         Next
         For i = 1 To 7

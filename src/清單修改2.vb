@@ -1,4 +1,4 @@
-''' <summary>INVOICE用客戶資料（ATTN、TEL）的清單修改，由 樣品INVOICE 的 新增清單_bt 開啟：列出、新增、修改、刪除。</summary>
+''' <summary>List editing of INVOICE用客戶資料 (ATTN, TEL), opened by 新增清單_bt of 樣品INVOICE: list, add, edit, delete.</summary>
 Public Class 清單修改2
     Private ReadOnly ds As New DataSet
 
@@ -13,7 +13,7 @@ Public Class 清單修改2
         conn.Close()
     End Sub
 
-    ''' <summary>以 @P1、@P2… 參數執行 SQL，結果在 dr；呼叫端讀完後關閉連線。</summary>
+    ''' <summary>Runs SQL with @P1, @P2... parameters, the result in dr; the caller closes the connection after reading.</summary>
     Private Sub 執行(SQL As String, ParamArray 值() As Object)
         ConnOpen()
         SQL1 = SQL

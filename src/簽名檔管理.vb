@@ -42,14 +42,14 @@ Public Class 簽名檔管理
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then e.Effect = DragDropEffects.Copy
     End Sub
 
-    ''' <summary>只留下檔名，"\" 與 "/" 分隔的路徑都可以。</summary>
+    ''' <summary>Keeps only the file name; paths split by "\" or "/" both work.</summary>
     Private Sub 檔案名稱_tb_DragDrop(sender As Object, e As DragEventArgs) Handles 檔案名稱_tb.DragDrop
         Dim 檔案() As String = e.Data.GetData(DataFormats.FileDrop)
         Dim x = 檔案(檔案.Length - 1)
         檔案名稱_tb.Text = Mid(x, InStrRev(x.Replace("/", "\"), "\") + 1)
     End Sub
 
-    ''' <summary>以 OPENROWSET 讀入 FTP 資料夾中的簽名圖檔，新編號為最後一筆加 1 (SG+8 碼)，存檔後刪除 FTP 上的檔案。</summary>
+    ''' <summary>Reads the signature picture files in the FTP folder with OPENROWSET, the new number being the last plus 1 (SG+8 digits); after saving, deletes the file on the FTP.</summary>
     Private Sub 新增_bt_Click(sender As Object, e As EventArgs) Handles 新增_bt.Click
         If 檔案名稱_tb.Text = "" Or 簽名檔持有人_cb.Text = "" Then
             MsgBox("檔案名稱或簽名檔持有人不可空白")

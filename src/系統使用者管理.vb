@@ -1,7 +1,7 @@
 Public Class 系統使用者管理
     ReadOnly ds As New DataSet
 
-    ''' <summary>依 PA 搜尋使用者並列出（隱藏密碼與權限欄）。</summary>
+    ''' <summary>Searches users by PA and lists them (password and permission columns hidden).</summary>
     Private Sub Set_使用者清單()
         主表單_dgv.DataSource = Nothing
         ds.Clear()

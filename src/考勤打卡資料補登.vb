@@ -1,4 +1,4 @@
-''' <summary>考勤打卡資料補登：列出人員某月的打卡；為某日補登或更改上午／下午打卡、登記公差，並記入人事漏打卡補登紀錄。</summary>
+''' <summary>考勤打卡資料補登: lists a person's clock-ins of a month; adds or changes a day's morning/afternoon clock-in, registers a business trip, and records it in 人事漏打卡補登紀錄.</summary>
 Public Class 考勤打卡資料補登
 
     Private Sub Set_打卡明細()
@@ -66,7 +66,7 @@ Public Class 考勤打卡資料補登
         Call 補登(False)
     End Sub
 
-    ''' <summary>當日已有考勤列就改時間，沒有就新增；補登紀錄同樣有則標記、無則新增。</summary>
+    ''' <summary>Changes the time when the day has an attendance row, else adds one; the make-up record likewise is marked if present, else added.</summary>
     Private Sub 補登(上午 As Boolean)
         If 編號 = "" Or 請假日期_tb.Text = "" Then
             MsgBox("請選擇人員與補登日期")

@@ -2,7 +2,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class 訂單價格利潤明細表
 
 #Region "Excel套表"
-    ''' <summary>明細工作表格式: 標題、表頭篩選與凍結、A3 起至最後一筆 (N1) 的框線、日期/金額/利潤率格式。</summary>
+    ''' <summary>Detail sheet format: title, header filter and freeze, borders from A3 to the last row (N1), date/amount/margin formats.</summary>
     Private Sub CC(ByVal myExcel As Excel.Application, ByVal xlSheet As Excel.Worksheet)
         xlSheet.Cells.Font.Name = "微軟正黑體"
         xlSheet.Cells.Font.Size = 10
@@ -10,7 +10,7 @@ Partial Public Class 訂單價格利潤明細表
         xlSheet.Range("A1").Font.Bold = True
         xlSheet.Range("A3:AH3").Font.Bold = True
         xlSheet.Range("A3:AH3").WrapText = True
-        xlSheet.Range("A3:AH3").AutoFilter() '自動篩選
+        xlSheet.Range("A3:AH3").AutoFilter() 'Auto filter
         框線(xlSheet.Range("A3:AH" & CStr(N1 + 4)))
         xlSheet.Range("J:K").NumberFormatLocal = "yyyy/mm/dd"
         xlSheet.Range("L:M,O:Q,T:V,Y:AE").Style = "Comma"
@@ -18,11 +18,11 @@ Partial Public Class 訂單價格利潤明細表
         xlSheet.Range("A:AH").ColumnWidth = 11
         xlSheet.Range("D:F").ColumnWidth = 16
         xlSheet.Range("A4").Select()
-        myExcel.ActiveWindow.FreezePanes = True '凍結視窗
+        myExcel.ActiveWindow.FreezePanes = True 'Freeze panes
         myExcel.ActiveWindow.Zoom = 90
     End Sub
 
-    ''' <summary>彙總工作表格式: 標題、A3:J7 框線、欄寬與金額格式。</summary>
+    ''' <summary>Summary sheet format: title, A3:J7 borders, column widths and amount format.</summary>
     Private Sub AA(ByVal myExcel As Excel.Application, ByVal xlSheet As Excel.Worksheet)
         xlSheet.Cells.Font.Name = "微軟正黑體"
         xlSheet.Cells.Font.Size = 12
@@ -33,7 +33,7 @@ Partial Public Class 訂單價格利潤明細表
         xlSheet.Range("A:A").ColumnWidth = 22
         xlSheet.Range("B:J").ColumnWidth = 16
         xlSheet.Range("B4:J7").Style = "Comma"
-        myExcel.ActiveWindow.DisplayGridlines = False '設定格線
+        myExcel.ActiveWindow.DisplayGridlines = False 'Gridline setting
     End Sub
 
     Private Shared Sub 框線(ByVal 範圍 As Excel.Range)

@@ -19,7 +19,7 @@ Public Class 計算機
         End If
     End Sub
 
-    ''' <summary>按下運算鍵時先依序算出前一個運算（由左至右），再記下這個運算；= 只顯示結果。</summary>
+    ''' <summary>An operator key first works out the previous operation (left to right), then records this one; = only shows the result.</summary>
     Private Sub 運算_Click(sender As Object, e As EventArgs) Handles 加_bt.Click, 減_bt.Click, 乘_bt.Click, 除_bt.Click, 等於_bt.Click
         If Not 新數字 Then
             Dim 數值 As Double = Val(顯示_tb.Text)

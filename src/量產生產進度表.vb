@@ -1,4 +1,4 @@
-''' <summary>量產生產進度表：未出貨、未CXL訂單的生產進度，依季節、客戶、工廠、型體號碼、型體名稱或關鍵字篩選；可開列印進度表。</summary>
+''' <summary>量產生產進度表: production progress of unshipped, non-CXL orders, filtered by season, customer, factory, style number, style name or keyword; can open the progress-table print screen.</summary>
 Public Class 量產生產進度表
     ReadOnly ds As New DataSet
 

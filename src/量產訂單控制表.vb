@@ -1,5 +1,5 @@
 ''' <summary>
-''' 量產訂單控制表：未出貨、未CXL的訂單；開啟訂單明細表、出貨（寫入 貨款匯入出款明細表 與訂單）、CXL、刪除整張訂單、列印控制表。
+''' 量產訂單控制表: unshipped, non-CXL orders; open 訂單明細表, ship (writes 貨款匯入出款明細表 and the order), CXL, delete a whole order, print the control table.
 ''' </summary>
 Public Class 量產訂單控制表
     ReadOnly ds As New DataSet
@@ -57,7 +57,7 @@ Public Class 量產訂單控制表
         Return Strings.Left(上一號, 上一號.Length - 位數) & CStr(Val(Strings.Right(上一號, 位數)) + 1).PadLeft(位數, "0"c)
     End Function
 
-    ''' <summary>選取的一筆出貨（數量取 出貨數量_tb）：新增一筆貨款明細，訂單的出貨數量累加，實際離廠日取 時間_dtp。</summary>
+    ''' <summary>Ships the one selected row (quantity from 出貨數量_tb): adds a payment detail, adds to the order's shipped quantity, and takes the actual ex-factory date from 時間_dtp.</summary>
     Private Sub 出貨_bt_Click(sender As Object, e As EventArgs) Handles 出貨_bt.Click
         If 資料流水號_tb.Text = "" Then
             MsgBox("請先選擇資料")
@@ -88,7 +88,7 @@ Public Class 量產訂單控制表
         MsgBox("出貨完成")
     End Sub
 
-    ''' <summary>整張訂單出貨：清單中這張訂單的每一筆以未出數量新增貨款明細，出貨數量補到訂單數量。</summary>
+    ''' <summary>Ships a whole order: each of its rows in the list adds a payment detail for the unshipped quantity, and the shipped quantity is filled up to the order quantity.</summary>
     Private Sub 整張出貨_bt_Click(sender As Object, e As EventArgs) Handles 整張出貨_bt.Click
         If 訂單流水號_tb.Text = "" Then
             MsgBox("請先選擇訂單資料")
@@ -142,7 +142,7 @@ Public Class 量產訂單控制表
         MsgBox("刪除完成")
     End Sub
 
-    ''' <summary>列印控制表：列印畫面把 gUnion_SQL_查詢字串 接在 FROM 訂單控制表 之後；空字串即整個訂單控制表。</summary>
+    ''' <summary>Prints the control table: the print screen appends gUnion_SQL_查詢字串 after FROM 訂單控制表; an empty string means the whole 訂單控制表.</summary>
     Private Sub 列印_bt_Click(sender As Object, e As EventArgs) Handles 列印_bt.Click
         gUnion_SQL_查詢字串 = ""
         列印_量產訂單控制表.Show()

@@ -1,7 +1,7 @@
 Partial Public Class 量產訂單明細表
 
-    ''' <summary>要載入訂單（PA 有值）時，日期欄先設為空白格式（Text = " " 代表沒有日期），載入或選了日期才改回 Short。
-    ''' Mono 在 Load 裡設定 MdiParent 會重建視窗、再跑一次 Load（那時 PA 已清空），已載入的日期不能再清掉。</summary>
+    ''' <summary>When an order is to be loaded (PA set), the date fields first get a blank format (Text = " " means no date), back to Short once loaded or a date is picked.
+    ''' On Mono, setting MdiParent in Load rebuilds the window and runs Load again (PA is empty by then), so dates already loaded must not be cleared again.</summary>
     Private Sub Set_格式設定1()
         If PA = "" Then Exit Sub
         For Each 日期 In {日期_dtp, 日期1_dtp, 日期3_dtp, 日期4_dtp, 日期5_dtp, 日期6_dtp, 日期7_dtp}
@@ -14,7 +14,7 @@ Partial Public Class 量產訂單明細表
         CType(sender, DateTimePicker).Format = DateTimePickerFormat.Short
     End Sub
 
-    ''' <summary>交貨方式、條件、港口、REMARK 與品牌（客戶簡稱，與 BUYER 同）的下拉清單。</summary>
+    ''' <summary>Drop-down lists of delivery mode, terms, port, REMARK and brand (customer short name, same as BUYER).</summary>
     Private Sub 下拉表單資料載入1()
         清單載入(Delivery_cb, AddressOf SQL_量產訂單管理系統.SQL_MODEOFDELIVERY)
         清單載入(Terms_cb, AddressOf SQL_量產訂單管理系統.SQL_DELIVERYTERMS)
@@ -33,7 +33,7 @@ Partial Public Class 量產訂單明細表
         conn.Close()
     End Sub
 
-    ''' <summary>表單3_dgv 各尺碼欄與 TOTAL 的合計，依序放入 合計_tb（4）… 合計19_tb（14）與 合計20_tb（TOTAL）。</summary>
+    ''' <summary>Totals of each size column and TOTAL of 表單3_dgv, put in order into 合計_tb (4) ... 合計19_tb (14) and 合計20_tb (TOTAL).</summary>
     Private Sub Set_自動彙總1()
         Dim 合計框 = {合計_tb, 合計1_tb, 合計2_tb, 合計3_tb, 合計4_tb, 合計5_tb, 合計6_tb, 合計7_tb, 合計8_tb, 合計9_tb, 合計10_tb,
                       合計11_tb, 合計12_tb, 合計13_tb, 合計14_tb, 合計15_tb, 合計16_tb, 合計17_tb, 合計18_tb, 合計19_tb, 合計20_tb}
@@ -46,7 +46,7 @@ Partial Public Class 量產訂單明細表
         Next
     End Sub
 
-    ''' <summary>表單2_dgv：這張訂單在 訂單控制表 的各筆（交期、數量、備註、BUYER 可改）。</summary>
+    ''' <summary>表單2_dgv: this order's rows in 訂單控制表 (delivery date, quantity, remark, BUYER editable).</summary>
     Private Sub Set_清單3()
         表單2_dgv.DataSource = Nothing : ds3.Clear()
         表單2_dgv.AllowUserToAddRows = False

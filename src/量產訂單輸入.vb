@@ -1,5 +1,5 @@
 ''' <summary>
-''' 量產訂單輸入：抬頭（訂單明細表抬頭）、每個勾選顏色一筆 訂單控制表 與一筆尺碼 訂單明細表；可修改存檔、改型體、刪除。
+''' 量產訂單輸入: header (訂單明細表抬頭), one 訂單控制表 row and one size 訂單明細表 row per checked color; edit and save, change style, delete.
 ''' </summary>
 Public Class 量產訂單輸入
     ReadOnly ds As New DataSet
@@ -53,7 +53,7 @@ Public Class 量產訂單輸入
         顏色_dgv.Columns("顏色").ReadOnly = True
     End Sub
 
-    ''' <summary>這張訂單的各筆控制表與尺碼明細。</summary>
+    ''' <summary>This order's control rows and size details.</summary>
     Private Sub Set_明細清單()
         表單載入(控制表_dgv, ds2, AddressOf SQL_量產訂單管理系統.SQL_訂單控制表清單)
         For i = 18 To 控制表_dgv.Columns.Count - 1
@@ -89,7 +89,7 @@ Public Class 量產訂單輸入
         conn.Close()
     End Sub
 
-    ''' <summary>點選訂單：抬頭填回各欄，REMARK 由送貨地址反查，並載入各筆明細。</summary>
+    ''' <summary>Clicking an order: fills the header back into the fields, finds REMARK from the delivery address, and loads the details of each row.</summary>
     Private Sub 訂單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 訂單_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
         Dim 列 = 訂單_dgv.Rows(e.RowIndex).Cells
@@ -121,7 +121,7 @@ Public Class 量產訂單輸入
         型體名稱_cb.Text = 列("型體名稱").Value.ToString
     End Sub
 
-    ''' <summary>新增：訂單流水號第一次出現時先建抬頭，再為每個勾選的顏色建一筆控制表與尺碼明細（資料流水號接續最大號）。</summary>
+    ''' <summary>Add: the first time an order serial appears, creates the header, then a control row and a size detail for each checked color (資料流水號 continuing from the highest).</summary>
     Private Sub 新增_bt_Click(sender As Object, e As EventArgs) Handles 新增_bt.Click
         If 訂單流水號_tb.Text = "" Or 客戶訂單號_tb.Text = "" Or 型體號碼_cb.Text = "" Then
             MsgBox("請輸入訂單流水號、客戶訂單號與型體號碼")
@@ -167,7 +167,7 @@ Public Class 量產訂單輸入
         MsgBox("新增完成")
     End Sub
 
-    ''' <summary>修改存檔：抬頭、各尺碼（訂單數量 = 尺碼合計）、交期、備註、BUYER 與顏色。</summary>
+    ''' <summary>Edit and save: header, sizes (order quantity = size total), delivery date, remark, BUYER and color.</summary>
     Private Sub 存檔_bt_Click(sender As Object, e As EventArgs) Handles 存檔_bt.Click
         If 訂單流水號_tb.Text = "" Then
             MsgBox("請先選擇訂單")

@@ -1,7 +1,7 @@
 Public Class 零用金支付_對帳表
     ReadOnly ds As New DataSet
 
-    ''' <summary>依帳本、期間(核准日期)、部門組出 KKKJJ3、KKKJJ、KKKJJ2，條件值以參數放入共用 cmd。</summary>
+    ''' <summary>Builds KKKJJ3, KKKJJ and KKKJJ2 from ledger, period (approval date) and department; the condition values go as parameters on the shared cmd.</summary>
     Private Sub 設定條件()
         cmd.Parameters.Clear()
         KKKJJ3 = " AND (零用金支付表.帳本編號 = @P1)"
@@ -88,8 +88,8 @@ Public Class 零用金支付_對帳表
     End Sub
 
     ''' <summary>
-    ''' 逐列存檔：新勾選的會計作業／出納作業寫入明細旗標並在單頭記下作帳或出納人員與日期（已標記者不重寫），
-    ''' 再寫入現金、備用金、公帳的分類。
+    ''' Saves row by row: newly checked 會計作業/出納作業 set the detail flags and record the bookkeeper or cashier and the date on the header (not rewritten once marked),
+    ''' then writes the cash, reserve-fund and company-account category.
     ''' </summary>
     Private Sub 存檔_bt_Click(sender As Object, e As EventArgs) Handles 存檔_bt.Click
         對帳_dgv.EndEdit()

@@ -19,7 +19,7 @@ Public Class 零用金支付審核
         總金額_tb.Text = Format(總金額, "#,##0.00")
     End Sub
 
-    ''' <summary>依 PA 選出審核介面的待審核或作廢單據，帳本由 PA19 指定。</summary>
+    ''' <summary>Selects by PA the pending or voided slips for the review screen; the ledger is given by PA19.</summary>
     Private Sub Set_清單(grid As DataGridView, 資料 As DataSet, 狀態 As String)
         grid.DataSource = Nothing
         資料.Clear()
@@ -64,7 +64,7 @@ Public Class 零用金支付審核
         重新整理()
     End Sub
 
-    ''' <summary>只有待審核的單據可以審核或作廢。</summary>
+    ''' <summary>Only pending slips can be reviewed or voided.</summary>
     Private Sub 單據_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 一級未審核_dgv.CellClick, 一級作廢_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
         Dim grid = CType(sender, DataGridView)
@@ -88,7 +88,7 @@ Public Class 零用金支付審核
         重新整理()
     End Sub
 
-    ''' <summary>作廢時輸入的原因經 PA 寫入備註；沒有輸入原因則不作廢。</summary>
+    ''' <summary>The reason typed when voiding goes into the remarks through PA; without a reason nothing is voided.</summary>
     Private Sub 作廢_bt_Click(sender As Object, e As EventArgs) Handles 作廢_bt.Click
         If 零用金單號_tb.Text = "" Then
             MsgBox("沒有選擇零用金支付單")

@@ -1,4 +1,4 @@
-''' <summary>驗貨報告圖片導入資料庫：查詢尚未驗貨的訂單，選一筆，把 FTP 資料夾的驗貨報告圖片導入圖片資料庫並標記訂單，之後刪除 FTP 檔案。</summary>
+''' <summary>驗貨報告圖片導入資料庫: search orders not yet inspected, pick one, import the inspection report pictures of the FTP folder into the picture database and mark the order, then delete the FTP files.</summary>
 Public Class 驗貨報告圖片導入資料庫
     Private 資料流水號 As String = ""
 
@@ -34,7 +34,7 @@ Public Class 驗貨報告圖片導入資料庫
         PA = ""
     End Sub
 
-    ''' <summary>拖入的路徑只留檔名（"\" 或 "/" 之後）。</summary>
+    ''' <summary>A dropped path keeps only the file name (after "\" or "/").</summary>
     Private Sub 檔案名稱_tb_DragEnter(sender As Object, e As DragEventArgs) Handles 檔案名稱_tb.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim 檔案() As String = e.Data.GetData(DataFormats.FileDrop)
@@ -43,7 +43,7 @@ Public Class 驗貨報告圖片導入資料庫
         End If
     End Sub
 
-    ''' <summary>圖片檔依序：新增到驗貨報告圖庫、標記訂單的驗貨報告；不論是否圖片，最後都刪除 FTP 上的檔案。</summary>
+    ''' <summary>Each picture file in turn: added to the inspection-report picture store, the order's inspection report marked; picture or not, the file on the FTP is deleted at the end.</summary>
     Private Sub 確認儲存_bt_Click(sender As Object, e As EventArgs) Handles 確認儲存_bt.Click
         If 檔案名稱_tb.Text = "" Or 客戶訂單號_tb.Text = "" Then
             MsgBox("檔案名稱或資料不可空白")

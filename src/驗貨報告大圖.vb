@@ -1,4 +1,4 @@
-''' <summary>驗貨報告大圖：量產出貨明細表點選那一筆的驗貨報告圖片（驗貨報告、圖片庫）放大顯示。</summary>
+''' <summary>驗貨報告大圖: shows enlarged the inspection report picture (驗貨報告, 圖片庫) of the row clicked in 量產出貨明細表.</summary>
 Public Class 驗貨報告大圖
     Private Sub 驗貨報告大圖_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         PictureBox1.Image = Nothing

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>主畫面：視窗選單、依解析度與 ComboBox3 選背景圖、陳大文登入時清除孤立的部件列。</summary>
+''' <summary>主畫面: window menu, background picture by resolution and ComboBox3, orphan part rows cleared when 陳大文 logs in.</summary>
 <TestFixture>
 Public Class 主畫面測試
     <TearDown>

@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' 自動回答程式跳出的 MsgBox 與 InputBox：依序取用 回答 排入的答案（Yes、No、OK、Cancel 或 InputBox 要輸入的文字），
-''' 沒有排入答案時按確定／是；每個對話框的文字記在 訊息。開著超過兩秒沒人處理的其他系統對話框（選資料夾、開檔）按取消。
+''' Answers the MsgBox and InputBox the program shows: takes in order the answers queued by 回答 (Yes, No, OK, Cancel or the text to type into an InputBox),
+''' and presses OK/Yes when none is queued; each dialog's text is kept in 訊息. Other system dialogs (folder picker, open file) left unhandled over two seconds get Cancel.
 ''' </summary>
 Public Module 對話框
     Public ReadOnly 訊息 As New List(Of String)

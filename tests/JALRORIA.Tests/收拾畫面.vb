@@ -3,8 +3,8 @@ Imports NUnit.Framework.Interfaces
 <Assembly: 收拾畫面>
 
 ''' <summary>
-''' 每個測試之後關閉還開著的畫面（主畫面與登入畫面除外）：Mono 在另一個最大化的子畫面開著時開新子畫面會卡住，
-''' 失敗的測試也不該把畫面留給下一個測試。測試改過的地區文化也還原。
+''' After each test, closes the screens still open (except the main and login screens): on Mono, opening a new child while another maximized child is open hangs,
+''' and a failed test should not leave its screens to the next test. A regional culture changed by a test is restored too.
 ''' </summary>
 <AttributeUsage(AttributeTargets.Assembly)>
 Public NotInheritable Class 收拾畫面Attribute

@@ -5,8 +5,8 @@ Imports System.Threading
 <Assembly: Apartment(ApartmentState.STA)>
 
 ''' <summary>
-''' 整個測試執行只啟動一次：SQL Server 替身（新的空資料夾，套用 src/Database 的腳本）與 FTP 伺服器，
-''' 並把登入設定的伺服器位址指向替身。測試另以自己的連線準備與核對資料。
+''' Started once for the whole test run: the SQL Server stand-in (a new empty folder, with the scripts of src/Database applied) and the FTP server,
+''' and the server address of the login settings pointed at the stand-in. Tests prepare and check data over their own connection.
 ''' </summary>
 <SetUpFixture>
 Public Class 測試環境
@@ -75,7 +75,7 @@ Public Class 測試環境
         Return $"Data Source=127.0.0.1,{連接埠};Initial Catalog={資料庫};User ID=test;Password=test;Pooling=false"
     End Function
 
-    ''' <summary>以測試自己的連線執行查詢；參數依序為 @P1、@P2…</summary>
+    ''' <summary>Runs a query over the tests' own connection; the parameters are @P1, @P2... in order.</summary>
     Public Shared Function 查詢(SQL As String, ParamArray 參數() As Object) As DataTable
         Using 連線 As New SqlClient.SqlConnection(連線字串()), 命令 = 新命令(連線, SQL, 參數)
             Dim 表 As New DataTable

@@ -1,13 +1,13 @@
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 
-''' <summary>各畫面測試共用的操作：唯一代號、點選表格列、呼叫控制項的事件方法、拖放檔案、ShowDialog 視窗內的步驟、測試圖檔、Excel 替身的活頁簿。</summary>
+''' <summary>Operations shared by the screen tests: unique codes, clicking grid rows, calling controls' event methods, dropping files, steps inside a ShowDialog window, test pictures, the Excel stand-in's workbook.</summary>
 Public Module 畫面操作
     Public Function 唯一(前綴 As String) As String
         Return 前綴 & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
     End Function
 
-    ''' <summary>像使用者一樣點選表格中 欄 等於 值 的那一列，回傳列號。</summary>
+    ''' <summary>Clicks, as a user would, the grid row where 欄 equals 值; returns the row index.</summary>
     Public Function 點選列(表格 As DataGridView, 欄 As String, 值 As String) As Integer
         Dim 列 = 表格.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(欄).Value IsNot Nothing AndAlso r.Cells(欄).Value.ToString = 值)
         表格.CurrentCell = 列.Cells(欄)
@@ -15,12 +15,12 @@ Public Module 畫面操作
         Return 列.Index
     End Function
 
-    ''' <summary>表格中 欄 的每一列的值（文字）。</summary>
+    ''' <summary>The value (text) of 欄 in every row of the grid.</summary>
     Public Function 欄值(表格 As DataGridView, 欄 As String) As List(Of String)
         Return 表格.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(欄).Value.ToString).ToList
     End Function
 
-    ''' <summary>執行控制項受保護的事件方法（如 OnCellClick、OnDragDrop），例外原樣拋出。</summary>
+    ''' <summary>Runs a control's protected event method (such as OnCellClick, OnDragDrop); exceptions are thrown as they are.</summary>
     Public Sub 呼叫(控制項 As Control, 方法 As String, 參數 As EventArgs)
         Try
             控制項.GetType.GetMethod(方法, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {參數.GetType}, Nothing).Invoke(控制項, {參數})
@@ -29,14 +29,14 @@ Public Module 畫面操作
         End Try
     End Sub
 
-    ''' <summary>把檔案拖到 框：先 DragEnter；畫面接受放下（Effect 不為 None）時才 DragDrop。</summary>
+    ''' <summary>Drags a file onto 框: DragEnter first; DragDrop only when the screen accepts the drop (Effect not None).</summary>
     Public Sub 拖放(框 As Control, 路徑 As String)
         Dim 拖入 As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {路徑}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
         呼叫(框, "OnDragEnter", 拖入)
         If 拖入.Effect <> DragDropEffects.None Then 呼叫(框, "OnDragDrop", New DragEventArgs(拖入.Data, 0, 0, 0, DragDropEffects.All, 拖入.Effect))
     End Sub
 
-    ''' <summary>執行 開啟（其中 ShowDialog 開出 T），在 T 的訊息迴圈內執行 步驟 後關閉 T；步驟的例外在返回後拋出。</summary>
+    ''' <summary>Runs 開啟 (whose ShowDialog opens T), runs 步驟 inside T's message loop, then closes T; an exception from 步驟 is thrown after returning.</summary>
     Public Sub 在對話中(Of T As Form)(開啟 As Action, 步驟 As Action(Of T))
         Dim 錯誤 As ExceptionDispatchInfo = Nothing
         Dim 計時 As New Timer With {.Interval = 100}
@@ -60,7 +60,7 @@ Public Module 畫面操作
         錯誤?.Throw()
     End Sub
 
-    ''' <summary>一張小的 PNG 圖檔的位元組。</summary>
+    ''' <summary>The bytes of a small PNG picture.</summary>
     Public Function 圖檔(Optional 顏色 As Color = Nothing) As Byte()
         Using 圖 As New Bitmap(4, 2), 串流 As New MemoryStream
             圖.SetPixel(0, 0, If(顏色.IsEmpty, Color.Red, 顏色))
@@ -69,7 +69,7 @@ Public Module 畫面操作
         End Using
     End Function
 
-    ''' <summary>最近一次列印在 Excel 替身中建立的活頁簿。</summary>
+    ''' <summary>The workbook the last print created in the Excel stand-in.</summary>
     Public Function 最新活頁簿() As Microsoft.Office.Interop.Excel.Workbook
         Return Microsoft.Office.Interop.Excel.Application.Instances.Last.Workbooks(1)
     End Function

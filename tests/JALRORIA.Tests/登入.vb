@@ -1,4 +1,4 @@
-''' <summary>以 LoginForm1 登入（程式本身的起點），回傳主畫面。</summary>
+''' <summary>Logs in through LoginForm1 (the program's own start); returns the main window.</summary>
 Public Module 登入
     Public Function 以帳號登入(帳號 As String, 密碼 As String) As Global.JALRORIA.JALRORIA
         Dim 登入畫面 = Global.JALRORIA.My.MyProject.Forms.LoginForm1
@@ -10,7 +10,7 @@ Public Module 登入
         Return Global.JALRORIA.My.MyProject.Forms.JALRORIA
     End Function
 
-    ''' <summary>以種子資料的管理員登入一次；之後的呼叫沿用已開啟的主畫面。</summary>
+    ''' <summary>Logs in once as the seed data's administrator; later calls reuse the main window already open.</summary>
     Public Function 管理員() As Global.JALRORIA.JALRORIA
         Dim 主畫面 = Global.JALRORIA.My.MyProject.Forms.JALRORIA
         If 主畫面.Visible AndAlso gUserName = "系統管理員" Then Return 主畫面

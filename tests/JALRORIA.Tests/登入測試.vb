@@ -1,4 +1,4 @@
-''' <summary>從 LoginForm1 登入：管理員進入主選單；錯誤密碼、不明帳號、缺權限、版本不符。</summary>
+''' <summary>Login from LoginForm1: the administrator reaches the main menu; wrong password, unknown account, missing permission, version mismatch.</summary>
 <TestFixture>
 Public Class 登入測試
     <SetUp, TearDown>

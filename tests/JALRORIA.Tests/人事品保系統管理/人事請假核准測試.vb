@@ -1,4 +1,4 @@
-''' <summary>人事請假核准：核准請假並寫入考勤（當日無考勤列時新增，有則改請假類別）。</summary>
+''' <summary>人事請假核准: approves leave and writes the attendance (adds a row when the day has none, else changes the leave type).</summary>
 <TestFixture>
 Public Class 人事請假核准測試
     Inherits 採購人事測試

@@ -1,4 +1,4 @@
-''' <summary>人事請假申請：在月曆上選日期開立請假單；欄位不全或同日重複時拒絕。</summary>
+''' <summary>人事請假申請: pick dates on the calendar to open a leave request; refused when fields are missing or the same day repeats.</summary>
 <TestFixture>
 Public Class 人事請假申請測試
     Inherits 採購人事測試

@@ -1,4 +1,4 @@
-''' <summary>人員ID卡系統配置設定：把 ID 卡號配給帳號後，可在登入畫面以卡號登入；資料不全時拒絕。</summary>
+''' <summary>人員ID卡系統配置設定: once an ID card number is assigned to an account, the login screen accepts the card number; refused when data is missing.</summary>
 <TestFixture>
 Public Class 人員ID卡系統配置設定測試
     Inherits 採購人事測試

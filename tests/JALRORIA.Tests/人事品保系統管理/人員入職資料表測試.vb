@@ -1,4 +1,4 @@
-''' <summary>人員入職資料表：以 FTP 照片建立人事資料並刪除檔案、非圖片檔只刪除、更換並顯示照片、記錄離職日期。</summary>
+''' <summary>人員入職資料表: creates personnel data from an FTP photo and deletes the file, only deletes a non-picture file, changes and shows the photo, records the leaving date.</summary>
 <TestFixture>
 Public Class 人員入職資料表測試
     Inherits 採購人事測試

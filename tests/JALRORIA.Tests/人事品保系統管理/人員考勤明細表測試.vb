@@ -1,4 +1,4 @@
-''' <summary>人員考勤明細表：選人員與月份看打卡、請假與工時，看整年；未選人員時提示。</summary>
+''' <summary>人員考勤明細表: pick a person and month to see clock-ins, leave and hours, see the whole year; a prompt when no person is chosen.</summary>
 <TestFixture>
 Public Class 人員考勤明細表測試
     Inherits 採購人事測試

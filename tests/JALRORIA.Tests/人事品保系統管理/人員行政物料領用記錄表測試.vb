@@ -1,4 +1,4 @@
-''' <summary>人員行政物料領用記錄表：新增領用後改數量單位、只列所選物料、刪除、經清單修改維護行政物料。</summary>
+''' <summary>人員行政物料領用記錄表: add an issue then change quantity and unit, list only the chosen material, delete, maintain office supplies through 清單修改.</summary>
 <TestFixture>
 Public Class 人員行政物料領用記錄表測試
     Inherits 採購人事測試

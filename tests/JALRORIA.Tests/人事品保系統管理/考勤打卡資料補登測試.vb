@@ -1,4 +1,4 @@
-''' <summary>考勤打卡資料補登：補登上午再補登下午、更改已有打卡、公差補登；皆記入補登紀錄，缺日期或重複公差時拒絕。</summary>
+''' <summary>考勤打卡資料補登: a morning make-up then an afternoon one, changing an existing clock-in, a business-trip entry; all recorded in the make-up log, refused without a date or for a repeated business trip.</summary>
 <TestFixture>
 Public Class 考勤打卡資料補登測試
     Inherits 採購人事測試

@@ -1,11 +1,11 @@
-''' <summary>試穿_訂料授權書：搜尋預告訂單、顯示明細（材料說明）與鞋圖、存檔授權欄位、列印附圖的授權書。</summary>
+''' <summary>試穿_訂料授權書: search advance orders, show details (material notes) and the shoe picture, save the authorization fields, print the authorization with pictures.</summary>
 <TestFixture>
 Public Class 試穿_訂料授權書測試
     Inherits 採購人事測試
 
     Private PAO, 客戶 As String
 
-    ''' <summary>一張預告訂單：兩行顏色（黑有鞋圖、白沒有），黑色一行有兩個 A 部件材料。</summary>
+    ''' <summary>An advance order: two color lines (black with a shoe picture, white without); the black line has two A-part materials.</summary>
     Private Function 開啟() As 試穿_訂料授權書
         PAO = 唯一("PA") : 客戶 = 唯一("客")
         測試環境.執行("INSERT INTO 預告訂單控制表 (PAO, SO, 季節, 客戶, 型體號碼, 型體名稱, ETD, 版次) VALUES (@P1, N'SO-1', N'24FW', @P2, N'ST-1', N'跑鞋', N'2024/09/01', N'V01')", PAO, 客戶)

@@ -1,4 +1,4 @@
-''' <summary>驗貨報告圖片導入資料庫：搜尋訂單、導入 FTP 上的報告圖片並標記訂單後刪除檔案；重複報告不導入，非圖片檔只刪除。</summary>
+''' <summary>驗貨報告圖片導入資料庫: search orders, import the report pictures on the FTP, mark the order and delete the files; a repeated report is not imported, a non-picture file only deleted.</summary>
 <TestFixture>
 Public Class 驗貨報告圖片導入資料庫測試
     Inherits 採購人事測試
@@ -8,7 +8,7 @@ Public Class 驗貨報告圖片導入資料庫測試
         Return Global.JALRORIA.My.MyProject.Forms.驗貨報告圖片導入資料庫
     End Function
 
-    ''' <summary>一張未出貨、未驗貨的量產訂單，回傳客戶訂單號（型體名稱為 跑鞋）。</summary>
+    ''' <summary>An unshipped, uninspected production order; returns the customer order number (style name 跑鞋).</summary>
     Private Function 訂單() As String
         Dim 單 = 唯一("PO")
         測試環境.執行("INSERT INTO 訂單控制表 (訂單流水號, 年份季度, 客戶訂單號, GOODBOX, 型體號碼, APMA確認, 訂單數量, 出貨數量, CXL, 驗貨報告圖片, 資料流水號) VALUES (@P1, N'24Q3', @P1, N'跑鞋', N'ST-1', N'黑', 10, 0, 0, N'', @P2)", 單, 單 & "-D")

@@ -1,11 +1,11 @@
-''' <summary>驗貨報告資料庫：選圖片資料庫列出報告、搜尋、顯示並旋轉圖片、下載、以 FTP 檔更換圖片。</summary>
+''' <summary>驗貨報告資料庫: pick a picture database to list reports, search, show and rotate pictures, download, replace a picture with an FTP file.</summary>
 <TestFixture>
 Public Class 驗貨報告資料庫測試
     Inherits 採購人事測試
 
     Private 單, 編號 As String
 
-    ''' <summary>一張訂單與它在圖片資料庫的報告（3×2 的圖），開啟畫面並選圖片資料庫。</summary>
+    ''' <summary>An order and its report in the picture database (a 3x2 picture); opens the screen and picks the picture database.</summary>
     Private Function 開啟() As 驗貨報告資料庫
         單 = 唯一("PO") : 編號 = 唯一("QCT")
         測試環境.執行("INSERT INTO 訂單控制表 (訂單流水號, 年份季度, 客戶訂單號, GOODBOX, APMA確認, 驗貨報告圖片) VALUES (@P1, N'24Q3', @P1, N'跑鞋', N'黑', @P2)", 單, 編號)

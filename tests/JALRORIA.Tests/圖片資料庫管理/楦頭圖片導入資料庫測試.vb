@@ -1,4 +1,4 @@
-''' <summary>楦頭圖片導入資料庫：列出沒有圖片的楦頭、查詢、匯入楦頭圖片並標記於規格表後刪除 FTP 檔、特殊模式輸入其他楦頭編號。</summary>
+''' <summary>楦頭圖片導入資料庫: list lasts without pictures, search, import a last picture and mark it in the spec table then delete the FTP file, enter another last number in special mode.</summary>
 <TestFixture>
 Public Class 楦頭圖片導入資料庫測試
     Private 畫面 As 楦頭圖片導入資料庫

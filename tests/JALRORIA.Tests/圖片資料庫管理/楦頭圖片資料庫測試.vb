@@ -1,4 +1,4 @@
-''' <summary>楦頭圖片資料庫：清單、查詢、顯示、下載，以及以 FTP 檔案替換圖片後刪除該檔。</summary>
+''' <summary>楦頭圖片資料庫: list, search, show, download, and replacing a picture with an FTP file, then deleting that file.</summary>
 <TestFixture>
 Public Class 楦頭圖片資料庫測試
     Private 畫面 As 楦頭圖片資料庫

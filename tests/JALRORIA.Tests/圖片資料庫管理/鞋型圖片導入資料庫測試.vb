@@ -1,4 +1,4 @@
-''' <summary>鞋型圖片導入資料庫：選客戶、型體、顏色與類別，把 FTP 上的圖檔匯入資料庫後刪除該檔；查詢顏色。</summary>
+''' <summary>鞋型圖片導入資料庫: pick customer, style, color and category, import the picture file on the FTP into the database, then delete it; search colors.</summary>
 <TestFixture>
 Public Class 鞋型圖片導入資料庫測試
     Private 畫面 As 鞋型圖片導入資料庫

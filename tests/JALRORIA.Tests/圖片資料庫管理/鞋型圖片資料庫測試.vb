@@ -1,4 +1,4 @@
-''' <summary>鞋型圖片資料庫：清單、查詢、全部／彩圖／設計圖篩選、顯示、下載、刪除，以及以 FTP 檔案替換圖片。</summary>
+''' <summary>鞋型圖片資料庫: list, search, all/color/design filters, show, download, delete, and replacing a picture with an FTP file.</summary>
 <TestFixture>
 Public Class 鞋型圖片資料庫測試
     Private 畫面 As 鞋型圖片資料庫

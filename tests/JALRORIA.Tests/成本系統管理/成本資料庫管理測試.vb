@@ -1,9 +1,9 @@
-''' <summary>成本資料庫管理 (ShowDialog)：依年份列出利潤資料、檢視一筆、刪除其利潤明細。</summary>
+''' <summary>成本資料庫管理 (ShowDialog): lists profit data by year, views one, deletes its profit details.</summary>
 <TestFixture>
 Public Class 成本資料庫管理測試
     Private 利潤表, 資料, 訂單 As String
 
-    ''' <summary>清單列出的是暫存檔中、訂單流水號空白的訂單，帶今年的利潤明細。</summary>
+    ''' <summary>The list shows the orders in 暫存檔 whose order serial is blank, with this year's profit details.</summary>
     <SetUp>
     Public Sub 準備()
         利潤表 = "PR6" & New Random().Next(1000000, 9999999)

@@ -1,4 +1,4 @@
-''' <summary>樣品報價控制表：列出未報價樣品、部件與鞋圖、建立／修改／刪除報價、搜尋、列印選取的報價。</summary>
+''' <summary>樣品報價控制表: list unquoted samples, parts and shoe picture, create/edit/delete quotes, search, print the selected quotes.</summary>
 <TestFixture>
 Public Class 樣品報價控制表測試
     Private Function 開啟() As 樣品報價控制表
@@ -6,7 +6,7 @@ Public Class 樣品報價控制表測試
         Return Global.JALRORIA.My.MyProject.Forms.樣品報價控制表
     End Function
 
-    ''' <summary>一張樣品單 (V01 項次 01)，含 A 鞋面與 E 大底兩個部件；回傳 SO 與樣品行流水號。</summary>
+    ''' <summary>A sample order (V01 line 01) with two parts, A upper and E outsole; returns the SO and the sample line's serial.</summary>
     Private Function 樣品單(ByRef 流水號 As String) As String
         Dim SO = 唯一("SO")
         流水號 = 唯一("SL")

@@ -1,4 +1,4 @@
-''' <summary>歷史單價紀錄表：新增(一般／複製)、存檔、修改、刪除、搜尋、鞋圖、客戶→型體下拉、未存檔關閉。</summary>
+''' <summary>歷史單價紀錄表: add (plain/copy), save, edit, delete, search, shoe picture, customer->style drop-down, closing unsaved.</summary>
 <TestFixture>
 Public Class 歷史單價紀錄表測試
     Private Function 開啟() As 歷史單價紀錄表
@@ -6,7 +6,7 @@ Public Class 歷史單價紀錄表測試
         Return Global.JALRORIA.My.MyProject.Forms.歷史單價紀錄表
     End Function
 
-    ''' <summary>下拉清單要有的主檔：客戶、其型體 (客戶-S／名A)、廠A、黑。</summary>
+    ''' <summary>Master data the drop-down lists need: a customer, its style (客戶-S/名A), 廠A, 黑.</summary>
     Private Sub 主檔(客戶 As String)
         測試環境.執行("INSERT INTO 客戶控制表 (客戶簡稱) VALUES (@P1)", 客戶)
         測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (@P1, @P2, N'名A')", 客戶, 客戶 & "-S")
@@ -28,7 +28,7 @@ Public Class 歷史單價紀錄表測試
 
     Private 原文化 As Globalization.CultureInfo
 
-    ''' <summary>日期欄以 yyyy/MM/dd 寫入 DateTimePicker.Text：程式在 zh-TW 下執行，Mono 依目前文化的短日期格式解析。</summary>
+    ''' <summary>Date fields are written to DateTimePicker.Text as yyyy/MM/dd: the program runs under zh-TW, and Mono parses by the current culture's short date format.</summary>
     <SetUp>
     Public Sub 台灣文化()
         原文化 = Threading.Thread.CurrentThread.CurrentCulture

@@ -1,4 +1,4 @@
-''' <summary>訂單價格利潤明細表：建檔存檔、拆分與刪除拆分、修改、刪除、快速填入、三種檢視、關鍵字查詢、列印 Excel。</summary>
+''' <summary>訂單價格利潤明細表: create and save, split and delete a split, edit, delete, quick fill, three views, keyword search, print to Excel.</summary>
 <TestFixture>
 Public Class 訂單價格利潤明細表測試
     Private 訂單, 資料 As String
@@ -8,7 +8,7 @@ Public Class 訂單價格利潤明細表測試
         Return Global.JALRORIA.My.MyProject.Forms.訂單價格利潤明細表
     End Function
 
-    ''' <summary>一筆 LANDED BRANDED 訂單：單價 20、100 雙；已建檔時另有一筆今年的利潤明細。</summary>
+    ''' <summary>A LANDED BRANDED order: unit price 20, 100 pairs; once filed, also a profit detail of this year.</summary>
     Private Sub 新訂單(已建檔 As Boolean)
         訂單 = 唯一("OR")
         資料 = 唯一("DA")

@@ -1,4 +1,4 @@
-''' <summary>一般物料請購單一覽表：已核准清單與明細、標記已採購、轉成零用金支付單。</summary>
+''' <summary>一般物料請購單一覽表: approved list and details, mark as purchased, turn into a petty-cash payment slip.</summary>
 <TestFixture>
 Public Class 一般物料請購單一覽表測試
     Inherits 採購人事測試

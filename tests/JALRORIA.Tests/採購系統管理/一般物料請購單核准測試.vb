@@ -1,4 +1,4 @@
-''' <summary>一般物料請購單核准：核准、作廢與未選單據的提示。</summary>
+''' <summary>一般物料請購單核准: approve, void, and the prompt when no request is chosen.</summary>
 <TestFixture>
 Public Class 一般物料請購單核准測試
     Inherits 採購人事測試

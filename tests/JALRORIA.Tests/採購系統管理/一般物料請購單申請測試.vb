@@ -1,4 +1,4 @@
-''' <summary>一般物料請購單申請：開單、明細增刪與項次重排、送出、修改、刪單、未完成的新單關閉時丟棄。</summary>
+''' <summary>一般物料請購單申請: open a request, add and remove detail lines and renumber, submit, edit, delete, an unfinished new request discarded on close.</summary>
 <TestFixture>
 Public Class 一般物料請購單申請測試
     Inherits 採購人事測試

@@ -1,4 +1,4 @@
-''' <summary>一般物料供應商資料管理：新增取下一個編號、搜尋後修改、刪除、列印。</summary>
+''' <summary>General-material supplier data: add takes the next number, edit after a search, delete, print.</summary>
 <TestFixture>
 Public Class 供應商_一般物料測試
     Inherits 採購人事測試

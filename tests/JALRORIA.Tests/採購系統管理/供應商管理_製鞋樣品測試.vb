@@ -1,4 +1,4 @@
-''' <summary>供應商管理（製鞋樣品）：新增取下一個編號、修改、刪除規則、搜尋、列印、廠商類別清單。</summary>
+''' <summary>供應商管理 (製鞋樣品): add takes the next number, edit, delete rules, search, print, supplier category list.</summary>
 <TestFixture>
 Public Class 供應商管理_製鞋樣品測試
     Inherits 採購人事測試
@@ -12,7 +12,7 @@ Public Class 供應商管理_製鞋樣品測試
         Return 測試環境.查詢("SELECT * FROM 供應商清單 WHERE 廠商 = @P1", 簡稱)
     End Function
 
-    ''' <summary>新增一家供應商（編號以 SA 開頭，排在新編號 SU 之前），回傳編號。</summary>
+    ''' <summary>Adds a supplier (number starting with SA, sorted before the new SU numbers); returns the number.</summary>
     Private Function 既有供應商(簡稱 As String, Optional 公司名 As String = "", Optional 類別 As String = "") As String
         Dim 編號 = 唯一("SA")
         測試環境.執行("INSERT INTO 供應商清單 (供應商編碼, 廠商, 公司名, 公司傳真3, 停用) VALUES (@P1, @P2, @P3, @P4, 0)", 編號, 簡稱, 公司名, 類別)

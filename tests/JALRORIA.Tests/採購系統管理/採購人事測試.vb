@@ -1,8 +1,8 @@
-''' <summary>採購、人事與品保測試的基底類別：列出表格欄值、拖入檔案、放檔到 FTP、造員工與單據。</summary>
+''' <summary>Base class of the purchasing, personnel and QA tests: grid column values, dropping files, putting files on the FTP, making employees and slips.</summary>
 Public MustInherit Class 採購人事測試
     Private Shared ReadOnly 亂數 As New Random
 
-    ''' <summary>新增一位在職員工（帳號與附照片的人事資料），回傳員工編號；姓名即系統登入姓名。</summary>
+    ''' <summary>Adds an active employee (account and personnel data with a photo); returns the employee number; the name is the system login name.</summary>
     Protected Shared Function 新員工(姓名 As String) As String
         Dim 編號 = "EN" & 亂數.Next(10000000, 99999999)
         測試環境.執行("INSERT INTO 使用者權限管理表 (姓名, 帳號, 密碼, 部門, 職稱, 員工編號, ID卡號, CC49) VALUES (@P1, @P2, N'pw', N'業務部', N'專員', @P3, N'', 0)", 姓名, 編號, 編號)
@@ -10,7 +10,7 @@ Public MustInherit Class 採購人事測試
         Return 編號
     End Function
 
-    ''' <summary>把檔案放進 FTP 的 AA(序號) 資料夾（如同使用者上傳），回傳本機路徑。</summary>
+    ''' <summary>Puts a file into the FTP folder AA(序號) (as a user upload would); returns the local path.</summary>
     Protected Shared Function 放入FTP(序號 As Integer, 檔名 As String, 內容 As Byte()) As String
         Dim 路徑 = Path.Combine(測試環境.FTP資料夾, AA(序號), 檔名)
         File.WriteAllBytes(路徑, 內容)
@@ -25,7 +25,7 @@ Public MustInherit Class 採購人事測試
         Return 測試環境.查詢("SELECT * FROM 一般物料請購單控制表 WHERE 請購單號 = @P1", 單號)
     End Function
 
-    ''' <summary>系統管理員申請的一張請購單，兩行明細（筆 2×10、紙 1×50）。</summary>
+    ''' <summary>A purchase request of the system administrator, two detail lines (筆 2x10, 紙 1x50).</summary>
     Protected Shared Function 請購單(核准人 As String) As String
         Dim 單號 = 唯一("RE-T")
         測試環境.執行("INSERT INTO 一般物料請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 已採購, 轉請款, 零用金單號) VALUES (@P1, N'系統管理員', N'2024/05/02-09:00:00', @P2, N'', 0, 0, N'')", 單號, 核准人)
@@ -41,14 +41,14 @@ Public MustInherit Class 採購人事測試
         Return 測試環境.查詢("SELECT * FROM 樣品物料調料單明細 WHERE 調料單號 = @P1 ORDER BY 項次", 單號)
     End Function
 
-    ''' <summary>一家在用的供應商（公司名 調料公司、電話 02-1234），回傳編號。</summary>
+    ''' <summary>A supplier in use (company name 調料公司, phone 02-1234); returns the number.</summary>
     Protected Shared Function 調料供應商(類別 As String) As String
         Dim 編號 = 唯一("SA")
         測試環境.執行("INSERT INTO 供應商清單 (供應商編碼, 廠商, 公司名, 公司電話1, 聯繫人1, 公司傳真3, 停用) VALUES (@P1, @P1, N'調料公司', N'02-1234', N'林小姐', @P2, 0)", 編號, 類別)
         Return 編號
     End Function
 
-    ''' <summary>一張調料單（兩行明細），有 簽名 即為已核准（驗證碼為 簽名-CODE）。</summary>
+    ''' <summary>A transfer slip (two detail lines); with 簽名 it is approved (verification code 簽名-CODE).</summary>
     Protected Shared Function 調料單(簽名 As String, 供應商編號 As String) As String
         Dim 單號 = 唯一("MR-T")
         測試環境.執行("INSERT INTO 樣品物料調料單抬頭 (調料單號, 日期, 發件人, 收件人, 客戶, 制表人, 核准簽名, 供應商編號, SHOW年, SHOW月, 驗證碼) VALUES (@P1, N'2024/05/02', N'系統管理員', N'張三', N'客A', N'系統管理員', @P2, @P3, N'2024', N'05', @P4)",
@@ -57,7 +57,7 @@ Public MustInherit Class 採購人事測試
         Return 單號
     End Function
 
-    ''' <summary>系統管理員的一個簽名檔，回傳圖片流水號。</summary>
+    ''' <summary>A signature of the system administrator; returns the picture serial.</summary>
     Protected Shared Function 管理員簽名檔() As String
         Dim 編號 = 唯一("SG")
         測試環境.執行("INSERT INTO 簽名檔管理 (圖片流水號, 簽名檔人名, 簽名檔圖片) VALUES (@P1, N'系統管理員', @P2)", 編號, 圖檔())

@@ -1,4 +1,4 @@
-''' <summary>樣品物料調料單一覽表：已核准調料單的明細、簽名檔與供應商電話。</summary>
+''' <summary>樣品物料調料單一覽表: details of approved transfer slips, signature and supplier phone.</summary>
 <TestFixture>
 Public Class 樣品物料調料單一覽表測試
     Inherits 採購人事測試

@@ -1,4 +1,4 @@
-''' <summary>樣品物料調料單核準：選簽名檔產生驗證碼後核准、未選簽名的提示、刪除調料單。</summary>
+''' <summary>樣品物料調料單核準: pick a signature and make a verification code to approve, the prompt with no signature chosen, delete a slip.</summary>
 <TestFixture>
 Public Class 樣品物料調料單核準測試
     Inherits 採購人事測試

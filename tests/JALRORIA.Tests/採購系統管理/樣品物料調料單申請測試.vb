@@ -1,4 +1,4 @@
-''' <summary>樣品物料調料單申請：開單、明細增刪與項次重排、抬頭、搜尋後修改、刪單、未完成的新單關閉時丟棄、依類別查供應商。</summary>
+''' <summary>樣品物料調料單申請: open a slip, add and remove detail lines and renumber, header, edit after a search, delete, an unfinished new slip discarded on close, suppliers by category.</summary>
 <TestFixture>
 Public Class 樣品物料調料單申請測試
     Inherits 採購人事測試

@@ -1,6 +1,6 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 
-''' <summary>樣品單控制表：依分類列出與搜尋、新增 (表頭、項次、部件)、複製、改版、修改存檔、刪除、重新排序、帶入供應商、轉制預告訂單、列印。</summary>
+''' <summary>樣品單控制表: list and search by category, add (header, lines, parts), copy, new version, edit and save, delete, reorder, bring in suppliers, convert to an advance order, print.</summary>
 <TestFixture>
 Public Class 樣品單控制表測試
     Private Shared ReadOnly 亂數 As New Random
@@ -20,7 +20,7 @@ Public Class 樣品單控制表測試
         f = Global.JALRORIA.My.MyProject.Forms.樣品單控制表
     End Sub
 
-    ''' <summary>以 SQL 準備一張 SHOW 樣品單：項次 01 (白)、02 (黑)，各有部件 A.面料 與 E.OUTSOLE 大底。</summary>
+    ''' <summary>Prepares a SHOW sample order with SQL: lines 01 (白) and 02 (黑), each with parts A.面料 and E.OUTSOLE 大底.</summary>
     Private Shared Function 準備樣品單(Optional 分類 As String = "SHOW") As String
         Dim SO = "SO" & 亂數.Next(10000000, 99999999)
         測試環境.執行("INSERT INTO 樣品訂單控制表 (SO, 季節, 客戶, 型體號碼, 型體名稱, 國家, 狀態, ISS_DATE, ETA, 數量, 制單人, 制單時間, 版次, 工廠, REQ, C_N, 中底, 楦頭編號, 模具編號) " &

@@ -1,6 +1,6 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 
-''' <summary>METOO專用PAGE導入：把活頁簿的 PAGE 工作表導入三個表並列出、同一檔案不可再導入、季節客戶必填、顯示活頁簿與完成。</summary>
+''' <summary>METOO專用PAGE導入: imports the workbook's PAGE sheets into three tables and lists them, the same file cannot be imported again, season and customer required, shows the workbook, and finish.</summary>
 <TestFixture>
 Public Class METOO專用PAGE導入測試
     Private 畫面 As METOO專用PAGE導入
@@ -19,7 +19,7 @@ Public Class METOO專用PAGE導入測試
         樣品測試.關閉(畫面)
     End Sub
 
-    ''' <summary>PAGE1 有兩個顏色（第 29 列），其下 UPPER、Article、Color、OUTSOLE、LOTS；NOTE 工作表不導入。</summary>
+    ''' <summary>PAGE1 has two colors (row 29), with UPPER, Article, Color, OUTSOLE, LOTS below; the NOTE sheet is not imported.</summary>
     Private Function 頁面() As String
         Return 樣品測試.活頁簿(New Dictionary(Of String, Dictionary(Of String, String)) From {
             {"PAGE1", New Dictionary(Of String, String) From {{"C2", "STYLE-A"}, {"C3", "CN-A"}, {"C29", "RED"}, {"D29", "BLUE"},

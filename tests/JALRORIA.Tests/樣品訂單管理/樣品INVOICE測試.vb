@@ -1,6 +1,6 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 
-''' <summary>樣品INVOICE（DEVELOPMENT）：開新 INVOICE 加入樣品並存檔、修改既有 INVOICE、列印、未存檔的 INVOICE 關閉時刪除、加入明細的檢查。</summary>
+''' <summary>樣品INVOICE (DEVELOPMENT): open a new INVOICE, add samples and save, edit an existing INVOICE, print, an unsaved INVOICE deleted on close, checks on adding details.</summary>
 <TestFixture>
 Public Class 樣品INVOICE測試
     Private 畫面 As 樣品INVOICE

@@ -1,4 +1,4 @@
-''' <summary>樣品單資料庫除錯_1（ShowDialog）：列出沒有對應清單列的部件，未選擇不可刪除，選一筆確認後刪除。</summary>
+''' <summary>樣品單資料庫除錯_1 (ShowDialog): lists parts with no matching list row; no delete without a choice; pick one and confirm to delete.</summary>
 <TestFixture>
 Public Class 樣品單資料庫除錯_1測試
     <TearDown>

@@ -1,6 +1,6 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 
-''' <summary>樣品標籤批量列印（SHOW）：依季節、客戶列出樣品單並帶出面料與大底，勾選的每筆印成一張標籤工作表，未勾選不可列印。</summary>
+''' <summary>樣品標籤批量列印 (SHOW): lists sample orders by season and customer with their fabric and outsole, prints each checked one as a label sheet, no printing with none checked.</summary>
 <TestFixture>
 Public Class 樣品標籤批量列印測試
     Private 畫面 As 樣品標籤批量列印

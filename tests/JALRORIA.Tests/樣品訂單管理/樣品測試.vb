@@ -1,9 +1,9 @@
 Imports System.IO.Compression
 Imports System.Reflection
 
-''' <summary>樣品訂單管理測試共用：樣品單資料、表格欄值、關閉畫面、檔案對話框、測試活頁簿（其餘用 畫面操作）。</summary>
+''' <summary>Shared by the sample-order tests: sample-order data, grid column values, closing screens, file dialogs, test workbooks (the rest from 畫面操作).</summary>
 Public NotInheritable Class 樣品測試
-    ''' <summary>新增樣品單的一個版次與它的一列清單（數量、KEEP 0、寄出 0），回傳該列的流水號。</summary>
+    ''' <summary>Adds a version of a sample order and one list row for it (quantity, KEEP 0, sent 0); returns that row's serial.</summary>
     Public Shared Function 樣品單(SO As String, 版次 As String, 季節 As String, 客戶 As String, 狀態 As String, 型體號碼 As String, Optional 數量 As Double = 10) As String
         Dim 流水號 = 唯一("L")
         測試環境.執行("INSERT INTO 樣品訂單控制表 (SO, 季節, 客戶, 型體號碼, 型體名稱, 狀態, ISS_DATE, ETA, 版次, 工廠) VALUES (@P1, @P2, @P3, @P4, @P5, @P6, N'2024/04/01', N'2024/05/01', @P7, N'F1')",
@@ -18,7 +18,7 @@ Public NotInheritable Class 樣品測試
                    SO, 部件名, 材料名稱, 材料說明, 廠商, 版次, 流水號)
     End Sub
 
-    ''' <summary>關閉畫面與 Excel 替身的視窗，並處理完剩下的訊息：Mono 會在下一個對話框的迴圈裡重畫已釋放的畫面而中斷那個對話框。</summary>
+    ''' <summary>Closes the screen and the Excel stand-in's windows, and handles the remaining messages: Mono would repaint the disposed screen inside the next dialog's loop and break that dialog.</summary>
     Public Shared Sub 關閉(畫面 As Form)
         If 畫面 IsNot Nothing AndAlso Not 畫面.IsDisposed Then 畫面.Close()
         For Each 應用 In Microsoft.Office.Interop.Excel.Application.Instances
@@ -28,7 +28,7 @@ Public NotInheritable Class 樣品測試
         對話框.清除()
     End Sub
 
-    ''' <summary>下一個開出的檔案對話框（Mono 的 DialogForm）填入 路徑 後按開啟。</summary>
+    ''' <summary>Fills 路徑 into the next file dialog opened (Mono's DialogForm) and presses Open.</summary>
     Public Shared Sub 選檔(路徑 As String)
         Dim 計時 As New Timer With {.Interval = 50}
         AddHandler 計時.Tick, Sub()
@@ -42,7 +42,7 @@ Public NotInheritable Class 樣品測試
         計時.Start()
     End Sub
 
-    ''' <summary>在測試資料夾寫一個 .xlsx，每張工作表是 名稱 → (儲存格位址 → 文字)，回傳路徑。</summary>
+    ''' <summary>Writes an .xlsx in the test folder, each sheet being 名稱 -> (cell address -> text); returns the path.</summary>
     Public Shared Function 活頁簿(工作表 As Dictionary(Of String, Dictionary(Of String, String))) As String
         Dim 目錄 = Path.Combine(測試環境.資料夾, 唯一("xl"))
         Dim ns = "xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main"""

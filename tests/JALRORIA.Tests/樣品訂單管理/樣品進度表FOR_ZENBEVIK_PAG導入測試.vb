@@ -1,4 +1,4 @@
-''' <summary>樣品進度表FOR_ZENBEVIK_PAG導入：依季節、客戶列出導入的 METOO 進度，同型體同一序號；重新讀取。</summary>
+''' <summary>樣品進度表FOR_ZENBEVIK_PAG導入: lists the imported METOO progress by season and customer, one sequence number per style; reload.</summary>
 <TestFixture>
 Public Class 樣品進度表FOR_ZENBEVIK_PAG導入測試
     <TearDown>

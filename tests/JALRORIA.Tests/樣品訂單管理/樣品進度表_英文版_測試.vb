@@ -1,4 +1,4 @@
-''' <summary>樣品進度表英文版（SALES）：選季節客戶列出版次與英文進度表（各 SO 最新版次），並由部件 A、B、C、D、F 填入 UPPER、LINING、BUCKLE、SOCK LINING、OTHER。</summary>
+''' <summary>樣品進度表英文版 (SALES): pick season and customer to list versions and the English progress table (each SO's latest version), with parts A, B, C, D, F filling UPPER, LINING, BUCKLE, SOCK LINING, OTHER.</summary>
 <TestFixture>
 Public Class 樣品進度表_英文版_測試
     <TearDown>

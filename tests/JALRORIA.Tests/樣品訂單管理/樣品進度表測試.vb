@@ -1,6 +1,6 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 
-''' <summary>樣品進度表（DEVELOPMENT）：選季節客戶看各 SO 最新版次的進度與 A–F 部件、重新讀取、歷史版次、全選／全取消、列印到 Excel、關閉。</summary>
+''' <summary>樣品進度表 (DEVELOPMENT): pick season and customer to see the progress and A-F parts of each SO's latest version, reload, history versions, select all/none, print to Excel, close.</summary>
 <TestFixture>
 Public Class 樣品進度表測試
     Private 畫面 As 樣品進度表

@@ -1,4 +1,4 @@
-''' <summary>清單修改2（由 樣品INVOICE 的 新增清單_bt 開啟）：INVOICE用客戶資料的新增、修改、刪除，空白與重複不可新增。</summary>
+''' <summary>清單修改2 (opened by 新增清單_bt of 樣品INVOICE): add, edit, delete INVOICE用客戶資料; blanks and duplicates cannot be added.</summary>
 <TestFixture>
 Public Class 清單修改2測試
     Private 發票 As 樣品INVOICE

@@ -1,4 +1,4 @@
-''' <summary>中皮結構_中底作法（對話視窗）：兩張清單各自的新增（重複檢查）、修改與刪除。</summary>
+''' <summary>中皮結構_中底作法 (dialog): add (duplicate check), edit and delete in each of the two lists.</summary>
 <TestFixture>
 Public Class 中皮結構_中底作法測試
     <TearDown>

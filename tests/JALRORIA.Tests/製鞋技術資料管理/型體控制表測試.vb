@@ -1,4 +1,4 @@
-''' <summary>型體控制表（對話視窗）：客戶與型體清單、搜尋、新增（重複檢查）、修改、刪除型體，以及經 清單修改 編輯客戶清單。</summary>
+''' <summary>型體控制表 (dialog): customer and style lists, search, add (duplicate check), edit, delete styles, and editing the customer list through 清單修改.</summary>
 <TestFixture>
 Public Class 型體控制表測試
     <OneTimeSetUp>

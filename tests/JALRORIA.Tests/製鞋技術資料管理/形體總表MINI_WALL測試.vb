@@ -1,4 +1,4 @@
-''' <summary>形體總表MINI_WALL：建立主題、加入勾選的楦頭與素描、儲存選擇、刪除主題／楦頭／素描、列印 MINI WALL、編輯季節清單。</summary>
+''' <summary>形體總表MINI_WALL: create a theme, add the checked lasts and sketches, save the choices, delete theme/last/sketch, print the MINI WALL, edit the season list.</summary>
 <TestFixture>
 Public Class 形體總表MINI_WALL測試
     Private 畫面 As 形體總表MINI_WALL
@@ -22,7 +22,7 @@ Public Class 形體總表MINI_WALL測試
         對話框.清除()
     End Sub
 
-    ''' <summary>建一面牆（楦頭 H5W-LAST，製造 H5廠，素描 SS92000001 與 SS92000002；選 為楦頭與第一張素描的 選擇），開啟畫面並選它。</summary>
+    ''' <summary>Builds a wall (last H5W-LAST, made by H5廠, sketches SS92000001 and SS92000002; 選 is the 選擇 of the last and the first sketch), opens the screen and picks it.</summary>
     Private Sub 建立牆(編號 As String, Optional 選 As Integer = 0)
         測試環境.執行("INSERT INTO MINI_WALL_控制表 (MW編號, 季節, 品牌) VALUES (@P1, N'FW25', N'H5牆客')", 編號)
         測試環境.執行("INSERT INTO MINI_WALL_明細表 (MW編號, 楦頭編號, 製造, 選擇) VALUES (@P1, N'H5W-LAST', N'H5廠', @P2)", 編號, 選)

@@ -1,4 +1,4 @@
-''' <summary>楦頭規格表：清單與查詢、依編碼原則新增、修改（含尺寸清單與圖片）、刪除、級放計算、參考圖、開啟圖片分頁、楦頭縮寫清單。</summary>
+''' <summary>楦頭規格表: list and search, add by the coding rule, edit (with the size list and pictures), delete, grading calculation, reference pictures, opening the picture tab, last abbreviation list.</summary>
 <TestFixture>
 Public Class 楦頭規格表測試
     Private 畫面 As 楦頭規格表

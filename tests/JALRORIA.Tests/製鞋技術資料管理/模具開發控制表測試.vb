@@ -1,4 +1,4 @@
-''' <summary>模具開發控制表：清單與選單、查詢、新單號、帶 FTP 圖片新增、修改、替換圖片、列印模具表、開啟供應商與楦頭規格表、編輯結構與材質清單。</summary>
+''' <summary>模具開發控制表: list and menus, search, new number, add with an FTP picture, edit, replace picture, print the mold sheet, open suppliers and 楦頭規格表, edit structure and material lists.</summary>
 <TestFixture>
 Public Class 模具開發控制表測試
     Private 畫面 As 模具開發控制表

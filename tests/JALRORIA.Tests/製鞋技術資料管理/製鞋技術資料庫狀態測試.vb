@@ -1,4 +1,4 @@
-''' <summary>製鞋技術資料庫狀態：楦頭、模具、型體與其素描、圖片、訂單、出貨的交叉比對，以及楦頭對模具的自動比對與存檔。</summary>
+''' <summary>製鞋技術資料庫狀態: cross-checks of lasts, molds, styles and their sketches, pictures, orders, shipments, and the automatic last-to-mold matching and saving.</summary>
 <TestFixture>
 Public Class 製鞋技術資料庫狀態測試
     Private 畫面 As 製鞋技術資料庫狀態

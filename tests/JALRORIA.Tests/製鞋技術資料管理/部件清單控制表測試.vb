@@ -1,4 +1,4 @@
-''' <summary>部件清單控制表（對話視窗）：部件清單與兩個類別選單、新增（重複檢查）、刪除、全選／全不選與儲存樣品單用選擇。</summary>
+''' <summary>部件清單控制表 (dialog): part list and two category menus, add (duplicate check), delete, select all/none and saving the sample-order choice.</summary>
 <TestFixture>
 Public Class 部件清單控制表測試
     <TearDown>

@@ -1,4 +1,4 @@
-''' <summary>鞋樣素描控制表：楦頭、模具、型體與素描清單、查詢、新編號、帶 FTP 圖片新增（重複檢查）、修改、替換圖片。</summary>
+''' <summary>鞋樣素描控制表: last, mold, style and sketch lists, search, new number, add with an FTP picture (duplicate check), edit, replace picture.</summary>
 <TestFixture>
 Public Class 鞋樣素描控制表測試
     Private 畫面 As 鞋樣素描控制表

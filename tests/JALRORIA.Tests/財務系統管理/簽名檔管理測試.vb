@@ -1,4 +1,4 @@
-''' <summary>簽名檔管理：由 FTP 資料夾匯入簽名圖檔 (匯入後刪除 FTP 檔)、點選顯示、刪除、空白不存。</summary>
+''' <summary>簽名檔管理: imports signature pictures from the FTP folder (deleting the FTP file after), click to show, delete, blank not saved.</summary>
 <TestFixture>
 Public Class 簽名檔管理測試
     Private Function 開啟() As 簽名檔管理

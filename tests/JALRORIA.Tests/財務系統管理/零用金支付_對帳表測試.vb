@@ -1,4 +1,4 @@
-''' <summary>零用金支付對帳表：依帳本／期間／部門列出、會計作帳與出納付款及分類存檔、已作帳不重寫、列印明細。</summary>
+''' <summary>零用金支付對帳表: list by ledger/period/department, save bookkeeping, cashier payment and category, no rewrite once booked, print details.</summary>
 <TestFixture>
 Public Class 零用金支付_對帳表測試
     Private Function 開啟() As 零用金支付_對帳表

@@ -1,4 +1,4 @@
-''' <summary>零用金支付單一覽表：已核准單的明細與簽名、出納確認、列印零用金支付單。</summary>
+''' <summary>零用金支付單一覽表: details and signature of approved slips, cashier confirmation, print the petty-cash payment slip.</summary>
 <TestFixture>
 Public Class 零用金支付單一覽表測試
     Private 單號, 簽名 As String

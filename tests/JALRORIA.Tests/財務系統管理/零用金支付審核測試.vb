@@ -1,4 +1,4 @@
-''' <summary>零用金支付審核 (一級)：審核通過後送到核准畫面；作廢須輸入原因；作廢單不可再審。</summary>
+''' <summary>零用金支付審核 (level one): a reviewed slip goes to the approval screen; voiding needs a reason; a voided slip cannot be reviewed again.</summary>
 <TestFixture>
 Public Class 零用金支付審核測試
     Private Function 開啟() As 零用金支付審核

@@ -1,4 +1,4 @@
-''' <summary>零用金支付核准 (二級)：選簽名檔產生驗證碼後核准；缺單或缺簽名檔時提示；作廢須確認。</summary>
+''' <summary>零用金支付核准 (level two): pick a signature and make a verification code to approve; prompts when the slip or signature is missing; voiding needs confirmation.</summary>
 <TestFixture>
 Public Class 零用金支付核准測試
     Private Function 開啟() As 零用金支付核准

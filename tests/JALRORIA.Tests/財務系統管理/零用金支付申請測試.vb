@@ -1,4 +1,4 @@
-''' <summary>零用金支付申請：開單、新增／刪除／修改明細、送出、整張刪除、未送出關閉即刪、四個狀態清單與換帳本。</summary>
+''' <summary>零用金支付申請: open a slip, add/delete/edit details, submit, delete a whole slip, closing unsubmitted deletes it, four status lists and changing ledger.</summary>
 <TestFixture>
 Public Class 零用金支付申請測試
     Private Function 開啟() As 零用金支付申請

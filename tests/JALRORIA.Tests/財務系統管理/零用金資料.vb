@@ -1,4 +1,4 @@
-''' <summary>財務測試的資料：測試帳本 (LN000，排在帳本清單第一個) 與管理員申請的零用金支付單。</summary>
+''' <summary>Data for the finance tests: a test ledger (LN000, first in the ledger list) and petty-cash payment slips requested by the administrator.</summary>
 Public Module 零用金資料
     Public Const 帳本 As String = "LN000"
 
@@ -8,7 +8,7 @@ Public Module 零用金資料
         End If
     End Sub
 
-    ''' <summary>管理員今天申請的一張單 (各行金額依序為項次 01、02…)，回傳單號。</summary>
+    ''' <summary>A slip the administrator requested today (line amounts in order for lines 01, 02...); returns the slip number.</summary>
     Public Function 新單(審核人 As String, 核准人 As String, 部門 As String, ParamArray 金額() As Decimal) As String
         準備帳本()
         Dim 單號 = 唯一("PC-T")

@@ -1,4 +1,4 @@
-''' <summary>FTP資料夾管理：新增、點選列後修改、確認後刪除資料夾項目。</summary>
+''' <summary>FTP資料夾管理: add, edit after clicking a row, delete folder entries after confirming.</summary>
 <TestFixture>
 Public Class FTP資料夾管理測試
     <TearDown>

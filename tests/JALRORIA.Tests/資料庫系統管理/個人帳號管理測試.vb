@@ -1,4 +1,4 @@
-''' <summary>個人帳號管理：登入者改自己的帳號與密碼；空白不存。</summary>
+''' <summary>個人帳號管理: the logged-in user changes their own account and password; blanks not saved.</summary>
 <TestFixture>
 Public Class 個人帳號管理測試
     Private 姓名 As String

@@ -1,4 +1,4 @@
-''' <summary>系統使用者管理：列出與搜尋、新增（CheckBoxN 為 CC(N-1)）、點選列後修改、確認後刪除；重複與空白帳號被拒。</summary>
+''' <summary>系統使用者管理: list and search, add (CheckBoxN is CC(N-1)), edit after clicking a row, delete after confirming; duplicate and blank accounts refused.</summary>
 <TestFixture>
 Public Class 系統使用者管理測試
     <TearDown>

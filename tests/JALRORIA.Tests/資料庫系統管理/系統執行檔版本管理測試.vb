@@ -1,4 +1,4 @@
-''' <summary>系統執行檔版本管理：顯示並儲存資料庫的系統認證版本號（載入時開出的資料夾對話框逐一取消）。</summary>
+''' <summary>系統執行檔版本管理: shows and saves the database's system version number (the folder dialogs opened on load are cancelled one by one).</summary>
 <TestFixture>
 Public Class 系統執行檔版本管理測試
     <TearDown>

@@ -1,4 +1,4 @@
-''' <summary>系統編碼規則_1：載入各清單與伺服器狀態；每個清單的新增、修改（InputBox）、刪除；帳本編號；圖片伺服器上限；圖片資料庫；LOG 截斷。</summary>
+''' <summary>系統編碼規則_1: loads the lists and server status; add, edit (InputBox), delete in each list; ledger numbers; picture server limit; picture database; LOG truncation.</summary>
 <TestFixture>
 Public Class 系統編碼規則_1測試
     <TearDown>

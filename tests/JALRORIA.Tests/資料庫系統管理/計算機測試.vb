@@ -1,4 +1,4 @@
-''' <summary>計算機（主畫面 Button1）：由左至右計算；除以零與重複小數點。</summary>
+''' <summary>計算機 (main window Button1): computes left to right; division by zero and a repeated decimal point.</summary>
 <TestFixture>
 Public Class 計算機測試
     <TearDown>

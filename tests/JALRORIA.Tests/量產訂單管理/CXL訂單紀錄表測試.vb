@@ -1,4 +1,4 @@
-''' <summary>CXL訂單紀錄表：列出與搜尋已 CXL 的訂單、開啟訂單明細表、選取儲存格加總到主畫面。</summary>
+''' <summary>CXL訂單紀錄表: list and search the CXL orders, open 訂單明細表, sum selected cells to the main window.</summary>
 <TestFixture>
 Public Class CXL訂單紀錄表測試
     Private 畫面 As CXL訂單紀錄表

@@ -1,4 +1,4 @@
-''' <summary>DELIVERY_ADDRESS__資料管理（ShowDialog）：列出、新增（REMARK 或地址重複不新增）、修改地址（地址已被使用不修改）、刪除。</summary>
+''' <summary>DELIVERY_ADDRESS__資料管理 (ShowDialog): list, add (not when REMARK or address repeats), edit an address (not when the address is in use), delete.</summary>
 <TestFixture>
 Public Class DELIVERY_ADDRESS__資料管理測試
     Private 代碼 As String

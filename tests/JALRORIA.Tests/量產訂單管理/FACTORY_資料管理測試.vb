@@ -1,4 +1,4 @@
-''' <summary>FACTORY_資料管理（ShowDialog）：列出、新增（空白代碼與重複代碼不新增）、修改、刪除工廠。</summary>
+''' <summary>FACTORY_資料管理 (ShowDialog): list, add (not for blank or repeated codes), edit, delete factories.</summary>
 <TestFixture>
 Public Class FACTORY_資料管理測試
     Private 代碼 As String

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-''' <summary>量產出貨明細表：出貨清單、搜尋與工廠篩選；點選一筆顯示鞋型圖與驗貨報告圖（旋轉翻轉、大圖）；修改實際離廠日；開啟訂單明細表。</summary>
+''' <summary>量產出貨明細表: shipment list, search and factory filter; clicking a row shows the shoe picture and inspection report picture (rotate, flip, enlarge); edit the actual ex-factory date; open 訂單明細表.</summary>
 <TestFixture>
 Public Class 量產出貨明細表測試
     Private 畫面 As 量產出貨明細表

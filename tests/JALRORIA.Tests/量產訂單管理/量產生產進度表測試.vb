@@ -1,4 +1,4 @@
-''' <summary>量產生產進度表：依篩選欄（工廠等）或關鍵字列出開放訂單的生產進度；列印工廠的生產進度表到 Excel。</summary>
+''' <summary>量產生產進度表: lists the production progress of open orders by a filter column (factory etc.) or keyword; prints a factory's production progress table to Excel.</summary>
 <TestFixture>
 Public Class 量產生產進度表測試
     Private 畫面 As 量產生產進度表

@@ -1,4 +1,4 @@
-''' <summary>量產訂單控制表：開放訂單清單與搜尋、開啟訂單明細表、出貨（單筆累加、整張訂單）、CXL（單筆、整張）、刪除整張訂單、列印控制表。</summary>
+''' <summary>量產訂單控制表: open-order list and search, open 訂單明細表, ship (one row adding up, a whole order), CXL (one row, whole order), delete a whole order, print the control table.</summary>
 <TestFixture>
 Public Class 量產訂單控制表測試
     Private 畫面 As 量產訂單控制表

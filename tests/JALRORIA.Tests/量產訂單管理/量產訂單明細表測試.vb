@@ -1,4 +1,4 @@
-''' <summary>量產訂單明細表：載入訂單、改尺碼重算數量與合計、REMARK 帶出送貨地址、存檔、列印到 Excel、由 FTP 匯入附件後刪除 FTP 檔、點選附件與圖片檢視、BUYER 套用到各筆。</summary>
+''' <summary>量產訂單明細表: load an order, change sizes to recompute quantities and totals, REMARK brings the delivery address, save, print to Excel, import attachments from the FTP then delete the FTP file, click attachments and view pictures, BUYER applied to all rows.</summary>
 <TestFixture>
 Public Class 量產訂單明細表測試
     Private 畫面 As 量產訂單明細表

@@ -1,4 +1,4 @@
-''' <summary>量產訂單輸入：新增訂單（抬頭＋每個勾選顏色一筆控制表與尺碼明細）、重新開啟修改存檔與改型體、刪除一筆；新增前的檢查。</summary>
+''' <summary>量產訂單輸入: add an order (header + one control row and size detail per checked color), reopen to edit and save and change style, delete a row; checks before adding.</summary>
 <TestFixture>
 Public Class 量產訂單輸入測試
     Private 畫面 As 量產訂單輸入
