@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 
-''' <summary>Operations shared by the screen tests: unique codes, clicking grid rows, calling controls' event methods, dropping files, steps inside a ShowDialog window, test pictures, the Excel stand-in's workbook.</summary>
+''' <summary>Operations shared by the screen tests: unique codes, clicking grid rows, calling controls' event methods, dropping files, steps inside a ShowDialog window, test pictures, the Excel stand-in's workbook, errors that reach the message loop.</summary>
 Public Module 畫面操作
     Public Function 唯一(前綴 As String) As String
         Return 前綴 & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
@@ -72,5 +72,22 @@ Public Module 畫面操作
     ''' <summary>The workbook the last print created in the Excel stand-in.</summary>
     Public Function 最新活頁簿() As Microsoft.Office.Interop.Excel.Workbook
         Return Microsoft.Office.Interop.Excel.Application.Instances.Last.Workbooks(1)
+    End Function
+
+    ''' <summary>Runs 步驟 and lets the message loop run a while; returns the errors that reached Application.ThreadException.</summary>
+    Public Function 訊息迴圈例外(步驟 As Action) As List(Of Exception)
+        Dim 例外 As New List(Of Exception)
+        Dim 記錄 As Threading.ThreadExceptionEventHandler = Sub(s, e) 例外.Add(e.Exception)
+        AddHandler Application.ThreadException, 記錄
+        Try
+            步驟()
+            For i = 1 To 20
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Next
+        Finally
+            RemoveHandler Application.ThreadException, 記錄
+        End Try
+        Return 例外
     End Function
 End Module

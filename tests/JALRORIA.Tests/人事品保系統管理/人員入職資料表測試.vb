@@ -27,8 +27,8 @@ Public Class 人員入職資料表測試
     <Test>
     Public Sub 以FTP照片建立人事資料後刪除FTP檔案()
         Dim 姓名 = 未建檔帳號()
-        Dim 檔 = 放入FTP(14, 唯一("p") & ".png", 圖檔())
         Dim f = 開啟()
+        Dim 檔 = 放入FTP(14, 唯一("p") & ".png", 圖檔())
         點選列(f.未建檔_dgv, "系統登入姓名", 姓名)
         f.姓名_tb.Text = "陳新人"
         拖放(f.檔案名稱_tb, 檔)
@@ -45,8 +45,8 @@ Public Class 人員入職資料表測試
     <Test>
     Public Sub 非圖片檔只刪除不建檔()
         Dim 姓名 = 未建檔帳號()
-        Dim 檔 = 放入FTP(14, 唯一("t") & ".txt", New Byte() {1, 2, 3})
         Dim f = 開啟()
+        Dim 檔 = 放入FTP(14, 唯一("t") & ".txt", New Byte() {1, 2, 3})
         點選列(f.未建檔_dgv, "系統登入姓名", 姓名)
         f.姓名_tb.Text = "文件"
         拖放(f.檔案名稱_tb, 檔)
@@ -60,8 +60,8 @@ Public Class 人員入職資料表測試
     Public Sub 更換照片後顯示新照片()
         Dim 姓名 = 唯一("換照")
         新員工(姓名)
-        Dim 檔 = 放入FTP(14, 唯一("p") & ".png", 圖檔(Color.Blue))
         Dim f = 開啟()
+        Dim 檔 = 放入FTP(14, 唯一("p") & ".png", 圖檔(Color.Blue))
         點選列(f.在職人員_dgv, "系統登入姓名", 姓名)
         拖放(f.檔案名稱_tb, 檔)
         f.人事資料圖片修改存檔_bt.PerformClick()
@@ -94,26 +94,16 @@ Public Class 人員入職資料表測試
         新員工(姓名)
         Dim 畫面 = Global.JALRORIA.My.MyProject.Forms.人員入職資料表
         Dim 載入 = 0, 視窗 = 0
-        Dim 例外 As New List(Of Exception)
-        Dim 記錄 As Threading.ThreadExceptionEventHandler = Sub(s, e) 例外.Add(e.Exception)
         AddHandler 畫面.Load, Sub() 載入 += 1
         AddHandler 畫面.HandleCreated, Sub() 視窗 += 1
-        AddHandler Application.ThreadException, 記錄
-        Try
-            Dim f = 開啟()
-            點選列(f.在職人員_dgv, "系統登入姓名", 姓名)
-            f.人員離職_bt.PerformClick()
-            Application.DoEvents()
-            Assert.IsTrue(f.GroupBox1.IsHandleCreated)
-            f.Close()
-            For i = 1 To 20
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Next
-            Assert.AreEqual({1, 1}, {載入, 視窗})
-            Assert.IsEmpty(例外)
-        Finally
-            RemoveHandler Application.ThreadException, 記錄
-        End Try
+        Assert.IsEmpty(訊息迴圈例外(Sub()
+                                  Dim f = 開啟()
+                                  點選列(f.在職人員_dgv, "系統登入姓名", 姓名)
+                                  f.人員離職_bt.PerformClick()
+                                  Application.DoEvents()
+                                  Assert.IsTrue(f.GroupBox1.IsHandleCreated)
+                                  f.Close()
+                              End Sub))
+        Assert.AreEqual({1, 1}, {載入, 視窗})
     End Sub
 End Class

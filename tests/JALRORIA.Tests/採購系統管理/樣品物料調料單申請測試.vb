@@ -110,24 +110,12 @@ Public Class 樣品物料調料單申請測試
         Dim 單號 = f.樣品物料調料單單號_tb.Text
         f.新增_bt.PerformClick()
         f.供應商編碼_cb.Text = 調料供應商("模具廠")
-        Dim 例外 As New List(Of Exception)
-        Dim 記錄 As Threading.ThreadExceptionEventHandler = Sub(s, e) 例外.Add(e.Exception)
-        AddHandler Application.ThreadException, 記錄
-        Try
-            f.明細_dgv.CurrentCell = f.明細_dgv.Rows(0).Cells("備註")
-            f.明細_dgv.BeginEdit(True)
-            f.明細_dgv.EditingControl.Text = "急件"
-            f.申請完成_bt.PerformClick()
-            For i = 1 To 10
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Next
-            Assert.IsEmpty(例外)
-            Assert.AreEqual("急件", 調料單明細(單號).Rows(0)("備註"))
-            Assert.AreEqual(0, f.明細_dgv.Rows.Count)
-            Assert.IsTrue(f.Visible)
-        Finally
-            RemoveHandler Application.ThreadException, 記錄
-        End Try
+        f.明細_dgv.CurrentCell = f.明細_dgv.Rows(0).Cells("備註")
+        f.明細_dgv.BeginEdit(True)
+        f.明細_dgv.EditingControl.Text = "急件"
+        Assert.IsEmpty(訊息迴圈例外(AddressOf f.申請完成_bt.PerformClick))
+        Assert.AreEqual("急件", 調料單明細(單號).Rows(0)("備註"))
+        Assert.AreEqual(0, f.明細_dgv.Rows.Count)
+        Assert.IsTrue(f.Visible)
     End Sub
 End Class

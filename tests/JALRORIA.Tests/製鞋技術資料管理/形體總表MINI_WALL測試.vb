@@ -108,19 +108,12 @@ Public Class 形體總表MINI_WALL測試
         測試環境.執行("INSERT INTO 楦頭規格控制表 (資料流水號, 楦頭編號, 楦頭名) VALUES (N'LE00000002', N'H5W-NOPIC', N'無圖楦')")
         測試環境.執行("INSERT INTO MINI_WALL_控制表 (MW編號, 季節, 品牌) VALUES (N'MW92000004', N'FW25', N'H5牆客')")
         測試環境.執行("INSERT INTO MINI_WALL_明細表 (MW編號, 楦頭編號, 製造, 選擇) VALUES (N'MW92000004', N'H5W-NOPIC', N'H5廠', 0)")
-        Dim 例外 As New List(Of Exception)
-        Dim 記錄 As Threading.ThreadExceptionEventHandler = Sub(s, e) 例外.Add(e.Exception)
-        AddHandler Application.ThreadException, 記錄
-        Try
-            開啟()
-            點選列(畫面.清單_dgv, "MW編號", "MW92000004")
-            畫面.楦頭清單_dgv.Refresh()
-            Application.DoEvents()
-            Assert.IsEmpty(例外)
-            Assert.That(欄值(畫面.楦頭清單_dgv, "楦頭編號"), [Is].EqualTo({"H5W-NOPIC"}))
-        Finally
-            RemoveHandler Application.ThreadException, 記錄
-        End Try
+        開啟()
+        Assert.IsEmpty(訊息迴圈例外(Sub()
+                                  點選列(畫面.清單_dgv, "MW編號", "MW92000004")
+                                  畫面.楦頭清單_dgv.Refresh()
+                              End Sub))
+        Assert.That(欄值(畫面.楦頭清單_dgv, "楦頭編號"), [Is].EqualTo({"H5W-NOPIC"}))
     End Sub
 
     <Test>
