@@ -3,8 +3,9 @@ Imports System.Runtime.ExceptionServices
 
 ''' <summary>Operations shared by the screen tests: unique codes, clicking grid rows, calling controls' event methods, dropping files, steps inside a ShowDialog window, test pictures, the Excel stand-in's workbook, errors that reach the message loop.</summary>
 Public Module 畫面操作
+    ''' <summary>The prefix and 8 random digits: the screens number by Val of the digits after a prefix, and hex letters (D, E) read as an exponent there.</summary>
     Public Function 唯一(前綴 As String) As String
-        Return 前綴 & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Return 前綴 & (BitConverter.ToUInt32(Guid.NewGuid.ToByteArray, 0) Mod 100000000UI).ToString("00000000")
     End Function
 
     ''' <summary>Clicks, as a user would, the grid row where 欄 equals 值; returns the row index.</summary>

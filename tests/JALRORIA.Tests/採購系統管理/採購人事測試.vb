@@ -56,11 +56,4 @@ Public MustInherit Class 採購人事測試
         測試環境.執行("INSERT INTO 樣品物料調料單明細 (調料單號, 項次, 名稱, 規格, 顏色, 單位, 數量, 單價, 備註) VALUES (@P1, N'01', N'鞋帶', N'', N'黑', N'雙', 4, 2.5, N''), (@P1, N'02', N'鞋墊', N'', N'', N'片', 1, 8, N'')", 單號)
         Return 單號
     End Function
-
-    ''' <summary>A signature of the system administrator; returns the picture serial.</summary>
-    Protected Shared Function 管理員簽名檔() As String
-        Dim 編號 = 唯一("SG")
-        測試環境.執行("INSERT INTO 簽名檔管理 (圖片流水號, 簽名檔人名, 簽名檔圖片) VALUES (@P1, N'系統管理員', @P2)", 編號, 圖檔())
-        Return 編號
-    End Function
 End Class

@@ -17,7 +17,7 @@ Public Class 樣品物料調料單核準測試
     <Test>
     Public Sub 選簽名檔產生驗證碼後核准_未選簽名時提示()
         Dim 單號 = 調料單("", 調料供應商("模具廠"))
-        Dim 簽 = 管理員簽名檔()
+        Dim 簽 = 簽名檔()
         Dim f = 開啟()
         點選列(f.清單_dgv, "調料單號", 單號)
         Assert.AreEqual(2, f.明細_dgv.Rows.Count)

@@ -33,7 +33,7 @@ Public Module 零用金資料
     End Function
 
     Public Function 簽名檔() As String
-        Dim 編號 = "SG9" & New Random().Next(1000000, 9999999)
+        Dim 編號 = 唯一("SG")
         測試環境.執行("INSERT INTO 簽名檔管理 (圖片流水號, 簽名檔人名, 簽名檔圖片) VALUES (@P1, N'系統管理員', @P2)", 編號, 圖檔())
         Return 編號
     End Function
