@@ -103,11 +103,6 @@ Public Class 形體總表MINI_WALL
 
     End Sub
 
-    ''' <summary>A last with no picture has DBNull in 楦頭圖片, which Mono cannot make an image of: show an empty picture cell.</summary>
-    Private Sub 楦頭清單_dgv_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles 楦頭清單_dgv.CellFormatting
-        If e.Value Is DBNull.Value AndAlso 楦頭清單_dgv.Columns(e.ColumnIndex).Name = "楦頭圖片" Then e.Value = Nothing : e.FormattingApplied = True
-    End Sub
-
     Private Sub Set_楦頭清單()
         資料完備的楦頭清單_dgv.DataSource = Nothing
         ds2.Clear()

@@ -10,4 +10,9 @@ Partial Class 形體總表MINI_WALL
             End If
         Next
     End Sub
+
+    ''' <summary>A row with no picture (LEFT JOIN) has DBNull in the picture column, which Mono's image cell cannot make an image of: an empty picture cell is shown.</summary>
+    Private Sub 空圖片(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles 楦頭清單_dgv.CellFormatting, 鞋樣素描圖清單_dgv.CellFormatting
+        If e.Value Is DBNull.Value AndAlso TypeOf CType(sender, DataGridView).Columns(e.ColumnIndex) Is DataGridViewImageColumn Then e.Value = Nothing : e.FormattingApplied = True
+    End Sub
 End Class
