@@ -61,6 +61,14 @@ Public Module 畫面操作
         錯誤?.Throw()
     End Sub
 
+    ''' <summary>Adds 項目 to a list through the 清單修改 box that 按鈕 opens (TextBox1, then Button2).</summary>
+    Public Sub 清單新增(按鈕 As Button, 項目 As String)
+        在對話中(Of 清單修改)(Sub() 按鈕.PerformClick(), Sub(清單)
+                                                   清單.TextBox1.Text = 項目
+                                                   清單.Button2.PerformClick()
+                                               End Sub)
+    End Sub
+
     ''' <summary>The bytes of a small PNG picture.</summary>
     Public Function 圖檔(Optional 顏色 As Color = Nothing) As Byte()
         Using 圖 As New Bitmap(4, 2), 串流 As New MemoryStream

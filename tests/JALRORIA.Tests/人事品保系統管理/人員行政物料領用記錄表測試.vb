@@ -70,10 +70,7 @@ Public Class 人員行政物料領用記錄表測試
     Public Sub 經清單修改新增行政物料()
         Dim 物料 = 唯一("新物")
         Dim f = 開啟()
-        在對話中(Of 清單修改)(Sub() f.清單修改_bt.PerformClick(), Sub(d)
-                                                             d.TextBox1.Text = 物料
-                                                             d.Button2.PerformClick()
-                                                         End Sub)
+        清單新增(f.清單修改_bt, 物料)
         Assert.That(f.選擇行政物料_cb.Items.Cast(Of Object).Select(Function(x) x.ToString), Has.Member(物料))
     End Sub
 End Class

@@ -103,19 +103,24 @@ Public Class 樣品報價控制表測試
         Assert.AreEqual({SO}, f.報價清單_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("SO").Value.ToString).ToArray)
     End Sub
 
-    <Test>
-    Public Sub 列印選取的報價到Excel()
-        Dim 流水號 As String = Nothing
-        Dim SO = 樣品單(流水號)
-        報價(SO, "01")
-        報價(SO, "02")
+    ''' <summary>Selects the quotation lines of SO on the screen and prints them (列印_樣品報價單 › Button11); returns the printed sheet.</summary>
+    Private Function 列印報價(SO As String) As Object
         Dim f = 開啟()
         f.報價清單_dgv.ClearSelection()
         For Each 列 In f.報價清單_dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells("SO").Value.ToString = SO)
             列.Cells(0).Selected = True
         Next
         在對話中(Of 列印_樣品報價單)(Sub() f.列印_bt.PerformClick(), Sub(p) p.Button11.PerformClick())
-        Dim 表 = 最新活頁簿().Worksheets(1)
+        Return 最新活頁簿().Worksheets(1)
+    End Function
+
+    <Test>
+    Public Sub 列印選取的報價到Excel()
+        Dim 流水號 As String = Nothing
+        Dim SO = 樣品單(流水號)
+        報價(SO, "01")
+        報價(SO, "02")
+        Dim 表 = 列印報價(SO)
         Assert.AreEqual({SO, "01", "02", "牛皮"}, {表.Cells(4, 8).Value, 表.Cells(4, 10).Value, 表.Cells(5, 10).Value, 表.Cells(4, 11).Value})
         Assert.IsNull(表.Cells(6, 8).Value)
     End Sub
@@ -128,13 +133,7 @@ Public Class 樣品報價控制表測試
         報價(SO, "02")
         ' The style has a design picture, so the print pastes it and then bolds the selection.
         測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 類別, 圖片) VALUES (@P1, N'ST-1', N'跑鞋', N'設計圖', @P2)", SO & "C", 圖檔())
-        Dim f = 開啟()
-        f.報價清單_dgv.ClearSelection()
-        For Each 列 In f.報價清單_dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells("SO").Value.ToString = SO)
-            列.Cells(0).Selected = True
-        Next
-        在對話中(Of 列印_樣品報價單)(Sub() f.列印_bt.PerformClick(), Sub(p) p.Button11.PerformClick())
-        Dim 表 = 最新活頁簿().Worksheets(1)
+        Dim 表 = 列印報價(SO)
         Assert.AreEqual(1, 表.Pictures.Count)
         Assert.AreEqual({"01", "02"}, {表.Cells(4, 10).Value, 表.Cells(5, 10).Value})
         Assert.Contains("列印完成", 對話框.訊息)

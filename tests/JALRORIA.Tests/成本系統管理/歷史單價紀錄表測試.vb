@@ -141,10 +141,7 @@ Public Class 歷史單價紀錄表測試
     Public Sub 經清單修改新增工廠後重新載入工廠清單()
         Dim 工廠 = 唯一("廠")
         Dim f = 開啟()
-        在對話中(Of 清單修改)(Sub() f.新增工廠清單_bt.PerformClick(), Sub(d)
-                                                                   d.TextBox1.Text = 工廠
-                                                                   d.Button2.PerformClick()
-                                                               End Sub)
+        清單新增(f.新增工廠清單_bt, 工廠)
         Assert.That(f.工廠_cb.Items.Cast(Of Object).Select(Function(o) o.ToString), Has.Member(工廠))
         Assert.IsFalse(工廠清單修改)
     End Sub

@@ -104,10 +104,7 @@ Public Class 供應商管理_製鞋樣品測試
     Public Sub 廠商類別清單修改後下拉清單更新()
         Dim 類別 = 唯一("類")
         Dim f = 開啟()
-        在對話中(Of 清單修改)(Sub() f.廠商類別清單_bt.PerformClick(), Sub(d)
-                                                                  d.TextBox1.Text = 類別
-                                                                  d.Button2.PerformClick()
-                                                              End Sub)
+        清單新增(f.廠商類別清單_bt, 類別)
         Assert.That(f.廠商類別_cb.Items.Cast(Of Object).Select(Function(x) x.ToString), Has.Member(類別))
     End Sub
 End Class

@@ -119,11 +119,7 @@ Public Class 形體總表MINI_WALL測試
     <Test>
     Public Sub 編輯季節清單()
         開啟()
-        在對話中(Of 清單修改)(Sub() 畫面.新增季節清單_bt.PerformClick(),
-                          Sub(清單)
-                              清單.TextBox1.Text = "H5季"
-                              清單.Button2.PerformClick()
-                          End Sub)
+        清單新增(畫面.新增季節清單_bt, "H5季")
         Assert.That(畫面.季節_cb.Items.Contains("H5季"), [Is].True)
         Assert.That(季節清單修改, [Is].False)
     End Sub

@@ -193,11 +193,7 @@ Public Class 楦頭規格表測試
     Public Sub 編號新增修改楦頭縮寫清單()
         開啟()
         畫面.新增楦頭規格表_bt.PerformClick()
-        在對話中(Of 清單修改)(Sub() 畫面.編號新增_bt.PerformClick(),
-                          Sub(清單)
-                              清單.TextBox1.Text = "HZ"
-                              清單.Button2.PerformClick()
-                          End Sub)
+        清單新增(畫面.編號新增_bt, "HZ")
         Assert.That(測試環境.查詢("SELECT 縮寫 FROM 楦頭縮寫管理 WHERE 縮寫 = N'HZ'").Rows.Count, [Is].EqualTo(1))
         Assert.That(畫面.客戶編碼_cb.Items.Contains("HZ"), [Is].True)
         Assert.That(楦頭編碼修改, [Is].False)

@@ -120,16 +120,8 @@ Public Class 模具開發控制表測試
     <Test>
     Public Sub 編輯結構與材質清單()
         開啟()
-        在對話中(Of 清單修改)(Sub() 畫面.新增結構清單_bt.PerformClick(),
-                          Sub(清單)
-                              清單.TextBox1.Text = "H5結構"
-                              清單.Button2.PerformClick()
-                          End Sub)
-        在對話中(Of 清單修改)(Sub() 畫面.新增材質清單_bt.PerformClick(),
-                          Sub(清單)
-                              清單.TextBox1.Text = "H5材質"
-                              清單.Button2.PerformClick()
-                          End Sub)
+        清單新增(畫面.新增結構清單_bt, "H5結構")
+        清單新增(畫面.新增材質清單_bt, "H5材質")
         Assert.That(畫面.結構_cb.Items.Contains("H5結構") And 畫面.材質_cb.Items.Contains("H5材質"), [Is].True)
         Assert.That(模具用結構 Or 模具用材質, [Is].False)
     End Sub
