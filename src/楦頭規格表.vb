@@ -386,6 +386,7 @@ Partial Public Class 楦頭規格表
         ElseIf sender Is 開啟鞋型圖片導入分頁1_bt Then
             分頁 = 鞋型圖片導入資料庫
         End If
+        分頁.MdiParent = JALRORIA
         分頁.Show()
         分頁.BringToFront()
     End Sub

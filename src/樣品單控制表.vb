@@ -378,6 +378,7 @@ Partial Public Class 樣品單控制表
         Call SQL_新增樣品訂單控制表()
         conn.Close()
         Call 複製明細()
+        Call 編輯狀態(False)
         ' PA is shared by the routines above; Set_清單 reads it as the search word, so it is cleared first.
         PA = ""
         Call Set_清單()
@@ -406,6 +407,7 @@ Partial Public Class 樣品單控制表
         conn.Close()
         版次_tb.Text = 新版次
         Call 複製明細()
+        Call 編輯狀態(False)
         PA = ""
         Call Set_清單()
         Call Set_明細()

@@ -323,15 +323,15 @@ GO
 CREATE TABLE dbo.MINI_WALL_明細表 (
     MW編號 nvarchar(20) NULL,
     楦頭編號 nvarchar(50) NULL,
-    製造 nvarchar(50) NULL,
-    選擇 bit NULL
+    製造 nvarchar(50) NULL DEFAULT '',
+    選擇 bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE dbo.MINI_WALL_草圖明細 (
     MW編號 nvarchar(20) NULL,
     楦頭編號 nvarchar(50) NULL,
     鞋樣素描圖編號 nvarchar(20) NULL,
-    選擇 bit NULL
+    選擇 bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE dbo.METOO選擇按鈕 (

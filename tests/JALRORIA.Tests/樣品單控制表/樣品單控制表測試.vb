@@ -102,6 +102,24 @@ Public Class 樣品單控制表測試
         Assert.That(筆數("SELECT p.部件 FROM 樣品訂單部件表 p JOIN 樣品訂單清單 l ON p.流水號 = l.流水號 WHERE p.SO = @P1 AND l.SO = @P1", 新單), [Is].EqualTo(4))
     End Sub
 
+    ''' <summary>A copy made in 修改模式 (a line cell being edited) leaves the edit state; its lines show as saved and a later edit is stored.</summary>
+    <Test>
+    Public Sub 修改模式中複製新增後可再修改項次()
+        Dim SO = 準備樣品單()
+        開啟並選(SO)
+        f.修改模式_bt.PerformClick()
+        f.明細2_dgv.CurrentCell = f.明細2_dgv.Rows(0).Cells("數量")
+        f.明細2_dgv.Focus()
+        f.複製新增_bt.PerformClick()
+        Dim 新單 = f.SO_tb.Text
+        Assert.That(欄值(f.明細2_dgv, "項次"), [Is].EqualTo({"01", "02"}))
+        Assert.That(f.存檔_bt.Enabled Or f.Timer1.Enabled, [Is].False)
+        f.修改模式_bt.PerformClick()
+        f.明細2_dgv.Rows(0).Cells("數量").Value = 5
+        f.存檔_bt.PerformClick()
+        Assert.That(CDec(測試環境.查詢("SELECT 數量 FROM 樣品訂單清單 WHERE SO = @P1 AND 項次 = N'01'", 新單).Rows(0)(0)), [Is].EqualTo(5D))
+    End Sub
+
     <Test>
     Public Sub 改版產生下一版次()
         Dim SO = 準備樣品單()

@@ -36,8 +36,9 @@ Public Class 形體總表MINI_WALL測試
         Return 測試環境.查詢(SQL, 編號).Rows.Count
     End Function
 
+    ''' <summary>A last and sketches just added (no 製造 or 選擇 given) can be saved at once, as the schema's defaults.</summary>
     <Test>
-    Public Sub 建立MINIWALL並加入勾選的楦頭與素描()
+    Public Sub 建立MINIWALL並加入勾選的楦頭與素描後存檔()
         開啟()
         畫面.季節_cb.SelectedItem = "FW25"
         畫面.品牌_cb.SelectedItem = "H5牆客"
@@ -51,6 +52,10 @@ Public Class 形體總表MINI_WALL測試
         Assert.That(筆數("SELECT 1 FROM MINI_WALL_明細表 WHERE MW編號 = @P1 AND 楦頭編號 = N'H5W-LAST'", 編號), [Is].EqualTo(1))
         Assert.That(筆數("SELECT 1 FROM MINI_WALL_草圖明細 WHERE MW編號 = @P1", 編號), [Is].EqualTo(2))
         Assert.That(畫面.楦頭清單_dgv.Rows.Count, [Is].EqualTo(1))
+        畫面.楦頭存檔_bt.PerformClick()
+        畫面.鞋樣素描存檔_bt.PerformClick()
+        Assert.That(測試環境.查詢("SELECT 製造, 選擇 FROM MINI_WALL_明細表 WHERE MW編號 = @P1", 編號).Rows(0).ItemArray, [Is].EqualTo({"", False}))
+        Assert.That(筆數("SELECT 1 FROM MINI_WALL_草圖明細 WHERE MW編號 = @P1 AND 選擇 = 0", 編號), [Is].EqualTo(2))
     End Sub
 
     <Test>

@@ -177,16 +177,23 @@ Public Class 楦頭規格表測試
         Assert.That(畫面.ComboBox1.Items.Contains("ML001"), [Is].False)
     End Sub
 
+    ''' <summary>Each button opens its screen as a child of the main window: one window and one Load.</summary>
     <Test>
     Public Sub 開啟四個圖片分頁()
         開啟()
         Dim 按鈕們 = {畫面.開啟楦頭圖片導入分頁_bt, 畫面.開啟楦頭圖片資料庫_bt, 畫面.開啟鞋型圖片導入分頁1_bt, 畫面.開啟鞋型圖片資料庫_bt}
         Dim 表單 = Global.JALRORIA.My.MyProject.Forms
-        Dim 分頁們 As Func(Of Form)() = {Function() 表單.楦頭圖片導入資料庫, Function() 表單.楦頭圖片資料庫, Function() 表單.鞋型圖片導入資料庫, Function() 表單.鞋型圖片資料庫}
+        Dim 分頁們 As Form() = {表單.楦頭圖片導入資料庫, 表單.楦頭圖片資料庫, 表單.鞋型圖片導入資料庫, 表單.鞋型圖片資料庫}
+        Dim 次數 = 0
+        For Each 分頁 In 分頁們
+            AddHandler 分頁.Load, Sub() 次數 += 1
+            AddHandler 分頁.HandleCreated, Sub() 次數 += 1
+        Next
         For i = 0 To 3
             按鈕們(i).PerformClick()
-            Assert.That(分頁們(i)().Visible, [Is].True)
+            Assert.That(分頁們(i).Visible And 分頁們(i).MdiParent Is 登入.管理員(), [Is].True)
         Next
+        Assert.That(次數, [Is].EqualTo(8))
     End Sub
 
     <Test>
