@@ -371,6 +371,15 @@ Partial Public Class 樣品單控制表
         Next
     End Sub
 
+    ''' <summary>After save, copy, revision or delete: leaves the edit state and reloads the order list and the lines.</summary>
+    Private Sub 已存檔重新載入()
+        Call 編輯狀態(False)
+        ' PA is shared by the SQL routines; Set_清單 reads it as the search word, so it is cleared first.
+        PA = ""
+        Call Set_清單()
+        Call Set_明細()
+    End Sub
+
     Private Sub 複製新增_bt_Click(sender As Object, e As EventArgs) Handles 複製新增_bt.Click
         If 未選樣品單() OrElse 必填欄空白() Then Exit Sub
         Call 新SO準備()
@@ -378,11 +387,7 @@ Partial Public Class 樣品單控制表
         Call SQL_新增樣品訂單控制表()
         conn.Close()
         Call 複製明細()
-        Call 編輯狀態(False)
-        ' PA is shared by the routines above; Set_清單 reads it as the search word, so it is cleared first.
-        PA = ""
-        Call Set_清單()
-        Call Set_明細()
+        Call 已存檔重新載入()
         MsgBox("複製新增完成，新單號 " & SO_tb.Text)
     End Sub
 
@@ -407,10 +412,7 @@ Partial Public Class 樣品單控制表
         conn.Close()
         版次_tb.Text = 新版次
         Call 複製明細()
-        Call 編輯狀態(False)
-        PA = ""
-        Call Set_清單()
-        Call Set_明細()
+        Call 已存檔重新載入()
         MsgBox("改版完成，新版次 " & 新版次)
     End Sub
 
@@ -469,10 +471,7 @@ Partial Public Class 樣品單控制表
             Next
         End If
         新增文件 = False
-        Call 編輯狀態(False)
-        PA = ""
-        Call Set_清單()
-        Call Set_明細()
+        Call 已存檔重新載入()
         MsgBox("存檔完成")
     End Sub
 
@@ -486,9 +485,7 @@ Partial Public Class 樣品單控制表
         Call SQL_刪除樣品訂單控制表()
         conn.Close()
         Call 清空表頭()
-        PA = ""
-        Call Set_清單()
-        Call Set_明細()
+        Call 已存檔重新載入()
         MsgBox("刪除完成")
     End Sub
 
