@@ -101,7 +101,6 @@ Public Class CXL訂單紀錄表
 
     Private Sub DataGridView1_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 主表單_dgv.RowPostPaint
 
-        Dim Pen_line As New Pen(Color.Blue, 2)
         ' The last row has no next row to compare against. Because AllowUserToAddRows is False,
         ' this last row is a data row.
         If e.RowIndex = 主表單_dgv.Rows.Count - 1 Then
@@ -117,7 +116,9 @@ Public Class CXL訂單紀錄表
             ' Subtracting the scroll offset makes the line end at the visible right edge of the
             ' columns.
             Dim X2 As Integer = X1 + 主表單_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 主表單_dgv.HorizontalScrollingOffset 'end X point 
-            e.Graphics.DrawLine(Pen_line, X1, Y, X2, Y)
+            Using Pen_line As New Pen(Color.Blue, 2)
+                e.Graphics.DrawLine(Pen_line, X1, Y, X2, Y)
+            End Using
 
         Else
         End If
