@@ -373,12 +373,12 @@ Public Class 形體總表MINI_WALL
             MiniWall編號_tb.Text = "MW0000" & AA
         ElseIf AA > 9999 And AA < 100000 Then
             MiniWall編號_tb.Text = "MW000" & AA
-        ElseIf AA > 99999 And AA < 100000 Then
+        ElseIf AA > 99999 And AA < 1000000 Then
             MiniWall編號_tb.Text = "MW00" & AA
-        ElseIf AA > 999999 And AA < 1000000 Then
+        ElseIf AA > 999999 And AA < 10000000 Then
             MiniWall編號_tb.Text = "MW0" & AA
         ElseIf AA > 9999999 Then
-            MiniWall編號_tb.Text = "MW" & AA + 1
+            MiniWall編號_tb.Text = "MW" & AA
         End If
 
         SQL_製鞋系統管理.SQL_新增MINI_WALL_控制表()
@@ -870,7 +870,7 @@ Public Class 形體總表MINI_WALL
             位置1 = "CB6"
             位置3 = "CC"
         ElseIf N2 = 80 Then
-            位置1 = "DD6"
+            位置1 = "CD6"
             位置3 = "CE"
         End If
 
