@@ -124,7 +124,7 @@ Public Class METOO專用PAGE導入
     End Sub
 
     Private Sub DataGridView2_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 表單2_dgv.RowPostPaint
-        Dim myPen As Pen = New Pen(System.Drawing.Color.Blue, 2)
+        Using myPen As Pen = New Pen(System.Drawing.Color.Blue, 2)
         ' The last row has no next row to compare with.
         If e.RowIndex = 表單2_dgv.Rows.Count - 1 Then
             Return
@@ -141,10 +141,11 @@ Public Class METOO專用PAGE導入
             e.Graphics.DrawLine(myPen, startX, startY, endX, endY)
         Else
         End If
+        End Using
     End Sub
 
     Private Sub DataGridView3_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 表單3_dgv.RowPostPaint
-        Dim myPen As Pen = New Pen(System.Drawing.Color.Blue, 2)
+        Using myPen As Pen = New Pen(System.Drawing.Color.Blue, 2)
         If e.RowIndex = 表單3_dgv.Rows.Count - 1 Then
             Return
         End If
@@ -156,6 +157,7 @@ Public Class METOO專用PAGE導入
             e.Graphics.DrawLine(myPen, startX, startY, endX, endY)
         Else
         End If
+        End Using
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles EXCEL導入_bt.Click
@@ -165,9 +167,11 @@ Public Class METOO專用PAGE導入
         End If
 
 
-        ' If the dialog is cancelled, file_name keeps its previous value.
+        ' If the dialog is cancelled, the import stops.
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             file_name = OpenFileDialog1.FileName
+        Else
+            Exit Sub
         End If
 
         ' A file counts as already imported if any row is returned for it. The stored 檔案名稱 is the
@@ -180,6 +184,9 @@ Public Class METOO專用PAGE導入
             conn.Close()
 
 
+            If xlApp IsNot Nothing Then
+                xlApp.Quit()
+            End If
             xlApp = CreateObject("Excel.Application")
             ' Alerts are turned off so Excel prompts do not stop the import while the workbook is
             ' open.
@@ -192,9 +199,9 @@ Public Class METOO專用PAGE導入
                 Dim s As Object = xlBook.Sheets(x)
 
                 If Microsoft.VisualBasic.Left(s.Name, 4) = "PAGE" Then
-                    ' xlApp.Worksheets refers to the active workbook, which is the one just
+                    ' s is the sheet of the workbook just
                     ' opened.
-                    xlSheet = xlApp.Worksheets(x)
+                    xlSheet = s
                     xlSheet.Activate()
                     顏色數量 = 0
                     ' Columns 3 to 10 hold up to eight colours, with each colour's name in row 29.
@@ -369,7 +376,9 @@ Public Class METOO專用PAGE導入
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles EXCEL顯示_bt.Click
         ' xlApp is set only by an import and is cleared by 存檔_bt.
-        xlApp.Visible = True
+        If xlApp IsNot Nothing Then
+            xlApp.Visible = True
+        End If
     End Sub
 
     ''' <summary>
@@ -385,8 +394,10 @@ Public Class METOO專用PAGE導入
         表單3_dgv.DataSource = Nothing
         ds2.Clear()
 
-        xlApp.Visible = True
-        xlApp.Quit()
-        xlApp = Nothing
+        If xlApp IsNot Nothing Then
+            xlApp.Visible = True
+            xlApp.Quit()
+            xlApp = Nothing
+        End If
     End Sub
 End Class
