@@ -171,7 +171,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE 部件大項分類" &
             " SET 部件類別 = N'" & SqlText(PA) &
-            "' WHERE 部件類別 LIKE N'" & SqlText(系統編碼規則_1.部件大項分類大項_tb.Text) & "'"
+            "' WHERE 部件類別 = N'" & SqlText(系統編碼規則_1.部件大項分類大項_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -197,7 +197,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE 貼標對應名稱清單" &
             " SET 貼標對應名稱 = N'" & SqlText(PA) &
-            "' WHERE 貼標對應名稱 LIKE N'" & SqlText(系統編碼規則_1.貼標對應名稱清單_tb.Text) & "'"
+            "' WHERE 貼標對應名稱 = N'" & SqlText(系統編碼規則_1.貼標對應名稱清單_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -223,7 +223,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE 年份清單" &
             " SET 年份 = N'" & SqlText(PA) &
-            "' WHERE 年份 LIKE N'" & SqlText(系統編碼規則_1.報表及對帳單年份_tb.Text) & "'"
+            "' WHERE 年份 = N'" & SqlText(系統編碼規則_1.報表及對帳單年份_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -243,7 +243,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE METOO部門清單" &
             " SET 部門 = N'" & SqlText(PA) &
-            "' WHERE 部門 LIKE N'" & SqlText(系統編碼規則_1.部門清單管理_tb.Text) & "'"
+            "' WHERE 部門 = N'" & SqlText(系統編碼規則_1.部門清單管理_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -269,7 +269,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE METOO職稱清單" &
             " SET 職稱 = N'" & SqlText(PA) &
-            "' WHERE 職稱 LIKE N'" & SqlText(系統編碼規則_1.職稱清單管理_tb.Text) & "'"
+            "' WHERE 職稱 = N'" & SqlText(系統編碼規則_1.職稱清單管理_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -289,7 +289,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE METOO請假類別" &
             " SET 請假類別 = N'" & SqlText(PA) &
-            "' WHERE 請假類別 LIKE N'" & SqlText(系統編碼規則_1.請假類別管理_tb.Text) & "'"
+            "' WHERE 請假類別 = N'" & SqlText(系統編碼規則_1.請假類別管理_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -315,7 +315,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE 廠商類別" &
             " SET 廠商類別 = N'" & SqlText(PA) &
-            "' WHERE 廠商類別 LIKE N'" & SqlText(系統編碼規則_1.廠商類別管理類別_tb.Text) & "'"
+            "' WHERE 廠商類別 = N'" & SqlText(系統編碼規則_1.廠商類別管理類別_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -341,7 +341,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE 模具開發用結構清單" &
             " SET 結構 = N'" & SqlText(PA) &
-            "' WHERE 結構 LIKE N'" & SqlText(系統編碼規則_1.模具開發用結構_tb.Text) & "'"
+            "' WHERE 結構 = N'" & SqlText(系統編碼規則_1.模具開發用結構_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -368,7 +368,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE 模具開發用材質清單" &
             " SET 材質 = N'" & SqlText(PA) &
-            "' WHERE 材質 LIKE N'" & SqlText(系統編碼規則_1.模具開發用材質_tb.Text) & "'"
+            "' WHERE 材質 = N'" & SqlText(系統編碼規則_1.模具開發用材質_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -394,7 +394,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE 楦頭縮寫管理" &
             " SET 縮寫 = N'" & SqlText(PA) &
-            "' WHERE 縮寫 LIKE N'" & SqlText(系統編碼規則_1.楦頭縮寫管理_tb.Text) & "'"
+            "' WHERE 縮寫 = N'" & SqlText(系統編碼規則_1.楦頭縮寫管理_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -420,7 +420,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE 客戶控制表" &
             " SET 客戶簡稱 = N'" & SqlText(PA) &
-            "' WHERE 客戶簡稱 LIKE N'" & SqlText(系統編碼規則_1.客戶_tb.Text) & "'"
+            "' WHERE 客戶簡稱 = N'" & SqlText(系統編碼規則_1.客戶_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
@@ -447,7 +447,7 @@ Partial Module SQL_基本資料管理
         ConnOpen()
         SQL1 = "UPDATE MTTOOCUST清單" &
             " SET CUST = N'" & SqlText(PA) &
-            "' WHERE CUST LIKE N'" & SqlText(系統編碼規則_1.品牌清單_tb.Text) & "'"
+            "' WHERE CUST = N'" & SqlText(系統編碼規則_1.品牌清單_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
