@@ -2,12 +2,15 @@ Module SQL_連線狀態模組
     Private BgWorker1 As New System.ComponentModel.BackgroundWorker
     Private bConnect As Boolean
     Private ServerIP As String
+    Private ConnTimeout As Integer
 
     Public Function ConnectTest(ByVal varServerIP As String, Optional ByVal varTimeout As Decimal = 3) As Boolean
+        RemoveHandler BgWorker1.DoWork, AddressOf BgWorker1_DoWork
         AddHandler BgWorker1.DoWork, AddressOf BgWorker1_DoWork
-        If BgWorker1.CancellationPending Then
+        If BgWorker1.IsBusy Then
             '存在
             BgWorker1.CancelAsync()
+            Return False
         End If
         Try
             ' Nothing also compares equal to an empty string here, so both return False without
@@ -19,6 +22,7 @@ Module SQL_連線狀態模組
                 If varTimeout <= 0 Then '確認逾時時間，若沒輸入則訂成三秒
                     varTimeout = 3
                 End If
+                ConnTimeout = CInt(Math.Ceiling(varTimeout))
                 Dim i As Integer, Loop_Int As Integer
                 ' Timeout in seconds becomes 100 ms polls, truncated: 3 gives 30 polls, 0.25 gives
                 ' 2.
@@ -47,13 +51,12 @@ Module SQL_連線狀態模組
     End Sub
     Private Function ConnectMSSQLServer() As Boolean
         Dim conn As New SqlClient.SqlConnection
-        conn.ConnectionString = "Data Source=" & ServerIP & ";Initial Catalog=" & "BRINOMEX-MES-SYS" & ";Persist Security Info=True;User ID=<SQL_USER>;Password=<SQL_PASSWORD_TEST>;Max pool size = 200;Connection Timeout=0"
+        conn.ConnectionString = "Data Source=" & ServerIP & ";Initial Catalog=" & "BRINOMEX-MES-SYS" & ";Persist Security Info=True;User ID=<SQL_USER>;Password=<SQL_PASSWORD_TEST>;Max pool size = 200;Connection Timeout=" & ConnTimeout
         Try
             conn.Open()
+            bConnect = True
             conn.Close()
         Catch ex As Exception
-        Finally
-            bConnect = True
         End Try
     End Function
 End Module
