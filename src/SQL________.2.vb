@@ -183,7 +183,7 @@ Module SQL_品保系統
         ' literal.
         SQL1 = "INSERT INTO 驗貨報告圖庫 (客戶訂單號, 型體名稱, 驗貨報告編號, 操作人, 驗貨報告) SELECT '" & SqlText(驗貨報告圖片導入資料庫.客戶訂單號_tb.Text) & "'," & vbCrLf &
                                           "                                          '" & SqlText(驗貨報告圖片導入資料庫.型體名稱_tb.Text) & "','" & SqlText(驗貨報告圖片導入資料庫.TextBox3.Text) & "','" & SqlText(gUserName) & "', " & vbCrLf &
-                "                BULKCOLUMN FROM OPENROWSET ( BULK '" & SqlText(FTP實體位置 & AA(13) & "\" & 驗貨報告圖片導入資料庫.檔案名稱_tb.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                "                BULKCOLUMN FROM OPENROWSET ( BULK '" & SqlText(FTP實體位置 & AA(13) & "\" & System.IO.Path.GetFileName(驗貨報告圖片導入資料庫.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         SQL_Module.CmdSet_For_dr()
     End Sub
 
@@ -267,7 +267,7 @@ Module SQL_品保系統
         SQL_Module.ConnOpen_工程圖庫SQL()
         ' The OPENROWSET source is a single row, so every row whose 驗貨報告編號 equals the text box
         ' value gets the same file contents.
-        SQL1 = "UPDATE 驗貨報告圖庫 SET  驗貨報告 = BULKCOLUMN FROM OPENROWSET ( BULK '" & SqlText(FTP實體位置 & AA(13) & "\" & 驗貨報告資料庫.檔案名稱_tb.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE WHERE (驗貨報告編號 = '" & SqlText(驗貨報告資料庫.驗貨報告編號_tb.Text) & "')"
+        SQL1 = "UPDATE 驗貨報告圖庫 SET  驗貨報告 = BULKCOLUMN FROM OPENROWSET ( BULK '" & SqlText(FTP實體位置 & AA(13) & "\" & System.IO.Path.GetFileName(驗貨報告資料庫.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE WHERE (驗貨報告編號 = '" & SqlText(驗貨報告資料庫.驗貨報告編號_tb.Text) & "')"
         SQL_Module.CmdSet_For_dr()
     End Sub
     Friend Sub SQL_驗貨報告大圖()
