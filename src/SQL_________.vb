@@ -519,9 +519,9 @@ Module SQL_量產訂單管理系統
     Friend Sub SQL_森康列印清單()
         ConnOpen()
         ' Rows are found by six field values, not by 資料流水號, so every row matching all six is
-        ' updated. 訂單數量 is compared without quotes, so PA19 must be a number as text; an empty
-        ' PA19 leaves "訂單數量 = )" and the statement fails.
-        SQL1 = "UPDATE 訂單控制表 Set LEATHER = N'" & SqlStr(PA) & "', LEA_Note = N'" & SqlStr(PA1) & "', 面料 = N'" & SqlStr(PA2) & "', 副料 = N'" & SqlStr(PA3) & "', 中底 = N'" & SqlStr(PA4) & "', 鞋墊 = N'" & SqlStr(PA5) & "', 大底 = N'" & SqlStr(PA6) & "', 跟 = N'" & SqlStr(PA7) & "', 包裝確認時間 = N'" & SqlStr(PA8) & "', 裁斷時間 = N'" & SqlStr(PA9) & "', 針車時間 = N'" & SqlStr(PA10) & "', 成型時間 = N'" & SqlStr(PA11) & "', 驗貨時間 = N'" & SqlStr(PA12) & "', 工廠進度表備註1 = N'" & SqlStr(PA13) & "', 工廠進度表備註2 = N'" & SqlStr(PA14) & "' WHERE (客戶訂單號 LIKE N'" & SqlStr(PA15) & "') AND (GOODBOX LIKE N'" & SqlStr(PA16) & "') AND (APMA確認 LIKE N'" & SqlStr(PA17) & "') AND (TVW LIKE N'" & SqlStr(PA18) & "') AND (訂單數量 = " & SqlStr(PA19) & ")  AND (型體號碼 LIKE N'" & SqlStr(PA20) & "')"
+        ' updated. 訂單數量 is compared with a quoted value, so PA19 must be a number as text, or
+        ' the comparison fails.
+        SQL1 = "UPDATE 訂單控制表 Set LEATHER = N'" & SqlStr(PA) & "', LEA_Note = N'" & SqlStr(PA1) & "', 面料 = N'" & SqlStr(PA2) & "', 副料 = N'" & SqlStr(PA3) & "', 中底 = N'" & SqlStr(PA4) & "', 鞋墊 = N'" & SqlStr(PA5) & "', 大底 = N'" & SqlStr(PA6) & "', 跟 = N'" & SqlStr(PA7) & "', 包裝確認時間 = N'" & SqlStr(PA8) & "', 裁斷時間 = N'" & SqlStr(PA9) & "', 針車時間 = N'" & SqlStr(PA10) & "', 成型時間 = N'" & SqlStr(PA11) & "', 驗貨時間 = N'" & SqlStr(PA12) & "', 工廠進度表備註1 = N'" & SqlStr(PA13) & "', 工廠進度表備註2 = N'" & SqlStr(PA14) & "' WHERE (客戶訂單號 LIKE N'" & SqlStr(PA15) & "') AND (GOODBOX LIKE N'" & SqlStr(PA16) & "') AND (APMA確認 LIKE N'" & SqlStr(PA17) & "') AND (TVW LIKE N'" & SqlStr(PA18) & "') AND (訂單數量 = N'" & SqlStr(PA19) & "')  AND (型體號碼 LIKE N'" & SqlStr(PA20) & "')"
 
         CmdSet_For_dr()
     End Sub
@@ -531,7 +531,7 @@ Module SQL_量產訂單管理系統
         ' This uses the same six-field match as SQL_森康列印清單, taking the values from PA23 to PA28.
         SQL1 = "UPDATE 訂單控制表 Set 材質 = N'" & SqlStr(PA21) & "', 東莞業務備註 = N'" & SqlStr(PA22) & "'
                         WHERE (客戶訂單號 LIKE N'" & SqlStr(PA23) & "') AND (GOODBOX LIKE N'" & SqlStr(PA24) & "') AND (APMA確認 LIKE N'" & SqlStr(PA25) & "') AND 
-                              (TVW LIKE N'" & SqlStr(PA26) & "') AND (訂單數量 = " & SqlStr(PA27) & ")  AND (型體號碼 LIKE N'" & SqlStr(PA28) & "')"
+                              (TVW LIKE N'" & SqlStr(PA26) & "') AND (訂單數量 = N'" & SqlStr(PA27) & "')  AND (型體號碼 LIKE N'" & SqlStr(PA28) & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -539,19 +539,19 @@ Module SQL_量產訂單管理系統
         ConnOpen()
 
         If PA = "" Then
-            ' TOP(500) applies only when there is no search, and the order is ascending, so it
-            ' keeps the 500 lowest 訂單流水號. The search branch adds no %, so a column must match PA
+            ' TOP(500) applies only when there is no search, and the order is descending, so it
+            ' keeps the 500 highest 訂單流水號. The search branch adds no %, so a column must match PA
             ' as a whole.
             SQL1 = "SELECT TOP(500) 訂單流水號, 年份季度, 客戶訂單號, 型體號碼, GOODBOX AS 型體名稱, APMA確認 AS 顏色, TVW AS 楦型, 訂單數量, 客戶交期 AS 交期開始, 客戶交期1 AS 交期結束, 單價, 總金額, 備註, 生產工廠, 
-                       訂單種類, BUYER, CFMSPEC AS 訂單種類, CFMSAMPLE, TRIAL1, TRIAL2, TRIAL3, TRIAL4, 包裝確認時間, 貼標時間, 裁斷時間, 針車時間, 成型時間, 驗貨時間, 實際離廠日, 資料流水號, 明細建檔, LEATHER, LEA_Note, 
+                       訂單種類, BUYER, CFMSPEC AS 訂單屬性, CFMSAMPLE, TRIAL1, TRIAL2, TRIAL3, TRIAL4, 包裝確認時間, 貼標時間, 裁斷時間, 針車時間, 成型時間, 驗貨時間, 實際離廠日, 資料流水號, 明細建檔, LEATHER, LEA_Note, 
                        CXL, CXLTime, 出貨數量, PO_S_Date, Requested_XF, Confirm_XF, Revised_XF, Special_Packaging, Remarks, 出貨地, 楦頭號, 材質, 長期試穿, 面料, 副料, 中底, 鞋墊, 大底, 跟, 工廠進度表備註1, 
                        七號模具, 工廠進度表備註2, 國標測試, 客戶包裝確認, 東莞業務備註, 驗貨報告圖片
                     FROM 訂單控制表  
                     WHERE  CXL = '1'
-                    ORDER BY 訂單流水號, 型體號碼, APMA確認, TVW"
+                    ORDER BY 訂單流水號 DESC, 型體號碼, APMA確認, TVW"
         Else
             SQL1 = "SELECT 訂單流水號, 年份季度, 客戶訂單號, 型體號碼, GOODBOX AS 型體名稱, APMA確認 AS 顏色, TVW AS 楦型, 訂單數量, 客戶交期 AS 交期開始, 客戶交期1 AS 交期結束, 單價, 總金額, 備註, 生產工廠, 
-                       訂單種類, BUYER, CFMSPEC AS 訂單種類, CFMSAMPLE, TRIAL1, TRIAL2, TRIAL3, TRIAL4, 包裝確認時間, 貼標時間, 裁斷時間, 針車時間, 成型時間, 驗貨時間, 實際離廠日, 資料流水號, 明細建檔, LEATHER, LEA_Note, 
+                       訂單種類, BUYER, CFMSPEC AS 訂單屬性, CFMSAMPLE, TRIAL1, TRIAL2, TRIAL3, TRIAL4, 包裝確認時間, 貼標時間, 裁斷時間, 針車時間, 成型時間, 驗貨時間, 實際離廠日, 資料流水號, 明細建檔, LEATHER, LEA_Note, 
                        CXL, CXLTime, 出貨數量, PO_S_Date, Requested_XF, Confirm_XF, Revised_XF, Special_Packaging, Remarks, 出貨地, 楦頭號, 材質, 長期試穿, 面料, 副料, 中底, 鞋墊, 大底, 跟, 工廠進度表備註1, 
                        七號模具, 工廠進度表備註2, 國標測試, 客戶包裝確認, 東莞業務備註, 驗貨報告圖片
                     FROM 訂單控制表
