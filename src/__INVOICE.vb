@@ -322,7 +322,7 @@ Public Class 樣品INVOICE
     End Sub
     Private Sub DataGridView3_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 表單3_dgv.RowPostPaint
 
-        Dim colorLine As New Pen(Color.Blue, 2)
+        Using colorLine As New Pen(Color.Blue, 2)
 
         ' The last row has no next row to compare with.
         If e.RowIndex = 表單3_dgv.Rows.Count - 1 Then
@@ -343,6 +343,7 @@ Public Class 樣品INVOICE
 
         Else
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -571,6 +572,7 @@ Public Class 樣品INVOICE
             conn.Close()
             Exit Sub
         Else
+            conn.Close()
         End If
         ' Edit mode: the line's pairs are added to 寄出 at once, then 表單3 is reloaded so the
         ' sendable counts reflect the change.
