@@ -117,11 +117,11 @@ Public Class 清單修改
         Else
             ' Doubling each single quote keeps the entry inside the N'...' literal. The N prefix
             ' makes it a Unicode literal, so Chinese text is stored as typed.
-            Dim 輸入值 As String = TextBox1.Text.Replace("'", "''")
+            Dim 輸入值 As String = TextBox1.Text.Replace("'", "''").Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]")
             ConnOpen()
             If 部門清單修改 = True Then
-                ' LIKE with no added wildcards compares against the whole value. A % or _ typed in
-                ' the entry still acts as a wildcard here.
+                ' LIKE with no added wildcards compares against the whole value. A [, % or _ typed
+                ' in the entry is bracketed above, so it matches only itself here.
                 SQL1 = "SELECT 部門 FROM METOO部門清單 WHERE 部門 LIKE N'" & 輸入值 & "'"
             ElseIf 職稱清單修改 = True Then
                 SQL1 = "SELECT 職稱 FROM METOO職稱清單 WHERE 職稱 LIKE N'" & 輸入值 & "'"
@@ -172,6 +172,7 @@ Public Class 清單修改
                 conn.Close()
                 dr.Close()
                 ConnOpen()
+                輸入值 = TextBox1.Text.Replace("'", "''")
                 If 部門清單修改 = True Then
                     SQL1 = "INSERT INTO METOO部門清單 (部門) VALUES (N'" & 輸入值 & "')"
                 ElseIf 職稱清單修改 = True Then
@@ -239,7 +240,7 @@ Public Class 清單修改
                 Dim 新值 As String = TextBox1.Text.Replace("'", "''")
                 ' TextBox2 is hidden and keeps the value of the last clicked cell. It names the
                 ' row to rename, while TextBox1 holds the edited text.
-                Dim 原值 As String = TextBox2.Text.Replace("'", "''")
+                Dim 原值 As String = TextBox2.Text.Replace("'", "''").Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]")
                 ConnOpen()
                 If 部門清單修改 = True Then
                     ' Every row whose value matches the original text is renamed, not only the
