@@ -79,7 +79,7 @@ Public Class 樣品進度表FOR_ZENBEVIK_PAG導入
     End Sub
 
     Private Sub DataGridView1_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 主表單_dgv.RowPostPaint
-        Dim myPen As New Pen(Color.Blue, 2)
+        Using myPen As New Pen(Color.Blue, 2)
 
         ' 最後1列|❤️不畫線
         If e.RowIndex = 主表單_dgv.Rows.Count - 1 Then
@@ -95,6 +95,7 @@ Public Class 樣品進度表FOR_ZENBEVIK_PAG導入
             Dim rightX As Integer = leftX + 主表單_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 主表單_dgv.HorizontalScrollingOffset
             e.Graphics.DrawLine(myPen, leftX, rightY, rightX, rightY)
         End If
+        End Using
     End Sub
 
     Private Sub ComboBox7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles SEASON_cb.SelectedIndexChanged
