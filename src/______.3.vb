@@ -24,6 +24,7 @@ Partial Public Class 列印_樣品單_NEW
 
 
         N2 = 0
+        xlSheet = CType(xlBook.ActiveSheet, Excel.Worksheet)
         ' Only rows 0, 4, 8 and 12 start a page; rows from 16 on add nothing.
         For C As Integer = 0 To DataGridView2.Rows.Count - 1 Step 1
 
