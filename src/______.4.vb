@@ -20,7 +20,7 @@ Public Class 人事考勤打卡
         '影動早上打卡時抓取到請假情況
         Dim 查當日是否有請假情況 As String = ""
         ConnOpen()
-        SQL1 = "SELECT 請假類別 FROM 人事考勤明細表 WHERE 員工編號 LIKE '" & Replace(員工編號, "'", "''") & "' AND 日期 LIKE '" & Today & "'"
+        SQL1 = "SELECT 請假類別 FROM 人事考勤明細表 WHERE 員工編號 LIKE '" & Replace(員工編號, "'", "''") & "' AND 日期 LIKE '" & Format(Today, "yyyy/MM/dd") & "'"
         CmdSet_For_dr()
         If dr.Read Then
             查當日是否有請假情況 = dr("請假類別").ToString
@@ -36,7 +36,7 @@ Public Class 人事考勤打卡
 
         '抓是否在當日有曾經打過卡
         ConnOpen()
-        SQL1 = "SELECT 上午上班, 下午下班 FROM 人事考勤明細表 WHERE 員工編號 LIKE '" & Replace(員工編號, "'", "''") & "' AND 日期 LIKE '" & Today & "'"
+        SQL1 = "SELECT 上午上班, 下午下班 FROM 人事考勤明細表 WHERE 員工編號 LIKE '" & Replace(員工編號, "'", "''") & "' AND 日期 LIKE '" & Format(Today, "yyyy/MM/dd") & "'"
         CmdSet_For_dr()
         If dr.Read Then
             Label10.Text = dr("上午上班").ToString
@@ -80,7 +80,7 @@ Public Class 人事考勤打卡
 
         '查找資料庫裡面有無當日資料
         ConnOpen()
-        SQL1 = "SELECT 員工編號 FROM 人事考勤明細表 WHERE 員工編號 LIKE '" & Replace(員工編號, "'", "''") & "' AND 日期 LIKE '" & Today & "'"
+        SQL1 = "SELECT 員工編號 FROM 人事考勤明細表 WHERE 員工編號 LIKE '" & Replace(員工編號, "'", "''") & "' AND 日期 LIKE '" & DTP & "'"
         CmdSet_For_dr()
         If dr.Read Then
             有無資料判別 = dr("員工編號").ToString
@@ -115,7 +115,7 @@ Public Class 人事考勤打卡
             ConnOpen()
             SQL1 = "UPDATE 人事考勤明細表 " _
              & "SET  上午上班 = '" & Format(TimeOfDay, "HH:mm:ss") & "' " _
-             & "WHERE (員工編號 = '" & Replace(員工編號, "'", "''") & "') AND (日期 LIKE '" & Today & "')"
+             & "WHERE (員工編號 = '" & Replace(員工編號, "'", "''") & "') AND (日期 LIKE '" & DTP & "')"
 
             cmd.CommandText = SQL1
             cmd.ExecuteNonQuery() '員工發放時間 <資料庫欄位'
@@ -124,7 +124,7 @@ Public Class 人事考勤打卡
             ConnOpen()
             SQL1 = "UPDATE 人事考勤明細表 " _
              & "SET  下午下班 = '" & Format(TimeOfDay, "HH:mm:ss") & "' " _
-             & "WHERE (員工編號 = '" & Replace(員工編號, "'", "''") & "') AND (日期 LIKE '" & Today & "')"
+             & "WHERE (員工編號 = '" & Replace(員工編號, "'", "''") & "') AND (日期 LIKE '" & DTP & "')"
 
             cmd.CommandText = SQL1
             cmd.ExecuteNonQuery() '員工發放時間 <資料庫欄位'
