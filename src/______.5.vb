@@ -233,7 +233,7 @@ Public Class 人事請假核准
         Else
             編號 = 員工_dgv.Item(0, e.RowIndex).Value.ToString                   '編號帶值
             員工編號_tb.Text = 員工_dgv.Item(0, e.RowIndex).Value.ToString       '員工編號帶值
-            日期_dtp.Value = 員工_dgv.Item(3, e.RowIndex).Value.ToString         '入職日帶值
+            If 員工_dgv.Item(3, e.RowIndex).Value.ToString <> "" Then 日期_dtp.Value = 員工_dgv.Item(3, e.RowIndex).Value.ToString         '入職日帶值
             申請人_tb.Text = 員工_dgv.Item(1, e.RowIndex).Value.ToString         '員工名稱帶值
             Set_考勤明細()
             Dim d As Integer
