@@ -51,7 +51,7 @@ Partial Public Class 列印_樣品單
                     ' The new sheet is renamed through Excel's default name, which carries the
                     ' number Excel assigned, so the number in that name sits one above the page
                     ' number. Both the localized 工作表 name and the English sheet name are handled.
-                    If xlApp.Sheets(1).Name = "工作表2" Then
+                    If xlSheet.Name = "工作表2" Then
                         ' Excel rejects a tab name over 31 characters or one containing characters
                         ' such as / or :, so a long or unusual model name makes this rename throw.
                         xlApp.Sheets("工作表2").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第一頁"
@@ -69,7 +69,7 @@ Partial Public Class 列印_樣品單
                     ' after the loop covers the last sheet.
                     FF(xlApp, xlSheet)
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表3" Then
+                    If xlSheet.Name = "工作表3" Then
                         xlApp.Sheets("工作表3").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第二頁"
                     Else
                         xlApp.Sheets("sheet3").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第二頁"
@@ -82,7 +82,7 @@ Partial Public Class 列印_樣品單
                 ElseIf DD1 = 6 Then
                     FF(xlApp, xlSheet)
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表4" Then
+                    If xlSheet.Name = "工作表4" Then
                         xlApp.Sheets("工作表4").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第三頁"
                     Else
                         xlApp.Sheets("sheet4").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第三頁"
@@ -94,7 +94,7 @@ Partial Public Class 列印_樣品單
                 ElseIf DD1 = 9 Then
                     FF(xlApp, xlSheet)
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表5" Then
+                    If xlSheet.Name = "工作表5" Then
                         xlApp.Sheets("工作表5").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第四頁"
                     Else
                         xlApp.Sheets("sheet5").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第四頁"
@@ -109,7 +109,7 @@ Partial Public Class 列印_樣品單
 
                 If DD1 = 0 Then
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表2" Then
+                    If xlSheet.Name = "工作表2" Then
                         xlApp.Sheets("工作表2").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第一頁"
                     Else
                         xlApp.Sheets("sheet2").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第一頁"
@@ -121,7 +121,7 @@ Partial Public Class 列印_樣品單
                 ElseIf DD1 = 4 Then
                     FF(xlApp, xlSheet)
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表3" Then
+                    If xlSheet.Name = "工作表3" Then
                         xlApp.Sheets("工作表3").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第二頁"
                     Else
                         xlApp.Sheets("sheet3").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第二頁"
@@ -133,7 +133,7 @@ Partial Public Class 列印_樣品單
                 ElseIf DD1 = 8 Then
                     FF(xlApp, xlSheet)
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表4" Then
+                    If xlSheet.Name = "工作表4" Then
                         xlApp.Sheets("工作表4").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第三頁"
                     Else
                         xlApp.Sheets("sheet4").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第三頁"
@@ -148,7 +148,7 @@ Partial Public Class 列印_樣品單
 
                 If DD1 = 0 Then
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表2" Then
+                    If xlSheet.Name = "工作表2" Then
                         xlApp.Sheets("工作表2").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第一頁"
                     Else
                         xlApp.Sheets("sheet2").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第一頁"
@@ -160,7 +160,7 @@ Partial Public Class 列印_樣品單
                 ElseIf DD1 = 2 Then
                     FF(xlApp, xlSheet)
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表3" Then
+                    If xlSheet.Name = "工作表3" Then
                         xlApp.Sheets("工作表3").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第二頁"
                     Else
                         xlApp.Sheets("sheet3").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第二頁"
@@ -172,7 +172,7 @@ Partial Public Class 列印_樣品單
                 ElseIf DD1 = 4 Then
                     FF(xlApp, xlSheet)
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表4" Then
+                    If xlSheet.Name = "工作表4" Then
                         xlApp.Sheets("工作表4").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第三頁"
                     Else
                         xlApp.Sheets("sheet4").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第三頁"
@@ -185,7 +185,7 @@ Partial Public Class 列印_樣品單
                 ElseIf DD1 = 6 Then
                     FF(xlApp, xlSheet)
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表5" Then
+                    If xlSheet.Name = "工作表5" Then
                         xlApp.Sheets("工作表5").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第四頁"
                     Else
                         xlApp.Sheets("sheet5").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第四頁"
@@ -197,7 +197,7 @@ Partial Public Class 列印_樣品單
                 ElseIf DD1 = 8 Then
                     FF(xlApp, xlSheet)
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表6" Then
+                    If xlSheet.Name = "工作表6" Then
                         xlApp.Sheets("工作表6").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第五頁"
                     Else
                         xlApp.Sheets("sheet6").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第五頁"
@@ -209,7 +209,7 @@ Partial Public Class 列印_樣品單
                 ElseIf DD1 = 10 Then
                     FF(xlApp, xlSheet)
                     xlSheet = xlBook.Worksheets.Add(After:=xlBook.Worksheets(xlBook.Worksheets.Count))
-                    If xlApp.Sheets(1).Name = "工作表7" Then
+                    If xlSheet.Name = "工作表7" Then
                         xlApp.Sheets("工作表7").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第六頁"
                     Else
                         xlApp.Sheets("sheet7").Name = DataGridView1.Rows(0).Cells("型體名稱").Value & "第六頁"
@@ -266,7 +266,7 @@ Partial Public Class 列印_樣品單
             ' wildcard. SqlQuote only doubles single quotes.
             SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & SqlQuote(DataGridView1.Rows(0).Cells("客戶").Value) &
                         "' AND 形體號 LIKE N'" & SqlQuote(DataGridView1.Rows(0).Cells("型體號碼").Value) & "' AND 形體名 LIKE N'" & SqlQuote(DataGridView1.Rows(0).Cells("型體名稱").Value) &
-                        "' AND 顏色 LIKE N'" & SqlQuote(DataGridView2.Rows(DD1).Cells("顏色").Value) & "'"
+                        "' AND 顏色 LIKE N'" & SqlQuote(DataGridView2.Rows(DD1).Cells("顏色").Value) & "' AND 圖片 IS NOT NULL"
             CmdSet_For_dr()
 
             ' The first query only tests that a picture exists. The reader is then opened again so
@@ -276,13 +276,13 @@ Partial Public Class 列印_樣品單
                 ConnOpen()
                 SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & SqlQuote(DataGridView1.Rows(0).Cells("客戶").Value) &
                             "' AND 形體號 LIKE N'" & SqlQuote(DataGridView1.Rows(0).Cells("型體號碼").Value) & "' AND 形體名 LIKE N'" & SqlQuote(DataGridView1.Rows(0).Cells("型體名稱").Value) &
-                            "' AND 顏色 LIKE N'" & SqlQuote(DataGridView2.Rows(DD1).Cells("顏色").Value) & "'"
+                            "' AND 顏色 LIKE N'" & SqlQuote(DataGridView2.Rows(DD1).Cells("顏色").Value) & "' AND 圖片 IS NOT NULL"
                 CmdSet_For_dr()
 
                 While dr.Read
                     Dim img1() As Byte
                     img1 = New Byte() {}
-                    ' A NULL 圖片 value cannot be converted to Byte() and throws here.
+                    ' Both queries skip rows whose 圖片 is NULL, so the value converts to Byte().
                     img1 = dr("圖片")
                     Dim img As IO.MemoryStream
                     ' The stream is not closed because an Image made by FromStream needs its
@@ -365,7 +365,7 @@ Partial Public Class 列印_樣品單
                     DD(xlApp, xlSheet)
 
                 Next
-                N2 += N1
+                N2 += DataGridView4.Rows.Count
                 ' N3 counts the title rows written so far for this color, so each sub-part list
                 ' starts below its own title.
                 N3 = PartRow + 1
