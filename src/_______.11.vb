@@ -209,7 +209,7 @@ Public Class 歷史單價紀錄表
     End Sub
 
     Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As DataGridViewRowPostPaintEventArgs) Handles 主表單_dgv.RowPostPaint
-        Dim pen As Pen = New Pen(Color.Blue, 2)
+        Using pen As Pen = New Pen(Color.Blue, 2)
         ' The last row has no next row to compare with, so it is skipped to avoid an index out of
         ' range.
         If e.RowIndex = 主表單_dgv.Rows.Count - 1 Then
@@ -228,6 +228,7 @@ Public Class 歷史單價紀錄表
             e.Graphics.DrawLine(pen, x1, y1, x2, y2)
         Else
         End If
+        End Using
     End Sub
 
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles 搜尋_bt.Click
@@ -308,11 +309,11 @@ Public Class 歷史單價紀錄表
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 複製新增_bt.Click
-        Timer1.Enabled = True
         ' Copying reuses the fields filled from a clicked row and only replaces the serial.
         If 形體號碼_cb.Text = "" Or 形體名稱_cb.Text = "" Or 鞋面_tb.Text = "" Or 客戶簡稱_cb.Text = "" Or 工廠_cb.Text = "" Or 顏色_cb.Text = "" Then
             MsgBox("複製新增方式需要先選擇一筆被複製的舊資料")
         Else
+            Timer1.Enabled = True
             Call 新增準備1()
             Call Set_日期格式轉換()
             Call 新增準備2()
