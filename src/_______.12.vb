@@ -87,7 +87,7 @@ Public Class 部件清單控制表
             ' Reloading clears the old selection, so a row without a label name shows blank
             ' instead of keeping the last row's value.
             ComboBox2下拉表單資料載入()
-            貼標對應名稱_cb.Text = 清單_dgv.Rows(e.RowIndex).Cells("貼標對應名稱").Value
+            貼標對應名稱_cb.Text = Convert.ToString(清單_dgv.Rows(e.RowIndex).Cells("貼標對應名稱").Value)
         End If
     End Sub
 
