@@ -7,8 +7,7 @@ Partial Public Class 量產訂單明細表
         ' This method reads the shared dr and conn, so this call must leave dr ready before its
         ' first row.
         SQL_量產訂單管理系統.SQL_基本資料載入()
-        ' Only the first row is used. With no row, only Number_tb is blanked, and the other boxes
-        ' keep their earlier values.
+        ' Only the first row is used. With no row, all the boxes are blanked.
         If dr.Read Then
             Number_tb.Text = dr.Item("客戶訂單號").ToString
             Vendor_tb.Text = dr.Item("供應商資料").ToString
@@ -19,6 +18,10 @@ Partial Public Class 量產訂單明細表
             TotalNumber_tb.Text = Format(Val(dr.Item("訂單數量").ToString), "#,##0")
         Else
             Number_tb.Text = ""
+            Vendor_tb.Text = ""
+            備註_tb.Text = ""
+            工廠_tb.Text = ""
+            TotalNumber_tb.Text = ""
         End If
         ' Every field must be read from dr before this close.
         conn.Close()
