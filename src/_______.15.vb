@@ -125,7 +125,7 @@ Partial Public Class 量產訂單明細表
             訂單屬性_tb.Text = 表單2_dgv.Rows(0).Cells("CFMSPEC").Value
 
 
-            PictureBox1.Image = Nothing
+            換圖(PictureBox1, Nothing)
 
             ' Row 0 of 表單2_dgv must exist here, so the list loads above have to run first. The
             ' style number from the first line picks the picture.
@@ -147,7 +147,7 @@ Partial Public Class 量產訂單明細表
                     PhotoByte2 = dr("圖片")
 
                     Dim ms As New MemoryStream(PhotoByte2)
-                    PictureBox1.Image = Image.FromStream(ms)
+                    換圖(PictureBox1, Image.FromStream(ms))
 
                 Loop
 
@@ -166,7 +166,7 @@ Partial Public Class 量產訂單明細表
                         PhotoByte2 = dr("圖片")
 
                         Dim ms As New MemoryStream(PhotoByte2)
-                        PictureBox1.Image = Image.FromStream(ms)
+                        換圖(PictureBox1, Image.FromStream(ms))
 
                     Loop
 
@@ -185,7 +185,7 @@ Partial Public Class 量產訂單明細表
                             PhotoByte2 = dr("圖片")
 
                             Dim ms As New MemoryStream(PhotoByte2)
-                            PictureBox1.Image = Image.FromStream(ms)
+                            換圖(PictureBox1, Image.FromStream(ms))
 
                         Loop
 
@@ -218,7 +218,7 @@ Partial Public Class 量產訂單明細表
             Exit Sub
         End If
 
-        PictureBox2.Image = Nothing
+        換圖(PictureBox2, Nothing)
 
 
         ' The attachment query reads these two values, so they must be set before the call. When
@@ -235,7 +235,7 @@ Partial Public Class 量產訂單明細表
             PhotoByte2 = dr("圖片")
 
             Dim ms As New MemoryStream(PhotoByte2)
-            PictureBox2.Image = Image.FromStream(ms)
+            換圖(PictureBox2, Image.FromStream(ms))
 
         Loop
 
@@ -251,7 +251,7 @@ Partial Public Class 量產訂單明細表
         End If
 
 
-        PictureBox1.Image = Nothing
+        換圖(PictureBox1, Nothing)
 
         PA6 = 表單2_dgv.Rows(e.RowIndex).Cells("型體號碼").Value
 
@@ -269,7 +269,7 @@ Partial Public Class 量產訂單明細表
                 PhotoByte2 = dr("圖片")
 
                 Dim ms As New MemoryStream(PhotoByte2)
-                PictureBox1.Image = Image.FromStream(ms)
+                換圖(PictureBox1, Image.FromStream(ms))
 
             Loop
 
@@ -288,7 +288,7 @@ Partial Public Class 量產訂單明細表
                     PhotoByte2 = dr("圖片")
 
                     Dim ms As New MemoryStream(PhotoByte2)
-                    PictureBox1.Image = Image.FromStream(ms)
+                    換圖(PictureBox1, Image.FromStream(ms))
 
                 Loop
 
@@ -307,7 +307,7 @@ Partial Public Class 量產訂單明細表
                         PhotoByte2 = dr("圖片")
 
                         Dim ms As New MemoryStream(PhotoByte2)
-                        PictureBox1.Image = Image.FromStream(ms)
+                        換圖(PictureBox1, Image.FromStream(ms))
 
                     Loop
 
@@ -617,20 +617,20 @@ Partial Public Class 量產訂單明細表
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles 訂單附件導入_bt.Click
         SQL_量產訂單管理系統.SQL_訂單附件資料1()
 
-        If dr.Read Then
-            新流水號3 = dr("附件數")
-        Else
-            新流水號3 = "V00"
-        End If
+        ' The rows come in text order, where V99 sorts above V100, so all of them are read for the
+        ' highest number.
+        新流水號3 = "V00"
+        Do While dr.Read
+            If Val(Mid(dr("附件數").ToString, 2)) > Val(Mid(新流水號3, 2)) Then 新流水號3 = dr("附件數").ToString
+        Loop
 
         conn.Close()
 
         Dim serialNo As Integer
 
-        ' The serial takes the last two characters plus one. "V07" gives V08, and no row gives
-        ' "V00" and so V01. At 99 the result is V100, and the next call reads "00" from it and
-        ' gives V01 again.
-        serialNo = Double.Parse(Strings.Right(新流水號3, 2)) + 1
+        ' The serial takes the digits after the V plus one. "V07" gives V08, and no row gives
+        ' "V00" and so V01. At 99 the result is V100, and the next call gives V101.
+        serialNo = Double.Parse(Strings.Mid(新流水號3, 2)) + 1
 
         If serialNo < 10 Then
             新流水號3 = "V0" + CType(serialNo, String)
@@ -657,6 +657,12 @@ Partial Public Class 量產訂單明細表
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         GroupBox1.Visible = False
+    End Sub
+
+    Private Sub 換圖(pb As PictureBox, img As Image)
+        Dim old As Image = pb.Image
+        pb.Image = img
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
 
