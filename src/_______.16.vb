@@ -79,7 +79,7 @@ Partial Public Class 量產訂單明細表
         conn.Close()
         ' The FTP address is Target1 followed by the bare file name, so this only works once the
         ' path has been stripped above. The attachment is inserted before the source is deleted,
-        ' and GetResponse throws if the server refuses DELE, which skips the reset below.
+        ' and if the server refuses DELE the error is shown and the reset below still runs.
         Dim request As FtpWebRequest = WebRequest.Create(New Uri(Target1 & TextBox4.Text))
         Dim responseStream As FtpWebResponse
         Dim myCredential As New NetworkCredential(全域變數.FTP帳號, 全域變數.FTP密碼)
@@ -87,8 +87,12 @@ Partial Public Class 量產訂單明細表
         request.Credentials = myCredential
         request.Method = "DELE"
         request.UseBinary = True
-        responseStream = request.GetResponse
-        responseStream.Close()
+        Try
+            responseStream = request.GetResponse
+            responseStream.Close()
+        Catch ex As WebException
+            MessageBox.Show(ex.Message)
+        End Try
 
         WebBrowser1.Refresh()
         PictureBox2.Image = Nothing
@@ -101,6 +105,7 @@ Partial Public Class 量產訂單明細表
             圖 = New Byte() {}
             圖 = dr("圖片")
             MS = New MemoryStream(圖)
+            If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
             PictureBox2.Image = Image.FromStream(MS)
 
         Loop
@@ -135,6 +140,7 @@ Partial Public Class 量產訂單明細表
 
 
     Private Sub Picturemove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If PictureBox2.Image Is Nothing Then Exit Sub
         Dim m_Bit As New Bitmap(PictureBox2.Image)
         Dim m_Graph As Graphics = PictureBox2.CreateGraphics
         m_Graph.Clear(PictureBox2.BackColor)
@@ -154,6 +160,7 @@ Partial Public Class 量產訂單明細表
         ' Each click draws the unchanged image at 101% of its own size (1000 px becomes 1010), so
         ' repeated clicks do not zoom further. Nothing is stored.
         oGraphic.DrawImage(oImage, New Rectangle(0, 0, CInt(oImage.Width * 1.01), CInt(oImage.Height * 1.01)))
+        oGraphic.Dispose()
     End Sub
 
     '復原
