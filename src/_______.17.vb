@@ -227,7 +227,9 @@ Public Class 零用金支付核准
             Dim b() As Byte = New Byte(-1) {}
             b = DirectCast(dr("簽名檔圖片"), Byte())
             Dim ms As New IO.MemoryStream(b)
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             PictureBox1.Image = System.Drawing.Image.FromStream(ms)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End While
         conn.Close()
 
@@ -350,7 +352,7 @@ Public Class 零用金支付核准
 
     Private Sub Set_日期格式轉換()
 
-        DTP = Format(Today(), "yyyy/MM/dd") & "-" & Format(TimeOfDay, "hh:mm:ss")
+        DTP = Format(Today(), "yyyy/MM/dd") & "-" & Format(TimeOfDay, "HH:mm:ss")
         DTP2 = Format(Today(), "yyyy/MM/dd")
 
     End Sub
