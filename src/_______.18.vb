@@ -8,6 +8,7 @@ Public Class 零用金支付申請
     Dim DTP1 As String
     Dim 已超出 As Boolean
     Dim NUM1 As Integer
+    Dim 新單號 As String
     Private Sub Set_財務單清單()
 
         明細_dgv.DataSource = Nothing
@@ -203,7 +204,8 @@ Public Class 零用金支付申請
     ''' </summary>
     Private Sub 零用金支付申請_Unload(sender As Object, e As EventArgs) Handles MyBase.Closing
         If 申請完成_bt.Enabled = True Then
-            PA = 零用金單號_tb.Text
+            PA = 新單號
+            零用金單號_tb.Text = 新單號 ' SQL_刪除零用金支付明細1 reads the box
             SQL_財務單據刪除()
             conn.Close()
             SQL_刪除零用金支付明細1()
@@ -315,6 +317,7 @@ Public Class 零用金支付申請
         ' The header is added only after a free number is found. The detail grid is then emptied
         ' because a new request has no lines.
         SQL_新增零用金支付表1()
+        新單號 = 零用金單號_tb.Text
 
         申請部門_tb.Text = 登入人部門
         申請人_tb.Text = gUserName
