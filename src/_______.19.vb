@@ -144,7 +144,9 @@ Partial Public Class 鞋型圖片資料庫
         TT = Category_cb.Text
         SaveFileDialog1.FileName = 客戶_tb.Text & " - " & TT & " - " & 形體名稱_tb.Text & " - " & 形體號碼_tb.Text & " - " & Color_tb.Text & ".jpg"
 
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then
+            Exit Sub
+        End If
 
         檔案名稱_tb.Text = SaveFileDialog1.FileName
         ' Cleared so that Rows(0) comes from this query only.
@@ -285,7 +287,13 @@ Partial Public Class 鞋型圖片資料庫
             request3.Credentials = Credentials3
             request3.Method = "DELE"
             request3.UseBinary = True
-            Dim response3 As FtpWebResponse = request3.GetResponse
+            Dim response3 As FtpWebResponse
+            Try
+                response3 = request3.GetResponse
+            Catch ex As WebException
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
             response3.Close()
             WebBrowser1.Refresh()
             檔案名稱_tb.Text = ""
@@ -298,7 +306,13 @@ Partial Public Class 鞋型圖片資料庫
             request3.Credentials = Credentials3
             request3.Method = "DELE"
             request3.UseBinary = True
-            Dim response3 As FtpWebResponse = request3.GetResponse
+            Dim response3 As FtpWebResponse
+            Try
+                response3 = request3.GetResponse
+            Catch ex As WebException
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
             response3.Close()
 
             WebBrowser1.Refresh()

@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Answers the MsgBox and InputBox the program shows: takes in order the answers queued by 回答 (Yes, No, OK, Cancel or the text to type into an InputBox),
-''' and presses OK/Yes when none is queued; each dialog's text is kept in 訊息. Other system dialogs (folder picker, open file) left unhandled over two seconds get Cancel.
+''' and presses OK/Yes when none is queued; each dialog's text is kept in 訊息. A queued OK presses a save-file dialog's Save button; other system dialogs (folder picker, open file, save file with no OK queued) left unhandled over two seconds get Cancel.
 ''' </summary>
 Public Module 對話框
     Public ReadOnly 訊息 As New List(Of String)
@@ -44,6 +44,10 @@ Public Module 對話框
                     End If
                     視窗.Controls.OfType(Of TextBox).First.Text = 回覆
                 End If
+                CType(視窗.AcceptButton, Button).PerformClick()
+            ElseIf 回覆 = "OK" AndAlso TypeOf 視窗.GetType.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(視窗) Is SaveFileDialog Then
+                ' A queued OK presses a save dialog's Save button, keeping the file name the program preset.
+                答案.Dequeue()
                 CType(視窗.AcceptButton, Button).PerformClick()
             ElseIf 視窗.GetType.Assembly Is GetType(Form).Assembly Then
                 If Not 初見.ContainsKey(視窗) Then 初見(視窗) = Now
