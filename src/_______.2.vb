@@ -236,7 +236,7 @@ Public Class 量產出貨明細表
 
     Private Sub 主表單_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 主表單_dgv.RowPostPaint
 
-        Dim pen As New Pen(Color.Blue, 2)
+        Using pen As New Pen(Color.Blue, 2)
         ' The last row has no next row to compare with, and reading e.RowIndex + 1 there would run
         ' past the grid.
         If e.RowIndex = 主表單_dgv.Rows.Count - 1 Then
@@ -256,6 +256,7 @@ Public Class 量產出貨明細表
             e.Graphics.DrawLine(pen, startx, starty, endx, endy)
 
         End If
+        End Using
     End Sub
 
     Private Sub 搜尋_bt_Click(sender As Object, e As EventArgs) Handles 搜尋_bt.Click
@@ -295,6 +296,7 @@ Public Class 量產出貨明細表
     ''' PictureBox noticing, so Refresh is needed to repaint it.
     ''' </summary>
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles 順時鐘90度旋轉_bt.Click
+        If PictureBox2.Image Is Nothing Then Exit Sub
         PictureBox2.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
         PictureBox2.Refresh()
 
@@ -303,6 +305,7 @@ Public Class 量產出貨明細表
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles 逆時鐘90度旋轉_bt.Click
+        If PictureBox2.Image Is Nothing Then Exit Sub
         PictureBox2.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
         PictureBox2.Refresh() '畫面清除 重新整理
 
@@ -310,6 +313,7 @@ Public Class 量產出貨明細表
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles 水平翻轉_bt.Click
+        If PictureBox2.Image Is Nothing Then Exit Sub
         PictureBox2.Image.RotateFlip(RotateFlipType.RotateNoneFlipX)
         PictureBox2.Refresh() '畫面清除 重新整理
 
@@ -318,6 +322,7 @@ Public Class 量產出貨明細表
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles 垂直翻轉_bt.Click
+        If PictureBox2.Image Is Nothing Then Exit Sub
         PictureBox2.Image.RotateFlip(RotateFlipType.RotateNoneFlipY)
         PictureBox2.Refresh() '畫面清除 重新整理
 
@@ -425,9 +430,9 @@ Public Class 量產出貨明細表
             kkk4 = " AND 訂單控制表.客戶交期 BETWEEN '" & Format(開始1_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(結束1_dtp.Value, "yyyy/MM/dd") & "' "
             Set_訂單清單()
         Else
-            ' When the box is unchecked this replaces kkk1 with the CXL-only filter, dropping any
-            ' season condition, and leaves kkk4 as it was before reloading.
-            kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
+            ' When the box is unchecked this replaces kkk1 with the CXL-only filter unless the
+            ' season box is checked, and leaves kkk4 as it was before reloading.
+            If SEASON_ch.Checked = False Then kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
             Set_訂單清單()
         End If
     End Sub
@@ -437,7 +442,7 @@ Public Class 量產出貨明細表
             kkk4 = " AND 訂單控制表.客戶交期 BETWEEN '" & Format(開始1_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(結束1_dtp.Value, "yyyy/MM/dd") & "' "
             Set_訂單清單()
         Else
-            kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
+            If SEASON_ch.Checked = False Then kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
             Set_訂單清單()
         End If
     End Sub
@@ -447,7 +452,7 @@ Public Class 量產出貨明細表
             kkk5 = " AND 訂單控制表.工廠回復交期 BETWEEN '" & Format(開始2_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(結束2_dtp.Value, "yyyy/MM/dd") & "' "
             Set_訂單清單()
         Else
-            kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
+            If SEASON_ch.Checked = False Then kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
             Set_訂單清單()
         End If
     End Sub
@@ -457,7 +462,7 @@ Public Class 量產出貨明細表
             kkk5 = " AND 訂單控制表.工廠回復交期 BETWEEN '" & Format(開始2_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(結束2_dtp.Value, "yyyy/MM/dd") & "' "
             Set_訂單清單()
         Else
-            kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
+            If SEASON_ch.Checked = False Then kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
             Set_訂單清單()
         End If
     End Sub
@@ -467,7 +472,7 @@ Public Class 量產出貨明細表
             kkk6 = " AND 貨款匯入出款明細表.實際離廠日 BETWEEN '" & Format(開始3_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(結束3_dtp.Value, "yyyy/MM/dd") & "' "
             Set_訂單清單()
         Else
-            kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
+            If SEASON_ch.Checked = False Then kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
             Set_訂單清單()
         End If
     End Sub
@@ -477,7 +482,7 @@ Public Class 量產出貨明細表
             kkk6 = " AND 貨款匯入出款明細表.實際離廠日 BETWEEN '" & Format(開始3_dtp.Value, "yyyy/MM/dd") & "' AND '" & Format(結束3_dtp.Value, "yyyy/MM/dd") & "' "
             Set_訂單清單()
         Else
-            kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
+            If SEASON_ch.Checked = False Then kkk1 = "WHERE (訂單控制表.CXL IS NULL or 訂單控制表.CXL = 0)"
             Set_訂單清單()
         End If
     End Sub
