@@ -243,7 +243,7 @@ Public Class 鞋樣素描控制表
         ComboBox1下拉表單資料載入()
 
         鞋樣素描圖編號_tb.Text = ""
-        鞋樣素描圖編號_tb.Text = ""
+        模具編號_tb.Text = ""
         楦頭編號_tb.Text = ""
         型體編號_tb.Text = ""
         型體名稱_tb.Text = ""
@@ -287,7 +287,9 @@ Public Class 鞋樣素描控制表
 
         Dim byData() As Byte
         SQL_製鞋系統管理.SQL_鞋樣素描圖控制表1()
+        Dim previousImage As System.Drawing.Image = PictureBox1.Image
         PictureBox1.Image = Nothing
+        If previousImage IsNot Nothing Then previousImage.Dispose()
 
         Do While dr.Read = True
             ' Every row returned replaces the picture, so the last row is the one shown.
@@ -297,7 +299,9 @@ Public Class 鞋樣素描控制表
             ' The stream is not closed, because an Image created by FromStream needs its stream
             ' for as long as the image is used.
             ms = New System.IO.MemoryStream(byData)
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             PictureBox1.Image = System.Drawing.Image.FromStream(ms)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
         Loop
         conn.Close()
