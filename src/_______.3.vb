@@ -589,7 +589,7 @@ Public Class 模具開發控制表
         ' Row 52 sits just below the merged remarks block D8:D51.
         xlSheet.Cells(52, 1) = "製表人 : "
         xlSheet.Cells(52, 2) = TextBox8.Text
-        xlSheet.Cells(52, 3) = "製表人 : "
+        xlSheet.Cells(52, 3) = "製表日期 : "
         xlSheet.Cells(52, 4) = TextBox9.Text
         Call CC(xlApp, xlSheet)
         Call BB(xlApp, xlSheet) '插入圖片
@@ -815,7 +815,7 @@ Public Class 模具開發控制表
             .FirstPage.CenterFooter.Text = ""
             .FirstPage.RightFooter.Text = ""
         End With
-        myExcel.Application.PrintCommunication = False
+        myExcel.Application.PrintCommunication = True
     End Sub
     Private Sub BB(ByVal myExcel As Microsoft.Office.Interop.Excel.Application, ByVal xlSheet As Microsoft.Office.Interop.Excel.Worksheet)
         ' This replaces the user's clipboard with the picture. PictureBox1 must hold an image,
