@@ -439,6 +439,7 @@ Public Class 列印_樣品貼標
                 .CenterFooter.Text = "" '中間
             End With
         End With
+        myExcel.Application.PrintCommunication = True '列印通訊
     End Sub
 
     Private Shared Function NewMethod(ByVal xlBook As Excel.Workbook) As Excel.Worksheet
