@@ -375,8 +375,8 @@ Public Class 列印_訂單明細
         ' 23, and BB treats N2 + 14 = 20 as the last line row. With no lines N2 is 3 here and the
         ' totals go on row 20.
         N2 += 3
-        ' N1 was reset to 5, so this cell is the first size column of the totals row.
-        xlSheet.Cells(N2 + 17, N1) = "合計"
+        ' N1 was reset to 5, so this cell is the DM column, just left of the first size column.
+        xlSheet.Cells(N2 + 17, N1 - 1) = "合計"
 
         '全零則不印
         If OD(43) <> 0 Then
