@@ -4,6 +4,8 @@ Imports System.IO
 Partial Public Class 列印_預告訂單
     Inherits System.Windows.Forms.Form
 
+    Private 圖片串流 As MemoryStream
+
 
     Private Sub Button11_Click(sender As Object, e As EventArgs)
         ' One layout checkbox must be ticked. If several are, CheckBox1 wins over CheckBox3, and
@@ -246,7 +248,10 @@ Partial Public Class 列印_預告訂單
             BB(xlApp, xlSheet)
 
             '-------------------- 載入圖片 -----------------
+            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
+            If 圖片串流 IsNot Nothing Then 圖片串流.Dispose()
+            圖片串流 = Nothing
             ConnOpen()
             ' The values go inside LIKE, so % or _ in a value acts as a wildcard. SqlText only
             ' doubles quotes. This first query only tests whether a picture exists. The same query
@@ -268,6 +273,7 @@ Partial Public Class 列印_預告訂單
                     ' GDI+ needs the stream kept open for as long as the image is used, so ms is
                     ' not disposed here.
                     PictureBox1.Image = Image.FromStream(ms)
+                    圖片串流 = ms
                 Loop
                 conn.Close()
                 HH(xlApp, xlSheet)
@@ -298,6 +304,7 @@ Partial Public Class 列印_預告訂單
                 da.Fill(ds3)
                 DataGridView4.DataSource = ds3.Tables(0)
                 conn.Close()
+                N1 = 0
                 For i = 0 To DataGridView4.Rows.Count - 1
 
                     xlSheet.Cells(i + N2 + N3 + N8 + N5 + N6 + N7 + 18, 1) = DataGridView2.Rows(v).Cells("項次").Value
