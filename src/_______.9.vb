@@ -123,7 +123,7 @@ Public Class 楦頭圖片資料庫
 
             SaveFileDialog1.FileName = TT & "-" & 楦頭編號_tb.Text & ".jpg"
 
-            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             檔案名稱_tb.Text = SaveFileDialog1.FileName
 

@@ -30,6 +30,11 @@ Public Class 楦頭圖片資料庫測試
         Assert.That(畫面.PictureBox1.Image, [Is].Not.Null)
         Dim 檔案 = Path.Combine(Environment.CurrentDirectory, "SP90000201-H5P-1.jpg")
         畫面.下載圖片_bt.PerformClick()
+        Assert.That(File.Exists(檔案), [Is].False)
+        對話框.回答("OK")
+        畫面.下載圖片_bt.PerformClick()
+        Assert.That(Path.GetFileName(畫面.SaveFileDialog1.FileName), [Is].EqualTo(Path.GetFileName(檔案)))
+        檔案 = 畫面.SaveFileDialog1.FileName
         Assert.That(File.ReadAllBytes(檔案), [Is].EqualTo(圖檔(Color.Black)))
         File.Delete(檔案)
     End Sub
