@@ -287,7 +287,7 @@ Partial Public Class 系統編碼規則_1
     End Sub
 
     Private Sub 伺服器狀態_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 伺服器狀態_dgv.RowPostPaint
-        Dim lineColor = New Pen(Color.Blue, 2)
+        Using lineColor As New Pen(Color.Blue, 2)
         ' AllowUserToAddRows is off, so the last index is a real row. It has no next row to
         ' compare, and reading RowIndex + 1 there would go past the end.
         If e.RowIndex = 伺服器狀態_dgv.Rows.Count - 1 Then Exit Sub
@@ -301,6 +301,7 @@ Partial Public Class 系統編碼規則_1
             Dim EndX = StartX + 伺服器狀態_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 伺服器狀態_dgv.HorizontalScrollingOffset '找出可畫範圍結束寬度終點位置
             e.Graphics.DrawLine(lineColor, StartX, StartY, EndX, StartY) '畫線
         End If
+        End Using
     End Sub
 
     Private Sub 重新讀取_bt_Click(sender As Object, e As EventArgs) Handles 重新讀取_bt.Click
@@ -431,16 +432,17 @@ Partial Public Class 系統編碼規則_1
     End Sub
 
     Private Sub SET_刪除按鈕程式共用1()
+        MsgBox("刪除完成")
+        conn.Close()
+        式共用1()
+    End Sub
+    Private Function 確認刪除() As Boolean
         Dim iMessageBoxResult As MsgBoxResult
 
         iMessageBoxResult = MsgBox("確定要刪除該筆資料?", MsgBoxStyle.OkCancel)
 
-        If iMessageBoxResult = MsgBoxResult.Ok Then
-            MsgBox("刪除完成")
-        End If
-        conn.Close()
-        式共用1()
-    End Sub
+        Return iMessageBoxResult = MsgBoxResult.Ok
+    End Function
     ''' <summary>
     ''' Reloads every lookup list after each add, edit or delete, including refused input. The
     ''' server grids are not refreshed here. PA is cleared last so the next handler does not see the
@@ -504,6 +506,7 @@ Partial Public Class 系統編碼規則_1
 
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles 部件大項分類刪除_bt.Click
 
+        If Not 確認刪除() Then Exit Sub
         SQL_刪除部件大項分類()
         SET_刪除按鈕程式共用1()
     End Sub
@@ -543,6 +546,7 @@ Partial Public Class 系統編碼規則_1
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles 貼標對應名稱刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_刪除貼標對應名稱清單()
         SET_刪除按鈕程式共用1()
     End Sub
@@ -581,6 +585,7 @@ Partial Public Class 系統編碼規則_1
     End Sub
 
     Private Sub Button21_Click(sender As Object, e As EventArgs) Handles 報表及對帳單年份刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_資料庫系統管理.SQL_刪除年份清單()
 
         SET_刪除按鈕程式共用1()
@@ -620,6 +625,7 @@ Partial Public Class 系統編碼規則_1
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles 部門清單管理刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_刪除METOO部門清單()
 
         SET_刪除按鈕程式共用1()

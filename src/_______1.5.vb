@@ -50,6 +50,7 @@ Partial Class 系統編碼規則_1
     ''' 式共用1.
     ''' </summary>
     Private Sub Button12_Click(sender As Object, e As EventArgs) Handles 職稱清單管理刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_資料庫系統管理.SQL_刪除METOO職稱清單()
         SET_刪除按鈕程式共用1()
     End Sub
@@ -87,6 +88,7 @@ Partial Class 系統編碼規則_1
     End Sub
 
     Private Sub Button15_Click(sender As Object, e As EventArgs) Handles 請假類別管理刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_刪除METOO請假類別()
         SET_刪除按鈕程式共用1()
     End Sub
@@ -124,6 +126,7 @@ Partial Class 系統編碼規則_1
     End Sub
 
     Private Sub Button18_Click(sender As Object, e As EventArgs) Handles 廠商類別管理刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_刪除廠商類別()
         SET_刪除按鈕程式共用1()
     End Sub
@@ -161,6 +164,7 @@ Partial Class 系統編碼規則_1
     End Sub
 
     Private Sub Button24_Click(sender As Object, e As EventArgs) Handles 模具開發用結構刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_刪除模具開發用結構清單()
         SET_刪除按鈕程式共用1()
     End Sub
@@ -198,6 +202,7 @@ Partial Class 系統編碼規則_1
     End Sub
 
     Private Sub Button27_Click(sender As Object, e As EventArgs) Handles 模具開發用材質刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_刪除模具開發用材質清單()
         SET_刪除按鈕程式共用1()
     End Sub
@@ -261,6 +266,7 @@ Partial Class 系統編碼規則_1
     End Sub
 
     Private Sub 帳本_刪除_bt_Click(sender As Object, e As EventArgs) Handles 帳本_刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_帳本刪除()
         SET_刪除按鈕程式共用1()
     End Sub
@@ -298,6 +304,7 @@ Partial Class 系統編碼規則_1
     End Sub
 
     Private Sub Button30_Click(sender As Object, e As EventArgs) Handles 楦頭縮寫管理刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_刪除楦頭縮寫管理()
         SET_刪除按鈕程式共用1()
     End Sub
@@ -335,6 +342,7 @@ Partial Class 系統編碼規則_1
     End Sub
 
     Private Sub Button33_Click(sender As Object, e As EventArgs) Handles 客戶清單刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_刪除客戶控制表()
         SET_刪除按鈕程式共用1()
     End Sub
@@ -372,6 +380,7 @@ Partial Class 系統編碼規則_1
     End Sub
 
     Private Sub Button36_Click(sender As Object, e As EventArgs) Handles 品牌清單刪除_bt.Click
+        If Not 確認刪除() Then Exit Sub
         SQL_資料庫系統管理.SQL_刪除MTTOOCUST清單()
         SET_刪除按鈕程式共用1()
     End Sub
