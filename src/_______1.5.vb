@@ -211,6 +211,9 @@ Partial Class 系統編碼規則_1
         ' The reply to the prompt is used as the ledger name, and the duplicate lookup runs on it
         ' before anything is numbered.
         PA = InputBox("請輸入要新增的帳本名稱")
+        If PA = "" Then
+            MsgBox("資料有缺或有誤，請重新檢查")
+        Else
         SQL_帳本查詢()
         If dr.Read Then
             MsgBox("資料重複，請從新輸入或檢查")
@@ -243,6 +246,7 @@ Partial Class 系統編碼規則_1
             PA1 = ESTR
             SQL_帳本新增()
             SET_新增按鈕程式共用2()
+        End If
         End If
         式共用1()
     End Sub
