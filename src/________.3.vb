@@ -185,8 +185,10 @@ Public Class 列印_樣品報價單
 
         ' The last block is never closed inside the loop, so it is merged here. BB then borders A4
         ' down to N1, the last row written.
-        CC(xlApp, xlSheet)
-        BB(xlApp, xlSheet)
+        If DataGridView1.Rows.Count > 0 Then
+            CC(xlApp, xlSheet)
+            BB(xlApp, xlSheet)
+        End If
         ' An empty print area lets Excel print the used range.
         xlSheet.PageSetup.PrintArea = ""
         xlApp.Cells.Select()
