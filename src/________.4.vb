@@ -343,6 +343,7 @@ Public Class 試穿_訂料授權書
         My.Forms.JALRORIA.ToolStripProgressBar1.Value = 0
         最終數 = 0
         Timer1.Enabled = False
+        提醒_lb.Visible = False
         ' The reload re-reads the details, but 明細2_dgv is not reloaded, so descriptions are
         ' rebuilt from the materials already loaded.
         Call Set_清單1()
@@ -575,7 +576,7 @@ Public Class 試穿_訂料授權書
             .ReadingOrder = Constants.xlContext
             .MergeCells = False
         End With
-        位置1 = "A4:I" & N1
+        位置1 = "A4:I" & Math.Max(N1, 4)
         xlSheet.Range(位置1).Select
         myExcel.Selection.Borders(XlBordersIndex.xlDiagonalDown).LineStyle = Constants.xlNone
         myExcel.Selection.Borders(XlBordersIndex.xlDiagonalUp).LineStyle = Constants.xlNone
