@@ -4,15 +4,18 @@ Partial Public Class 訂單價格利潤明細表
     Private Sub 清單1_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 清單1_dgv.MouseUp
 
 
-        ' Only a single-cell selection clears this flag, so once set, later multi-cell selections
-        ' show zero.
-        If 清單1_dgv.SelectedCells.Count = 1 Then
-            已超出 = False
-        End If
+        ' The flag is worked out afresh for each selection; it is set when any selected cell
+        ' lies outside the summable columns.
+        已超出 = False
+        For Each 儲存格 As DataGridViewCell In 清單1_dgv.SelectedCells
+            If 儲存格.ColumnIndex <> 12 And 儲存格.ColumnIndex <> 8 Then
+                已超出 = True
+            End If
+        Next
 
         If 清單1_dgv.SelectedCells.Count > 0 Then
-            ' Only the first selected cell's column is checked; every other selected cell is
-            ' summed whatever its column.
+            ' The first selected cell's column is checked here; the other selected cells are
+            ' covered by the flag above.
             If 清單1_dgv.SelectedCells(0).ColumnIndex = 12 Or 清單1_dgv.SelectedCells(0).ColumnIndex = 8 Then
                 If Not 已超出 Then
                     Dim 合計 As Double = 0.0
