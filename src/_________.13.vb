@@ -87,8 +87,8 @@ Public Class 一般物料請購單核准
     End Sub
     Private Sub Set_日期格式轉換()
 
-        ' hh is a 12-hour clock, so 15:05:09 and 03:05:09 both give "03:05:09".
-        DTP = Format(Today(), "yyyy/MM/dd") & "-" & Format(TimeOfDay, "hh:mm:ss")
+        ' HH is a 24-hour clock, so 15:05:09 gives "15:05:09".
+        DTP = Format(Today(), "yyyy/MM/dd") & "-" & Format(TimeOfDay, "HH:mm:ss")
         DTP1 = Format(Today(), "yyyyMMdd")
 
     End Sub
@@ -177,22 +177,25 @@ Public Class 一般物料請購單核准
         End If
     End Sub
     Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 明細_dgv.MouseUp
-        ' A single-cell selection clears 已超出, so a fresh selection can be summed again.
-        If Me.明細_dgv.SelectedCells.Count = 1 Then
-            已超出 = False
-        End If
+        ' Every mouse-up clears 已超出, so each selection is judged on its own.
+        已超出 = False
         If Me.明細_dgv.SelectedCells.Count > 0 Then
-            ' Only the first selected cell's column is checked, and 5 and 7 are the summable
-            ' columns. Any other column sets 已超出, and the total stays 0 until the selection
-            ' shrinks back to one cell.
+            ' 5 and 7 are the summable columns, and all selected cells must share one column.
+            ' Any other column, or a selection spanning several columns, sets 已超出 and the
+            ' total shows 0.
             If ((Me.明細_dgv.SelectedCells.Item(0).ColumnIndex = 5) Or (Me.明細_dgv.SelectedCells.Item(0).ColumnIndex = 7)) Then
+                For i = 0 To Me.明細_dgv.SelectedCells.Count - 1
+                    If Me.明細_dgv.SelectedCells.Item(i).ColumnIndex <> Me.明細_dgv.SelectedCells.Item(0).ColumnIndex Then
+                        已超出 = True
+                    End If
+                Next
                 If 已超出 <> True Then
                     Dim sums As Double = 0
                     For i = 0 To Me.明細_dgv.SelectedCells.Count - 1
                         sums = sums + Val(Me.明細_dgv.Rows(Me.明細_dgv.SelectedCells.Item(i).RowIndex).Cells(Me.明細_dgv.SelectedCells.Item(i).ColumnIndex).Value)
                     Next
-                    ' "#,##0" drops the decimals, so 1234.56 shows as "合計 : 1,235".
-                    JALRORIA.合計_TSSL.Text = "合計 : " & Format(sums, "#,##0")
+                    ' "#,##0.00" keeps the decimals, so 1234.56 shows as "合計 : 1,234.56".
+                    JALRORIA.合計_TSSL.Text = "合計 : " & Format(sums, "#,##0.00")
                 Else
                     JALRORIA.合計_TSSL.Text = "合計 : " & Format(0, "#,##0")
                 End If
