@@ -107,7 +107,7 @@ Public Class 一般物料請購單申請
 
     Private Sub Set_日期格式轉換()
         ' DTP1 (yyyyMMdd) forms the middle of the requisition number.
-        DTP = Format(Today, "yyyy/MM/dd") & "-" & Format(TimeOfDay, "hh:mm:ss")
+        DTP = Format(Today, "yyyy/MM/dd") & "-" & Format(TimeOfDay, "HH:mm:ss")
         DTP1 = Format(Today, "yyyyMMdd")
     End Sub
 
