@@ -60,7 +60,9 @@ Public Class 列印_供應商資料表
         xlSheet.Cells(2, 7) = "公司電話3"
         xlSheet.Cells(2, 8) = "公司傳真1"
         xlSheet.Cells(2, 9) = "公司傳真2"
-        xlSheet.Cells(2, 10) = "廠商類別"
+        ' The shoe-sample supplier list keeps the vendor category in 公司傳真3, and the general list keeps
+        ' the third fax number there.
+        xlSheet.Cells(2, 10) = If(列印用SQL.Contains("供應商清單_一般物料"), "公司傳真3", "廠商類別")
 
         xlSheet.Cells(2, 11) = "聯繫人1"
         xlSheet.Cells(2, 12) = "聯繫人2"
@@ -75,6 +77,7 @@ Public Class 列印_供應商資料表
         xlSheet.Cells(2, 21) = "聯繫人2郵箱"
         xlSheet.Cells(2, 22) = "聯繫人3郵箱"
         '================================================================
+        N2 = 2
         For N = 0 To DataGridView1.Rows.Count - 1
             ' Row 1 holds the title and row 2 the headers, so grid row N goes to sheet row N + 3.
             xlSheet.Cells(N + 3, 1) = DataGridView1.Rows.Item(N).Cells("供應商編碼").Value
@@ -203,8 +206,8 @@ Public Class 列印_供應商資料表
         '畫外框線
         Dim yyy As String
         ' N2 is the last sheet row written. For example, 5 suppliers fill rows 3 to 7, so N2 = 7
-        ' and the border range is A2:V7. N2 is set only inside the export loop, so with no rows it
-        ' keeps its earlier value.
+        ' and the border range is A2:V7. N2 starts at the header row 2 before the export loop, so
+        ' with no rows only the header row is bordered.
         yyy = "A2:V" & N2
         xlSheet.Range(yyy).Select
         myExcel.Selection.Borders(Excel.XlBordersIndex.xlDiagonalDown).LineStyle = Excel.Constants.xlNone
