@@ -107,9 +107,10 @@ Public Class 楦頭圖片導入資料庫
 
         Next
 
-        ' The match is case-sensitive: only the listed spellings count as images. A file such as
-        ' "a.Jpg" goes to the Else branch and is deleted from the FTP folder.
-        If QW = "PNG" Or QW = "png" Or QW = "GIF" Or QW = "gif" Or QW = "BMP" Or QW = "bmp" Or QW = "JPG" Or QW = "jpg" Or QW = "JPEG" Or QW = "jpeg" Then
+        ' The match ignores case: any spelling of the listed extensions counts as an image, so a
+        ' file such as "a.Jpg" is accepted.
+        QW = QW.ToLowerInvariant()
+        If QW = "png" Or QW = "gif" Or QW = "bmp" Or QW = "jpg" Or QW = "jpeg" Then
             SQL_最後一筆楦頭圖片編號()
             '---------------------------
             If dr.Read Then
