@@ -21,7 +21,7 @@ Public Class 零用金支付單一覽表
 
         PA1 = 零用金單號_tb.Text
         Call SQL_財務管理系統.SQL_財務帳清單()
-        列印用SQL2 = SQL1
+        If 零用金單號_tb.Text <> "" Then 列印用SQL2 = SQL1 Else 列印用SQL2 = ""
         da.Fill(ds)
         明細_dgv.DataSource = ds.Tables(0)  '連結清單
         conn.Close()
@@ -131,8 +131,9 @@ Public Class 零用金支付單一覽表
             PA = 已審核_dgv.Item(8, e.RowIndex).Value.ToString
             Call SQL_財務管理系統.SQL_簽名檔管理3()
             Dim imgByte() As Byte
-            ' Each returned row replaces the picture, so the last one wins. With no rows, the
-            ' previous slip's signature stays shown.
+            ' Each returned row replaces the picture, so the last one wins. With no rows, no
+            ' signature is shown.
+            PictureBox1.Image = Nothing
             While dr.Read
                 imgByte = New Byte() {}
                 imgByte = dr("簽名檔圖片")
