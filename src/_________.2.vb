@@ -430,7 +430,7 @@ Public Class 製鞋技術資料庫狀態
         JALRORIA.WindowState = FormWindowState.Normal
     End Sub
     Private Sub 楦模轉換_dgv_RowPostPaint(sender As Object, e As Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 楦模轉換_dgv.RowPostPaint
-        Dim p As Pen = New Pen(Color.Blue, 2)
+        Using p As Pen = New Pen(Color.Blue, 2)
         ' The last row is skipped because the check reads the row after it. Without this the index
         ' would run past the end.
         If e.RowIndex = Me.楦模轉換_dgv.Rows.Count - 1 Then
@@ -459,9 +459,10 @@ Public Class 製鞋技術資料庫狀態
                 End If
             Next
         End If
+        End Using
     End Sub
     Private Sub 型體資訊_dgv_RowPostPaint(sender As Object, e As Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 型體資訊_dgv.RowPostPaint
-        Dim p As Pen = New Pen(Color.Blue, 2)
+        Using p As Pen = New Pen(Color.Blue, 2)
         If e.RowIndex = Me.型體資訊_dgv.Rows.Count - 1 Then
             Exit Sub
         End If
@@ -494,9 +495,10 @@ Public Class 製鞋技術資料庫狀態
             Next
 
         End If
+        End Using
     End Sub
     Private Sub 物料清單_dgv_RowPostPaint(sender As Object, e As Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 模具規格_dgv.RowPostPaint
-        Dim p As Pen = New Pen(Color.Blue, 2)
+        Using p As Pen = New Pen(Color.Blue, 2)
         If e.RowIndex = Me.模具規格_dgv.Rows.Count - 1 Then
             Exit Sub
         End If
@@ -517,6 +519,7 @@ Public Class 製鞋技術資料庫狀態
             Next
 
         End If
+        End Using
     End Sub
     Private Sub 楦頭規格_dgv_RowPostPaint(sender As Object, e As Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 楦頭規格_dgv.RowPostPaint
         If e.RowIndex = Me.楦頭規格_dgv.Rows.Count - 1 Then
