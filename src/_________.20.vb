@@ -22,8 +22,8 @@ Public Class 製鞋技術資料庫除錯
             conn.ConnectionString = ConString
             conn.Open()
         End If
-        ' Rows whose picture-side last number is NULL fail NOT LIKE, so any last without a picture
-        ' record is left out of the list.
+        ' Rows whose picture-side last number is NULL fail NOT LIKE, so they are kept explicitly and
+        ' any last without a picture record stays in the list.
         SQL1 = "SELECT  楦頭規格控制表.資料流水號, 楦頭規格控制表.楦頭編號, 楦頭規格控制表.楦頭圖號碼, 楦頭規格控制表.鞋圖號碼, 
                         楦頭規格控制表.楦頭名, 楦頭圖片庫.楦頭圖片編號, 楦頭圖片庫.楦頭編號 AS 楦圖用_楦頭編號, 
                         模具開發控制表.模具開發單號, 模具開發控制表.楦頭編號 AS 模具用_楦頭編號, 模具開發控制表.模具編號, 
@@ -33,7 +33,7 @@ Public Class 製鞋技術資料庫除錯
                         鞋樣素描圖控制表 ON 楦頭規格控制表.楦頭編號 = 鞋樣素描圖控制表.楦頭編號 FULL OUTER JOIN
                         模具開發控制表 ON 楦頭規格控制表.楦頭編號 = 模具開發控制表.楦頭編號 FULL OUTER JOIN
                         楦頭圖片庫 ON 楦頭規格控制表.楦頭編號 = 楦頭圖片庫.楦頭編號
-                WHERE  (楦頭圖片庫.楦頭編號 NOT LIKE 'WL%') AND (楦頭圖片庫.楦頭編號 NOT LIKE 'ML%')
+                WHERE  (楦頭圖片庫.楦頭編號 IS NULL) OR ((楦頭圖片庫.楦頭編號 NOT LIKE 'WL%') AND (楦頭圖片庫.楦頭編號 NOT LIKE 'ML%'))
                 ORDER BY   楦頭規格控制表.楦頭編號"
 
         cmd.Connection = conn
