@@ -76,7 +76,7 @@ Partial Public Class 訂單價格利潤明細表
                                  ORDER BY   訂單控制表.訂單流水號 DESC"
             Else
 
-                SQL1 = MYSQL1 & "WHERE     (訂單控制表.訂單流水號 LIKE '" & 訂單流水號_tb.Text & "') AND (訂單控制表.CXL IS NULL OR 訂單控制表.CXL = 0) AND (訂單控制表.CFMSPEC LIKE 'LANDED BRANDED')
+                SQL1 = MYSQL1 & "WHERE     (訂單控制表.訂單流水號 LIKE '" & 訂單流水號_tb.Text.Replace("'", "''") & "') AND (訂單控制表.CXL IS NULL OR 訂單控制表.CXL = 0) AND (訂單控制表.CFMSPEC LIKE 'LANDED BRANDED')
                                  ORDER BY   訂單控制表.訂單流水號 DESC"
             End If
 
@@ -214,7 +214,7 @@ Partial Public Class 訂單價格利潤明細表
                                            (訂單價格利潤明細表.訂單流水號 Is Not NULL) AND (訂單控制表.CFMSPEC LIKE 'FIRST COST')
                                  ORDER BY   訂單控制表.訂單流水號 DESC"
             Else
-                SQL1 = MYSQL1 & "WHERE     (訂單控制表.訂單流水號 LIKE '" & 訂單流水號_tb.Text & "') AND (訂單控制表.CXL IS NULL OR 訂單控制表.CXL = 0) AND (訂單控制表.CFMSPEC LIKE 'FIRST COST')
+                SQL1 = MYSQL1 & "WHERE     (訂單控制表.訂單流水號 LIKE '" & 訂單流水號_tb.Text.Replace("'", "''") & "') AND (訂單控制表.CXL IS NULL OR 訂單控制表.CXL = 0) AND (訂單控制表.CFMSPEC LIKE 'FIRST COST')
                                  ORDER BY   訂單控制表.訂單流水號 DESC"
             End If
             Set_DGV3載入後設定()
