@@ -131,7 +131,7 @@ Partial Public Class 訂單價格利潤明細表
 
 #Region "Grid"
     Private Sub DataGridView1_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 清單1_dgv.RowPostPaint
-        Dim p As Pen = New Pen(Color.Blue, 2)
+        Using p As Pen = New Pen(Color.Blue, 2)
         ' The last row has no next row to compare with, and reading e.RowIndex + 1 would go past
         ' the grid.
         If e.RowIndex = 清單1_dgv.Rows.Count - 1 Then
@@ -151,10 +151,11 @@ Partial Public Class 訂單價格利潤明細表
         Else
             Exit Sub
         End If
+        End Using
 
     End Sub
     Private Sub DataGridView3_RowPostPaint(sender As Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 清單2_dgv.RowPostPaint
-        Dim p As Pen = New Pen(Color.Blue, 2)
+        Using p As Pen = New Pen(Color.Blue, 2)
         ' The last row has no next row to compare with, and reading e.RowIndex + 1 would go past
         ' the grid.
         If e.RowIndex = 清單2_dgv.Rows.Count - 1 Then
@@ -169,6 +170,7 @@ Partial Public Class 訂單價格利潤明細表
         Else
             Exit Sub
         End If
+        End Using
 
     End Sub
 
