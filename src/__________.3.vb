@@ -66,10 +66,9 @@ Partial Public Class 樣品進度表_英文版_
                         ElseIf 部件B_dgv.Rows(ii).Cells("材料名稱").Value.ToString = "" And 部件B_dgv.Rows(ii).Cells("材料說明").Value.ToString = "" And 部件B_dgv.Rows(ii).Cells("備註").Value.ToString = "" And 部件B_dgv.Rows(ii).Cells("廠商").Value.ToString <> "" Then
                             進度表_dgv.Rows(i).Cells("LINING").Value = a & "、" & 部件B_dgv.Rows(ii).Cells("部件").Value & " - " & 部件B_dgv.Rows(ii).Cells("廠商").Value
                         End If
-                        ' The counter advances after every matching row, even one whose four
-                        ' fields were all blank and wrote nothing. The next item is numbered past
-                        ' it, and the Else branch is used even if LINING is still empty.
-                        a = a + 1
+                        ' The counter advances only once LINING holds text, so a row whose four
+                        ' fields were all blank uses no number and the next row is still the first.
+                        If 進度表_dgv.Rows(i).Cells("LINING").Value.ToString <> "" Then a = a + 1
                     Else
                         ' This table must stay in step with the first-item table above. The only
                         ' difference is that each item is appended after " " & vbCrLf & " ". With
@@ -106,8 +105,8 @@ Partial Public Class 樣品進度表_英文版_
                         ElseIf 部件B_dgv.Rows(ii).Cells("材料名稱").Value.ToString = "" And 部件B_dgv.Rows(ii).Cells("材料說明").Value.ToString = "" And 部件B_dgv.Rows(ii).Cells("備註").Value.ToString = "" And 部件B_dgv.Rows(ii).Cells("廠商").Value.ToString <> "" Then
                             進度表_dgv.Rows(i).Cells("LINING").Value = 進度表_dgv.Rows(i).Cells("LINING").Value & " " & vbCrLf & " " & a & "、" & 部件B_dgv.Rows(ii).Cells("部件").Value & " - " & 部件B_dgv.Rows(ii).Cells("廠商").Value
                         End If
-                        ' The counter advances here for the same reason as in the first-item
-                        ' branch, so a fully blank row still uses up a number.
+                        ' The counter advances here after every matching row, so a fully blank
+                        ' row still uses up a number.
                         a = a + 1
                     End If
                 End If
