@@ -68,9 +68,9 @@ Partial Public Class 樣品進度表_英文版_
                         ElseIf 部件F_dgv.Rows(j).Cells("材料名稱").Value.ToString = "" And 部件F_dgv.Rows(j).Cells("材料說明").Value.ToString = "" And 部件F_dgv.Rows(j).Cells("備註").Value.ToString = "" And 部件F_dgv.Rows(j).Cells("廠商").Value.ToString <> "" Then
                             進度表_dgv.Rows(i).Cells("OTHER").Value = n & "、" & 部件F_dgv.Rows(j).Cells("部件").Value & " - " & 部件F_dgv.Rows(j).Cells("廠商").Value
                         End If
-                        ' n advances for every matching part, including one whose four fields are
-                        ' all empty. Such a part matches no branch and adds no text.
-                        n = n + 1
+                        ' n advances only once the first entry has written text. A part whose four
+                        ' fields are all empty matches no branch, adds no text and takes no number.
+                        If Convert.ToString(進度表_dgv.Rows(i).Cells("OTHER").Value) <> "" Then n = n + 1
                     Else
                         ' Same 15 combinations as the first entry, but each entry is appended
                         ' after " ", a new line and " ". With two parts the cell reads "1、Lining -
@@ -107,8 +107,8 @@ Partial Public Class 樣品進度表_英文版_
                         ElseIf 部件F_dgv.Rows(j).Cells("材料名稱").Value.ToString = "" And 部件F_dgv.Rows(j).Cells("材料說明").Value.ToString = "" And 部件F_dgv.Rows(j).Cells("備註").Value.ToString = "" And 部件F_dgv.Rows(j).Cells("廠商").Value.ToString <> "" Then
                             進度表_dgv.Rows(i).Cells("OTHER").Value = 進度表_dgv.Rows(i).Cells("OTHER").Value & " " & vbNewLine & " " & n & "、" & 部件F_dgv.Rows(j).Cells("部件").Value & " - " & 部件F_dgv.Rows(j).Cells("廠商").Value
                         End If
-                        ' Same rule as for the first entry: the count advances whether or not text
-                        ' was added, so the next entry takes the following number.
+                        ' Here the count advances whether or not text was added, so the next
+                        ' entry takes the following number.
                         n = n + 1
                     End If
                 End If
