@@ -38,10 +38,13 @@ Public Class 列印_零用金支付明細
                 "AND (零用金支付表.核准人 NOT LIKE N'作廢%') AND (零用金支付表.核准日期 LIKE N'" + ComboBox1.Text.Replace("'", "''") + "%')  ORDER BY   零用金支付表.流水號 DESC, 零用金支付明細.項次"
         End If
 
-        CmdSet_For_DGV() '執行Cmd
-        da.Fill(ds) '執行Da
-        DataGridView1.DataSource = ds.Tables(0) '顯示內容
-        conn.Close() '關閉資料庫
+        Try
+            CmdSet_For_DGV() '執行Cmd
+            da.Fill(ds) '執行Da
+            DataGridView1.DataSource = ds.Tables(0) '顯示內容
+        Finally
+            conn.Close() '關閉資料庫
+        End Try
     End Sub
 #End Region
 
