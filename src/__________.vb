@@ -51,6 +51,7 @@ Public Class 列印_量產訂單控制表
         ' loop and the bordered range both depend on that count.
         DataGridView1.AllowUserToAddRows = False
         ConnOpen()
+        Try
         If OPEXC(0) Then
             ' Open means not cancelled (CXL 0 or NULL) with quantity still unshipped. Shipped uses
             ' the same test with the difference equal to 0. Cancelled is CXL = 1 regardless of
@@ -73,7 +74,9 @@ Public Class 列印_量產訂單控制表
         da.SelectCommand.CommandTimeout = 900
         da.Fill(ds)
         DataGridView1.DataSource = ds.Tables(0)
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Writes header row 3 from column B, then fills data from row 4 and hands the sheet to BB. The
@@ -122,31 +125,37 @@ Public Class 列印_量產訂單控制表
         End If
         If CheckBox8.Checked Then
             xlSheet.Cells(3, c) = "PRS"
+            P = c
             Q = c
             c = c + 1
         End If
         If CheckBox9.Checked Then
             xlSheet.Cells(3, c) = "FTY X/F"
+            G = c
             Q = c
             c = c + 1
         End If
         If CheckBox10.Checked Then
             xlSheet.Cells(3, c) = "CUST START XF"
+            H = c
             Q = c
             c = c + 1
         End If
         If CheckBox11.Checked Then
             xlSheet.Cells(3, c) = "CUST CXL XF"
+            J = c
             Q = c
             c = c + 1
         End If
         If CheckBox12.Checked Then
             xlSheet.Cells(3, c) = "PRICE"
+            R = c
             Q = c
             c = c + 1
         End If
         If CheckBox13.Checked Then
             xlSheet.Cells(3, c) = "AMOUNT"
+            A = c
             Q = c
             c = c + 1
         End If
@@ -318,9 +327,8 @@ Public Class 列印_量產訂單控制表
             End If
             If CheckBox8.Checked Then
                 xlSheet.Cells(i + 4, c) = DataGridView1.Rows(i).Cells("訂單數量").Value
-                ' P, G, H, J, R and A are set only inside this loop and are never reset. On a
-                ' sheet with no rows they still hold the previous sheet's columns, or 0 on the
-                ' first sheet.
+                ' P, G, H, J, R and A are also set with the headers above, so a sheet with no
+                ' rows still records its own columns.
                 P = c
                 c = c + 1
             End If
