@@ -519,7 +519,7 @@ Partial Module SQL_基本資料管理
 
     Friend Sub SQL_新增簽名檔管理()
         ConnOpen()
-        SQL1 = "INSERT INTO 簽名檔管理 (圖片流水號, 簽名檔人名, 簽名檔圖片) SELECT '" & SqlText(簽名檔管理.圖檔編號_tb.Text) & "', '" & SqlText(簽名檔管理.簽名檔持有人_cb.Text) & "', BULKCOLUMN FROM OPENROWSET ( BULK '" & SqlText(FTP實體位置 & AA(1) & "\" & 簽名檔管理.檔案名稱_tb.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+        SQL1 = "INSERT INTO 簽名檔管理 (圖片流水號, 簽名檔人名, 簽名檔圖片) SELECT '" & SqlText(簽名檔管理.圖檔編號_tb.Text) & "', '" & SqlText(簽名檔管理.簽名檔持有人_cb.Text) & "', BULKCOLUMN FROM OPENROWSET ( BULK '" & SqlText(FTP實體位置 & AA(1) & "\" & System.IO.Path.GetFileName(簽名檔管理.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
     End Sub
     'https://stackoverflow.com/questions/2492177/ms-sql-access-denied-when-using-sql-server-bulk-insert
