@@ -805,7 +805,7 @@ Module SQL_量產訂單管理系統
         ' each call inserts exactly one attachment row. A missing file makes the whole statement
         ' fail.
         SQL1 = "INSERT INTO 訂單附件資料 (訂單流水號, 附件數, 圖片) SELECT N'" & SqlStr(量產訂單明細表.訂單號_tb.Text) & "',N'" & SqlStr(量產訂單明細表.TextBox3.Text) & "',
-                                          BULKCOLUMN FROM OPENROWSET ( BULK '" & SqlStr(FTP實體位置 & AA(1) & "\" & 量產訂單明細表.TextBox4.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                                          BULKCOLUMN FROM OPENROWSET ( BULK '" & SqlStr(FTP實體位置 & AA(1) & "\" & System.IO.Path.GetFileName(量產訂單明細表.TextBox4.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
 
     End Sub
