@@ -340,7 +340,7 @@ Module SQL_製鞋系統管理
                             SELECT N'" & 模具開發控制表.模具開發單編碼_tb.Text & "',N'" & 模具開發控制表.模具廠_cb.Text & "',N'" & 模具開發控制表.結構_cb.Text & "',N'" & 模具開發控制表.材質_cb.Text & "',N'" & 模具開發控制表.楦頭編號_cb.Text & "',N'" & 模具開發控制表.模具編號_tb.Text & "',
                                    N'" & 模具開發控制表.參考漾鞋編號_tb.Text & "',N'" & 模具開發控制表.品牌_cb.Text & "',N'" & 模具開發控制表.大底廠_cb.Text & "',N'" & 模具開發控制表.尺寸_tb.Text & "',N'" & 模具開發控制表.季節_cb.Text & "',N'" & 模具開發控制表.備註_tb.Text & "',
                                    N'" & gUserName & "',N'" & DTP & "', N'" & 模具開發控制表.CN_tb.Text & "', 
-                                   BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(13) & "\" & 模具開發控制表.檔案名稱_tb.Text & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                                   BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(13) & "\" & System.IO.Path.GetFileName(模具開發控制表.檔案名稱_tb.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
 
         CmdSet_For_dr()
     End Sub
@@ -356,7 +356,7 @@ Module SQL_製鞋系統管理
 
         ConnOpen()
         SQL1 = "UPDATE 模具開發控制表 SET 制表 = N'" & gUserName & "', 制表日期 = N'" & DTP & "', 
-                           圖片 = BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(13) & "\" & 模具開發控制表.檔案名稱_tb.Text & "', SINGLE_BLOB) AS 
+                           圖片 = BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(13) & "\" & System.IO.Path.GetFileName(模具開發控制表.檔案名稱_tb.Text) & "', SINGLE_BLOB) AS 
                     EMPLOYEEPICTURE WHERE (模具開發單號 = '" & 模具開發控制表.模具開發單編碼_tb.Text & "')"
         CmdSet_For_dr()
     End Sub
@@ -429,7 +429,7 @@ Module SQL_製鞋系統管理
 
     Friend Sub SQL_新增鞋樣素描圖控制表()
         ConnOpen()
-        SQL1 = "INSERT INTO 鞋樣素描圖控制表 (鞋樣素描圖編號, 品牌, 楦頭編號, 模具編號, 型體編號, 型體名稱, 圖片) SELECT N'" & 鞋樣素描控制表.鞋樣素描圖編號_tb.Text & "',N'" & 鞋樣素描控制表.品牌_cb.Text & "',N'" & 鞋樣素描控制表.楦頭編號_tb.Text & "',N'" & 鞋樣素描控制表.模具編號_tb.Text & "',N'" & 鞋樣素描控制表.型體編號_tb.Text & "',N'" & 鞋樣素描控制表.型體名稱_tb.Text & "', BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(13) & "\" & 鞋樣素描控制表.檔案名稱_tb.Text & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+        SQL1 = "INSERT INTO 鞋樣素描圖控制表 (鞋樣素描圖編號, 品牌, 楦頭編號, 模具編號, 型體編號, 型體名稱, 圖片) SELECT N'" & 鞋樣素描控制表.鞋樣素描圖編號_tb.Text & "',N'" & 鞋樣素描控制表.品牌_cb.Text & "',N'" & 鞋樣素描控制表.楦頭編號_tb.Text & "',N'" & 鞋樣素描控制表.模具編號_tb.Text & "',N'" & 鞋樣素描控制表.型體編號_tb.Text & "',N'" & 鞋樣素描控制表.型體名稱_tb.Text & "', BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(13) & "\" & System.IO.Path.GetFileName(鞋樣素描控制表.檔案名稱_tb.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
 
     End Sub
@@ -441,7 +441,7 @@ Module SQL_製鞋系統管理
 
     Friend Sub SQL_修改圖片存檔()
         ConnOpen()
-        SQL1 = "UPDATE 鞋樣素描圖控制表 SET 圖片 = BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(13) & "\" & 鞋樣素描控制表.檔案名稱_tb.Text & "', SINGLE_BLOB) AS 
+        SQL1 = "UPDATE 鞋樣素描圖控制表 SET 圖片 = BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(13) & "\" & System.IO.Path.GetFileName(鞋樣素描控制表.檔案名稱_tb.Text) & "', SINGLE_BLOB) AS 
                     EMPLOYEEPICTURE WHERE (鞋樣素描圖編號 = '" & 鞋樣素描控制表.鞋樣素描圖編號_tb.Text & "')"
         CmdSet_For_dr()
     End Sub
