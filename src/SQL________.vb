@@ -202,7 +202,7 @@ Module SQL_資料庫系統管理
     Friend Sub SQL_圖片資料庫管理查詢1()
         ConnOpen()
         SQL1 = "SELECT 圖片資料庫, 是否可用" &
-               " FROM 圖片資料庫管理 WHERE 圖片資料庫 LIKE N'" & 文字值(系統編碼規則_1.圖片資料庫名稱_tb.Text) & "'"
+               " FROM 圖片資料庫管理 WHERE 圖片資料庫 = N'" & 文字值(系統編碼規則_1.圖片資料庫名稱_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_圖片資料庫管理查詢新增()
@@ -213,7 +213,7 @@ Module SQL_資料庫系統管理
     Friend Sub SQL_圖片資料庫管理查詢修改()
         ConnOpen()
         SQL1 = "UPDATE 圖片資料庫管理 SET 是否可用 = '" & 系統編碼規則_1.是否可用_ch.Checked &
-               "' WHERE 圖片資料庫 LIKE N'" & 文字值(系統編碼規則_1.圖片資料庫名稱_tb.Text) & "'"
+               "' WHERE 圖片資料庫 = N'" & 文字值(系統編碼規則_1.圖片資料庫名稱_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
