@@ -92,4 +92,16 @@ Public Class 系統使用者管理測試
         Assert.AreEqual({"資料重複，請從新輸入或檢查", "資料有缺或有誤，請重新檢查"}, 對話框.訊息)
         Assert.AreEqual(1, 測試環境.查詢("SELECT 姓名 FROM 使用者權限管理表 WHERE 帳號 = @P1", 帳號).Rows.Count)
     End Sub
+
+    <Test>
+    Public Sub 修改後CheckBox46至50存入CC45至CC49()
+        Dim 帳號 = 新使用者()
+        Dim f = 開啟()
+        點選列(f.主表單_dgv, "帳號", 帳號)
+        For Each 框 In {f.CheckBox46, f.CheckBox47, f.CheckBox48, f.CheckBox49, f.CheckBox50}
+            框.Checked = True
+        Next
+        f.修改_bt.PerformClick()
+        Assert.AreEqual({True, True, True, True, True}, 測試環境.查詢("SELECT CC45, CC46, CC47, CC48, CC49 FROM 使用者權限管理表 WHERE 帳號 = @P1", 帳號).Rows(0).ItemArray)
+    End Sub
 End Class
