@@ -120,4 +120,15 @@ Public Class 零用金支付申請測試
         Assert.AreEqual(0, f.明細_dgv.Rows.Count)
         Assert.IsTrue(f.Visible)
     End Sub
+
+    <Test>
+    Public Sub 用途含單引號的明細照常存檔()
+        Dim 單號 = 新單("", "", "管理部", 100)
+        Dim f = 開啟()
+        點選列(f.一級未審核_dgv, "流水號", 單號)
+        f.修改_bt.PerformClick()
+        f.明細_dgv.Rows(0).Cells("用途").Value = "O'Neil 午餐"
+        f.修改存檔_bt.PerformClick()
+        Assert.AreEqual("O'Neil 午餐", 明細(單號).Rows(0)("用途"))
+    End Sub
 End Class
