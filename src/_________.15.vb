@@ -18,10 +18,13 @@ Public Class 列印_供應商資料表
         DataGridView1.AllowUserToAddRows = False
         ConnOpen()
         SQL1 = 列印用SQL
-        CmdSet_For_DGV()
-        da.Fill(ds)
-        DataGridView1.DataSource = ds.Tables(0)
-        conn.Close()
+        Try
+            CmdSet_For_DGV()
+            da.Fill(ds)
+            DataGridView1.DataSource = ds.Tables(0)
+        Finally
+            conn.Close()
+        End Try
     End Sub
     Private Sub Set_格式設定()
         ' The grid is hidden. It serves only as the row source for the export, and the small
