@@ -68,7 +68,7 @@ Public Class 一般物料請購單一覽表
             MsgBox("該請購單已轉請款")
             Exit Sub
         End If
-        DTP = Format(Today, "yyyy/MM/dd") & "-" & Format(TimeOfDay, "hh:mm:ss")
+        DTP = Format(Today, "yyyy/MM/dd") & "-" & Format(TimeOfDay, "HH:mm:ss")
         For i = 1 To 999
             WWW = "PC-" & Format(Today, "yyyyMMdd") & "-" & Format(i, "000")
             Call SQL_採購系統管理.SQL_流水號新增()
