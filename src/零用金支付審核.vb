@@ -81,7 +81,7 @@ Public Class 零用金支付審核
             MsgBox("沒有選擇零用金支付單")
             Exit Sub
         End If
-        DTP = Format(Today, "yyyy/MM/dd") & "-" & Format(TimeOfDay, "hh:mm:ss")
+        DTP = Format(Today, "yyyy/MM/dd") & "-" & Format(TimeOfDay, "HH:mm:ss")
         SQL_零用金支付表3()
         conn.Close()
         MsgBox("單據  " & 零用金單號_tb.Text & "  審核完成")
@@ -96,7 +96,7 @@ Public Class 零用金支付審核
         End If
         PA = InputBox("請輸入作廢原因", "作廢")
         If PA = "" Then Exit Sub
-        DTP = Format(Today, "yyyy/MM/dd") & "-" & Format(TimeOfDay, "hh:mm:ss")
+        DTP = Format(Today, "yyyy/MM/dd") & "-" & Format(TimeOfDay, "HH:mm:ss")
         SQL_修改零用金支付表1()
         conn.Close()
         MsgBox("單據  " & 零用金單號_tb.Text & "  已作廢")
