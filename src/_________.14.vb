@@ -413,22 +413,23 @@ Public Class 一般物料請購單申請
     End Sub
 
     Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 明細_dgv.MouseUp
-        If 明細_dgv.SelectedCells.Count = 1 Then
-            已超出 = False
-        End If
+        已超出 = False
 
         If 明細_dgv.SelectedCells.Count > 0 Then
-            ' Sums the selection only when its first cell is in column 5 or 7. Any other first
-            ' column sets 已超出, and the status bar then shows 0 until a single cell is selected
-            ' again.
+            ' Sums the selection only when all its cells are in column 5 or all in column 7. Any
+            ' other column, or a selection spanning several columns, sets 已超出 and the status
+            ' bar shows 0.
             If 明細_dgv.SelectedCells(0).ColumnIndex = 5 Or 明細_dgv.SelectedCells(0).ColumnIndex = 7 Then
+                For k = 0 To 明細_dgv.SelectedCells.Count - 1
+                    If 明細_dgv.SelectedCells(k).ColumnIndex <> 明細_dgv.SelectedCells(0).ColumnIndex Then 已超出 = True
+                Next
                 If 已超出 = False Then
                     Dim Gsm As Double
                     For k = 0 To 明細_dgv.SelectedCells.Count - 1
                         Gsm = Gsm + Val(明細_dgv.Rows(明細_dgv.SelectedCells(k).RowIndex).Cells(明細_dgv.SelectedCells(k).ColumnIndex).Value)
                     Next
-                    ' "#,##0" drops decimals from the sum.
-                    JALRORIA.合計_TSSL.Text = "合計 : " & Format(Gsm, "#,##0")
+                    ' "#,##0.00" keeps the cents, as the columns show them.
+                    JALRORIA.合計_TSSL.Text = "合計 : " & Format(Gsm, "#,##0.00")
                 Else
                     JALRORIA.合計_TSSL.Text = "合計 : " & Format(0, "#,##0")
                 End If
