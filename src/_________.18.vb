@@ -215,16 +215,17 @@ Public Class 零用金支付單一覽表
     End Sub
 
     ''' <summary>
-    ''' A selection that starts outside the amount column sets 已超出, and the status total then stays
-    ''' 0.00 until a single cell is clicked again.
+    ''' A selection with any cell outside the amount column sets 已超出, and the status total then
+    ''' shows 0.00. The flag is worked out afresh for each selection.
     ''' </summary>
     Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 明細_dgv.MouseUp
         Dim i As Integer
         Dim sum As Double
-        If 明細_dgv.SelectedCells.Count = 1 Then 已超出 = False
+        已超出 = False
+        For i = 0 To 明細_dgv.SelectedCells.Count - 1
+            If 明細_dgv.SelectedCells(i).ColumnIndex <> 3 Then 已超出 = True
+        Next
         If 明細_dgv.SelectedCells.Count > 0 Then
-            ' Only the first selected cell's column is checked, so a mixed selection that starts
-            ' on the amount column is still summed.
             If 明細_dgv.SelectedCells(0).ColumnIndex = 3 Then
                 If 已超出 = False Then
                     sum = 0
