@@ -218,13 +218,15 @@ Partial Public Class 樣品單控制表
     End Sub
     Private Sub 明細2_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 明細2_dgv.MouseUp
 
-        If 明細2_dgv.SelectedCells.Count = 1 Then
-            已超出 = False
-        End If
+        ' The flag is worked out afresh for each selection; it is set when any selected cell lies
+        ' outside column 5.
+        已超出 = False
+        For Each 儲存格 As DataGridViewCell In 明細2_dgv.SelectedCells
+            If 儲存格.ColumnIndex <> 5 Then 已超出 = True
+        Next
 
         If 明細2_dgv.SelectedCells.Count > 0 Then
 
-            ' Only the first selected cell's column is checked.
             If 明細2_dgv.SelectedCells(0).ColumnIndex = 5 Then
                 If 已超出 = False Then
                     Dim 總數 As Double = 0
