@@ -213,8 +213,9 @@ Public Class 人員入職資料表
             End If
         Next
 
-        ' Only these ten exact spellings pass; the check is case-sensitive, so "Jpg" or "JPg"
-        ' counts as a non-image and the uploaded file is still deleted from the FTP folder.
+        ' The extension is lower-cased first, so any spelling such as "Jpg" or "JPg" counts as
+        ' an image.
+        temp1 = temp1.ToLowerInvariant()
         If temp1 = "PNG" Or temp1 = "png" Or temp1 = "GIF" Or temp1 = "gif" Or temp1 = "BMP" Or temp1 = "bmp" Or temp1 = "JPG" Or temp1 = "jpg" Or temp1 = "JPEG" Or temp1 = "jpeg" Then
 
         SQL_人事系統管理.SQL_查最後一筆員工編號()
@@ -322,6 +323,7 @@ Public Class 人員入職資料表
             End If
         Next
 
+        temp1 = temp1.ToLowerInvariant()
         If temp1 = "PNG" Or temp1 = "png" Or temp1 = "GIF" Or temp1 = "gif" Or temp1 = "BMP" Or temp1 = "bmp" Or temp1 = "JPG" Or temp1 = "jpg" Or temp1 = "JPEG" Or temp1 = "jpeg" Then
 
             SQL_人事系統管理.SQL_修改人事資料表()
