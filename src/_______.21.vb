@@ -360,8 +360,9 @@ Public Class 驗貨報告資料庫
             End If
         Next
 
-        ' Only all-upper or all-lower extensions match. Jpg, or a name with no dot close enough to
-        ' the end, falls to the delete branch.
+        ' The extension is lower-cased first, so any spelling such as Jpg matches. A name with no
+        ' dot close enough to the end falls to the delete branch.
+        DRM1 = DRM1.ToLowerInvariant()
         If DRM1 = "PNG" Or DRM1 = "png" _
                     Or DRM1 = "GIF" Or DRM1 = "gif" _
                     Or DRM1 = "BMP" Or DRM1 = "bmp" _
