@@ -190,8 +190,8 @@ Public Class 鞋型圖片導入資料庫
                 B1 = B1 & Mid(DN, kk, 1)
             End If
         Next kk
-        ' Only all-upper or all-lower extensions match, so "Jpg" takes the delete branch and the
-        ' FTP file is removed.
+        ' The extension is lower-cased first, so any spelling such as "Jpg" counts as an image.
+        B1 = B1.ToLowerInvariant()
         If B1 = "PNG" Or B1 = "png" Or B1 = "GIF" Or B1 = "gif" Or B1 = "BMP" Or B1 = "bmp" Or B1 = "JPG" Or B1 = "jpg" Or B1 = "JPEG" Or B1 = "jpeg" Then
             SQL_圖片管理.SQL_查詢最後一筆鞋型圖片資料庫()
             ' With no earlier record the count starts from zero, so the first picture gets
