@@ -119,7 +119,7 @@ Public Class 驗貨報告資料庫
     End Sub
 
     Private Sub 主表單_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 主表單_dgv.RowPostPaint
-        Dim linePen As New Pen(Color.Blue, 2)
+        Using linePen As New Pen(Color.Blue, 2)
         Dim current, nextC As String
         '取得目前資料列/下一列的客戶訂單號欄位值，做為資料分組的依據
         If e.RowIndex = Me.主表單_dgv.Rows.Count - 1 Then Exit Sub
@@ -135,6 +135,7 @@ Public Class 驗貨報告資料庫
             e.Graphics.DrawLine(linePen, starts, y, ends, y)
         Else
         End If
+        End Using
 
     End Sub
 
