@@ -310,7 +310,9 @@ Partial Public Class 樣品單控制表
         If 表.Item(0, e.RowIndex).Value.ToString() <> 表.Item(0, e.RowIndex + 1).Value.ToString() Then
             Dim X1 As Integer = If(表.RowHeadersVisible, 表.RowHeadersWidth, 0)
             Dim Y As Integer = e.RowBounds.Top + e.RowBounds.Height - 1
-            e.Graphics.DrawLine(New Pen(Color.Blue, 2), X1, Y, X1 + 表.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 表.HorizontalScrollingOffset, Y)
+            Using 筆 As New Pen(Color.Blue, 2)
+                e.Graphics.DrawLine(筆, X1, Y, X1 + 表.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 表.HorizontalScrollingOffset, Y)
+            End Using
         End If
     End Sub
 #End Region
