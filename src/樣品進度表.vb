@@ -137,7 +137,9 @@ Partial Public Class 樣品進度表
         If 格.Rows(e.RowIndex).Cells(欄).Value.ToString <> 格.Rows(e.RowIndex + 1).Cells(欄).Value.ToString Then
             Dim x As Integer = If(格.RowHeadersVisible, 格.RowHeadersWidth, 0)
             Dim y As Integer = e.RowBounds.Top + e.RowBounds.Height - 1
-            e.Graphics.DrawLine(New Pen(Color.Blue, 2), x, y, x + 格.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 格.HorizontalScrollingOffset, y)
+            Using 筆 As New Pen(Color.Blue, 2)
+                e.Graphics.DrawLine(筆, x, y, x + 格.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 格.HorizontalScrollingOffset, y)
+            End Using
         End If
     End Sub
 
