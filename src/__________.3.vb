@@ -105,9 +105,9 @@ Partial Public Class 樣品進度表_英文版_
                         ElseIf 部件B_dgv.Rows(ii).Cells("材料名稱").Value.ToString = "" And 部件B_dgv.Rows(ii).Cells("材料說明").Value.ToString = "" And 部件B_dgv.Rows(ii).Cells("備註").Value.ToString = "" And 部件B_dgv.Rows(ii).Cells("廠商").Value.ToString <> "" Then
                             進度表_dgv.Rows(i).Cells("LINING").Value = 進度表_dgv.Rows(i).Cells("LINING").Value & " " & vbCrLf & " " & a & "、" & 部件B_dgv.Rows(ii).Cells("部件").Value & " - " & 部件B_dgv.Rows(ii).Cells("廠商").Value
                         End If
-                        ' The counter advances here after every matching row, so a fully blank
-                        ' row still uses up a number.
-                        a = a + 1
+                        ' The counter advances here only when something was appended, so a fully
+                        ' blank row uses no number.
+                        If 部件B_dgv.Rows(ii).Cells("材料名稱").Value.ToString <> "" Or 部件B_dgv.Rows(ii).Cells("材料說明").Value.ToString <> "" Or 部件B_dgv.Rows(ii).Cells("備註").Value.ToString <> "" Or 部件B_dgv.Rows(ii).Cells("廠商").Value.ToString <> "" Then a = a + 1
                     End If
                 End If
             Next
