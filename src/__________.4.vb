@@ -108,7 +108,7 @@ Partial Public Class 樣品進度表_英文版_
                         ElseIf 部件C_dgv.Rows(z).Cells("材料名稱").Value.ToString = "" And 部件C_dgv.Rows(z).Cells("材料說明").Value.ToString = "" And 部件C_dgv.Rows(z).Cells("備註").Value.ToString = "" And 部件C_dgv.Rows(z).Cells("廠商").Value.ToString <> "" Then
                             進度表_dgv.Rows(p).Cells("BUCKLE").Value = 進度表_dgv.Rows(p).Cells("BUCKLE").Value & " " & vbNewLine & " " & 件 & "、" & 部件C_dgv.Rows(z).Cells("部件").Value & " - " & 部件C_dgv.Rows(z).Cells("廠商").Value
                         End If
-                        件 = 件 + 1
+                        If 部件C_dgv.Rows(z).Cells("材料名稱").Value.ToString <> "" Or 部件C_dgv.Rows(z).Cells("材料說明").Value.ToString <> "" Or 部件C_dgv.Rows(z).Cells("備註").Value.ToString <> "" Or 部件C_dgv.Rows(z).Cells("廠商").Value.ToString <> "" Then 件 = 件 + 1
                     End If
                 End If
             Next z
