@@ -107,9 +107,9 @@ Partial Public Class 樣品進度表_英文版_
                         ElseIf 部件F_dgv.Rows(j).Cells("材料名稱").Value.ToString = "" And 部件F_dgv.Rows(j).Cells("材料說明").Value.ToString = "" And 部件F_dgv.Rows(j).Cells("備註").Value.ToString = "" And 部件F_dgv.Rows(j).Cells("廠商").Value.ToString <> "" Then
                             進度表_dgv.Rows(i).Cells("OTHER").Value = 進度表_dgv.Rows(i).Cells("OTHER").Value & " " & vbNewLine & " " & n & "、" & 部件F_dgv.Rows(j).Cells("部件").Value & " - " & 部件F_dgv.Rows(j).Cells("廠商").Value
                         End If
-                        ' Here the count advances whether or not text was added, so the next
-                        ' entry takes the following number.
-                        n = n + 1
+                        ' Here too the count advances only when text was added, so a part whose
+                        ' four fields are all empty takes no number.
+                        If 部件F_dgv.Rows(j).Cells("材料名稱").Value.ToString <> "" Or 部件F_dgv.Rows(j).Cells("材料說明").Value.ToString <> "" Or 部件F_dgv.Rows(j).Cells("備註").Value.ToString <> "" Or 部件F_dgv.Rows(j).Cells("廠商").Value.ToString <> "" Then n = n + 1
                     End If
                 End If
             Next
