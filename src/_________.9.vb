@@ -251,7 +251,8 @@ Partial Public Class 訂單價格利潤明細表
 
 #Region "查詢資料"
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles 關鍵字查詢_bt.Click
-        PA = InputBox("請輸入要查詢的資料")
+        ' Quotes are doubled here, since the list queries splice PA into their LIKE patterns.
+        PA = InputBox("請輸入要查詢的資料").Replace("'", "''")
         訂單流水號_tb.Text = ""
         ' "LANDED BRANDED" orders use 清單1_dgv. All other order types use 清單2_dgv. Saving and
         ' modifying follow the same rule.
