@@ -36,6 +36,16 @@ Public Class 楦頭圖片導入資料庫測試
     End Sub
 
     <Test>
+    Public Sub 副檔名大小寫混合的楦頭圖片也匯入()
+        點選列(畫面.表單_dgv, "楦頭編號", 楦頭)
+        Dim 內容 = 圖檔(Color.Green)
+        拖放(畫面.檔案名稱_tb, 放入FTP資料夾(13, 楦頭 & ".Png", 內容))
+        畫面.確認儲存_bt.PerformClick()
+        Dim 圖 = 測試環境.查詢("SELECT 楦頭圖片 FROM 楦頭圖片庫 WHERE 楦頭編號 = @P1", 楦頭).Rows.Cast(Of DataRow).Single
+        Assert.That(圖(0), [Is].EqualTo(內容))
+    End Sub
+
+    <Test>
     Public Sub 已有圖片的楦頭不可重複匯入()
         測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號) VALUES (@P1, N'')", 楦頭)
         點選列(畫面.表單_dgv, "楦頭編號", 楦頭)
