@@ -9,8 +9,8 @@ Public Class 訂單價格利潤明細表測試
     End Function
 
     ''' <summary>A LANDED BRANDED order: unit price 20, 100 pairs; once filed, also a profit detail of this year.</summary>
-    Private Sub 新訂單(已建檔 As Boolean)
-        訂單 = 唯一("OR")
+    Private Sub 新訂單(已建檔 As Boolean, Optional 前綴 As String = "OR")
+        訂單 = 唯一(前綴)
         資料 = 唯一("DA")
         測試環境.執行("INSERT INTO 訂單控制表 (訂單流水號, 資料流水號, 年份季度, 客戶訂單號, 型體號碼, GOODBOX, APMA確認, TVW, 訂單數量, 客戶交期, 客戶交期1, 單價, 總金額, BUYER, CFMSPEC, CXL) VALUES (@P1, @P2, N'SS26', @P1, N'ST-1', N'跑鞋', N'黑', N'T1', 100, N'2026/03/01', N'2026/03/31', 20, 0, N'BUY', N'LANDED BRANDED', 0)", 訂單, 資料)
         If 已建檔 Then
@@ -46,6 +46,14 @@ Public Class 訂單價格利潤明細表測試
         Assert.AreEqual(2000D, 測試環境.查詢("SELECT 總金額 FROM 訂單控制表 WHERE 資料流水號 = @P1", 資料).Rows(0)(0))
         Assert.IsFalse(流水號們(f.未完成流水號清單_dgv, "訂單流水號").Contains(訂單))
         Assert.IsTrue(f.已建檔_ch.Checked)
+    End Sub
+
+    <Test>
+    Public Sub 選流水號含單引號的未建檔訂單()
+        新訂單(False, "O'R")
+        Dim f = 開啟()
+        點選列(f.未完成流水號清單_dgv, "訂單流水號", 訂單)
+        Assert.AreEqual({訂單}, 流水號們(f.清單1_dgv, "訂單流水號"))
     End Sub
 
     <Test>
