@@ -168,7 +168,7 @@ Public Class 驗貨報告資料庫
 
         ' For example, the name becomes 驗貨報告-<quarter>-<order>-<style>.jpg.
         SaveFileDialog1.FileName = TT & "-" & 年份季度_tb.Text & "-" & 客戶訂單號_tb.Text & "-" & 型體名稱_tb.Text & ".jpg"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         文件夾_tb.Text = SaveFileDialog1.FileName
         Dim ds As New DataSet
         SQL_品保系統.SQL_驗貨報告圖庫1()
