@@ -150,9 +150,8 @@ Public Class 零用金支付申請
         二級作廢_dgv.Columns(9).Visible = False
     End Sub
     Private Sub Set_日期格式轉換()
-        ' "hh" is the 12-hour clock and DTP carries no AM/PM marker. DTP1 (yyyyMMdd) becomes the
-        ' date part of the request number.
-        DTP = Format(Today, "yyyy/MM/dd") & "-" & Format(TimeOfDay, "hh:mm:ss")
+        ' DTP1 (yyyyMMdd) becomes the date part of the request number.
+        DTP = Format(Today, "yyyy/MM/dd") & "-" & Format(TimeOfDay, "HH:mm:ss")
         DTP1 = Format(Today, "yyyyMMdd")
     End Sub
     Private Sub ComboBox1下拉表單資料載入()
