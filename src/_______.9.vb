@@ -203,8 +203,12 @@ Public Class 楦頭圖片資料庫
                 request.Credentials = credential
                 request.Method = "DELE"
                 request.UseBinary = True
-                response = request.GetResponse()
-                response.Close()
+                Try
+                    response = request.GetResponse()
+                    response.Close()
+                Catch ex As WebException
+                    MsgBox(ex.Message)
+                End Try
 
                 WebBrowser1.Refresh()
 
@@ -220,8 +224,12 @@ Public Class 楦頭圖片資料庫
                 request.Credentials = credential
                 request.Method = "DELE"
                 request.UseBinary = True
-                response = request.GetResponse()
-                response.Close()
+                Try
+                    response = request.GetResponse()
+                    response.Close()
+                Catch ex As WebException
+                    MsgBox(ex.Message)
+                End Try
 
                 WebBrowser1.Refresh()
 
