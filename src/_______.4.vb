@@ -274,9 +274,13 @@ Public Class 人員入職資料表
         h.Credentials = NC2
         h.Method = "DELE"
         h.UseBinary = True
-        Dim Res As System.Net.FtpWebResponse = h.GetResponse
-        ''使用NetworkCredential進入ftp伺服器
-        Res.Close()
+        Try
+            Dim Res As System.Net.FtpWebResponse = h.GetResponse
+            ''使用NetworkCredential進入ftp伺服器
+            Res.Close()
+        Catch ex As WebException
+            MsgBox(ex.Message)
+        End Try
         WebBrowser1.Refresh()
         檔案名稱_tb.Text = ""
         Else
@@ -288,9 +292,13 @@ Public Class 人員入職資料表
             h.Credentials = NC2
             h.Method = "DELE"
             h.UseBinary = True
-            Dim Res As System.Net.FtpWebResponse = h.GetResponse
-            ''使用NetworkCredential進入ftp伺服器
-            Res.Close()
+            Try
+                Dim Res As System.Net.FtpWebResponse = h.GetResponse
+                ''使用NetworkCredential進入ftp伺服器
+                Res.Close()
+            Catch ex As WebException
+                MsgBox(ex.Message)
+            End Try
             WebBrowser1.Refresh()
             檔案名稱_tb.Text = ""
             MsgBox("上傳文件並非常用圖片格式，文件已自動刪除，請專換成常用圖片檔案再行操作。")
@@ -340,9 +348,13 @@ Public Class 人員入職資料表
             h.Credentials = NC2
             h.Method = "DELE"
             h.UseBinary = True
-            Dim Res As System.Net.FtpWebResponse = h.GetResponse
-            ''使用NetworkCredential進入ftp伺服器
-            Res.Close()
+            Try
+                Dim Res As System.Net.FtpWebResponse = h.GetResponse
+                ''使用NetworkCredential進入ftp伺服器
+                Res.Close()
+            Catch ex As WebException
+                MsgBox(ex.Message)
+            End Try
             WebBrowser1.Refresh()
             檔案名稱_tb.Text = ""
         Else
@@ -354,9 +366,13 @@ Public Class 人員入職資料表
             h.Credentials = NC2
             h.Method = "DELE"
             h.UseBinary = True
-            Dim Res As System.Net.FtpWebResponse = h.GetResponse
-            ''使用NetworkCredential進入ftp伺服器
-            Res.Close()
+            Try
+                Dim Res As System.Net.FtpWebResponse = h.GetResponse
+                ''使用NetworkCredential進入ftp伺服器
+                Res.Close()
+            Catch ex As WebException
+                MsgBox(ex.Message)
+            End Try
             WebBrowser1.Refresh()
             檔案名稱_tb.Text = ""
             MsgBox("上傳文件並非常用圖片格式，文件已自動刪除，請專換成常用圖片檔案再行操作。")
