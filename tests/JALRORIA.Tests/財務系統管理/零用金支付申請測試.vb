@@ -58,6 +58,21 @@ Public Class 零用金支付申請測試
     End Sub
 
     <Test>
+    Public Sub 未送出的單在點選他單後關閉只刪除新單()
+        Dim 舊單 = 新單("", "", "管理部", 100)
+        Dim f = 開啟()
+        f.開立零用金支付單_bt.PerformClick()
+        Dim 單號 = f.零用金單號_tb.Text
+        f.新增_bt.PerformClick()
+        點選列(f.一級未審核_dgv, "流水號", 舊單)
+        f.Close()
+        Assert.IsNull(單頭(單號))
+        Assert.AreEqual(0, 明細(單號).Rows.Count)
+        Assert.IsNotNull(單頭(舊單))
+        Assert.AreEqual(1, 明細(舊單).Rows.Count)
+    End Sub
+
+    <Test>
     Public Sub 修改待審核單的明細()
         Dim 單號 = 新單("", "", "管理部", 100)
         Dim f = 開啟()
