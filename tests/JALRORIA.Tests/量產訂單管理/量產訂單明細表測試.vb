@@ -111,6 +111,15 @@ Public Class 量產訂單明細表測試
     End Sub
 
     <Test>
+    Public Sub 附件過百後序號接在最大號之後()
+        For Each 附件數 In {"V99", "V100"}
+            測試環境.執行("INSERT INTO 訂單附件資料 (訂單流水號, 附件數, 圖片) VALUES (@P1, @P2, @P3)", 訂單, 附件數, 圖檔())
+        Next
+        在對話中(Of Form)(Sub() 畫面.訂單附件導入_bt.PerformClick(), Sub(資料夾) Return)
+        Assert.That(畫面.TextBox3.Text, [Is].EqualTo("V101"))
+    End Sub
+
+    <Test>
     Public Sub 點選附件顯示並旋轉翻轉()
         測試環境.執行("INSERT INTO 訂單附件資料 (訂單流水號, 附件數, 圖片) VALUES (@P1, N'V01', @P2)", 訂單, 圖檔())
         重開()
