@@ -95,6 +95,18 @@ Public Class 系統編碼規則_1測試
     End Sub
 
     <Test>
+    Public Sub 刪除時按取消不刪除()
+        Dim 名稱 = 唯一("L")
+        Dim f = 開啟()
+        f.職稱清單管理_tb.Text = 名稱
+        f.職稱清單管理新增_bt.PerformClick()
+        f.職稱清單管理_tb.Text = 名稱
+        對話框.回答("Cancel")
+        f.職稱清單管理刪除_bt.PerformClick()
+        Assert.AreEqual(1, 測試環境.查詢("SELECT 職稱 FROM METOO職稱清單 WHERE 職稱 = @P1", 名稱).Rows.Count)
+    End Sub
+
+    <Test>
     Public Sub 儲存圖片伺服器上限並重新讀取()
         Dim f = 開啟()
         Try
