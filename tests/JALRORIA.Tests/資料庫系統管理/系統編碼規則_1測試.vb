@@ -107,6 +107,16 @@ Public Class 系統編碼規則_1測試
     End Sub
 
     <Test>
+    Public Sub 帳本名稱按取消不新增()
+        Dim 空白帳本 = Function() 測試環境.查詢("SELECT 編號 FROM 財務帳本編號 WHERE 帳本名稱 = N''").Rows.Count
+        Dim 原有 = 空白帳本()
+        Dim f = 開啟()
+        對話框.回答("Cancel")
+        f.帳本_新增_bt.PerformClick()
+        Assert.AreEqual(原有, 空白帳本())
+    End Sub
+
+    <Test>
     Public Sub 儲存圖片伺服器上限並重新讀取()
         Dim f = 開啟()
         Try
