@@ -106,12 +106,12 @@ Partial Public Class 列印_樣品單_NEW
         ' stage the query is run once to test for a row, then run again to read the bytes.
         PictureBox1.Image = Nothing
         ConnOpen()
-        SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("客戶").Value & "", "'", "''") & "' AND 形體號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "' AND 形體名 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體名稱").Value & "", "'", "''") & "' AND 類別 LIKE N'設計圖'"
+        SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("客戶").Value & "", "'", "''") & "' AND 形體號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "' AND 形體名 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體名稱").Value & "", "'", "''") & "' AND 類別 LIKE N'設計圖' AND 圖片 IS NOT NULL"
         CmdSet_For_dr()
         If dr.Read Then
             PictureBox1.Image = Nothing
             ConnOpen()
-            SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("客戶").Value & "", "'", "''") & "' AND 形體號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "' AND 形體名 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體名稱").Value & "", "'", "''") & "' AND 類別 LIKE N'設計圖'"
+            SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("客戶").Value & "", "'", "''") & "' AND 形體號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "' AND 形體名 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體名稱").Value & "", "'", "''") & "' AND 類別 LIKE N'設計圖' AND 圖片 IS NOT NULL"
             CmdSet_For_dr()
             ' Every returned row is decoded and the last one wins. With TOP(1) only one row comes
             ' back, but the sketch-table query has no TOP, so several rows can replace each other.
@@ -127,12 +127,12 @@ Partial Public Class 列印_樣品單_NEW
         Else
             PictureBox1.Image = Nothing
             ConnOpen()
-            SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("客戶").Value & "", "'", "''") & "' AND 形體號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "'"
+            SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("客戶").Value & "", "'", "''") & "' AND 形體號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "' AND 圖片 IS NOT NULL"
             CmdSet_For_dr()
             If dr.Read Then
                 PictureBox1.Image = Nothing
                 ConnOpen()
-                SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("客戶").Value & "", "'", "''") & "' AND 形體號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "'"
+                SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("客戶").Value & "", "'", "''") & "' AND 形體號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "' AND 圖片 IS NOT NULL"
                 CmdSet_For_dr()
                 Do While dr.Read
                     Dim byteBLOBData() As Byte = New Byte(-1) {}
@@ -144,12 +144,12 @@ Partial Public Class 列印_樣品單_NEW
             Else
                 PictureBox1.Image = Nothing
                 ConnOpen()
-                SQL1 = "SELECT 圖片 FROM 鞋樣素描圖控制表 WHERE 型體編號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "'"
+                SQL1 = "SELECT 圖片 FROM 鞋樣素描圖控制表 WHERE 型體編號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "' AND 圖片 IS NOT NULL"
                 CmdSet_For_dr()
                 If dr.Read Then
                     PictureBox1.Image = Nothing
                     ConnOpen()
-                    SQL1 = "SELECT 圖片 FROM 鞋樣素描圖控制表 WHERE 型體編號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "'"
+                    SQL1 = "SELECT 圖片 FROM 鞋樣素描圖控制表 WHERE 型體編號 LIKE N'" & Replace(DataGridView1.Rows(0).Cells("型體號碼").Value & "", "'", "''") & "' AND 圖片 IS NOT NULL"
                     CmdSet_For_dr()
                     Do While dr.Read
                         Dim byteBLOBData() As Byte = New Byte(-1) {}
