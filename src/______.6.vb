@@ -186,7 +186,7 @@ Public Class 人事請假申請
         End If
         編號 = 員工_dgv.Item(0, e.RowIndex).Value.ToString
         員工編號_tb.Text = 員工_dgv.Item(0, e.RowIndex).Value.ToString
-        入職日期_dtp.Value = 員工_dgv.Item(3, e.RowIndex).Value.ToString
+        If 員工_dgv.Item(3, e.RowIndex).Value.ToString <> "" Then 入職日期_dtp.Value = 員工_dgv.Item(3, e.RowIndex).Value.ToString
         申請人_tb.Text = 員工_dgv.Item(1, e.RowIndex).Value.ToString
         Set_考勤明細()
         ' This counts day boundaries from the hire date to today, so it is 0 on the hire day.
