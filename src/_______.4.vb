@@ -97,7 +97,7 @@ Public Class 人員入職資料表
         員工編號_tb.Text = 在職人員_dgv.Item(0, e.RowIndex).Value.ToString()
         登入姓名_tb.Text = 在職人員_dgv.Item(1, e.RowIndex).Value.ToString()
         姓名_tb.Text = 在職人員_dgv.Item(2, e.RowIndex).Value.ToString()
-        入職日期_dtp.Value = CDate(在職人員_dgv.Item(3, e.RowIndex).Value.ToString())
+        If 在職人員_dgv.Item(3, e.RowIndex).Value.ToString() <> "" Then 入職日期_dtp.Value = CDate(在職人員_dgv.Item(3, e.RowIndex).Value.ToString())
         離職日期_dtp.Text = 在職人員_dgv.Item(4, e.RowIndex).Value.ToString()
 
         ' This counts calendar days from the hire date to today, so a hire date of today gives 0.
