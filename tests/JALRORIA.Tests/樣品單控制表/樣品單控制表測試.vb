@@ -78,6 +78,17 @@ Public Class 樣品單控制表測試
     End Sub
 
     <Test>
+    Public Sub 客戶與型體名稱含單引號照樣存檔()
+        開啟(登入.管理員().樣品單控制表ToolStripMenuItem)
+        f.一般新增_bt.PerformClick()
+        Dim SO = f.SO_tb.Text
+        f.SEASON_cb.Text = "SS25" : f.CUST_cb.Text = "O'Neil" : f.STYLE_cb.Text = "ST-9" : f.STYLEname_cb.Text = "KID'S RUNNER" : f.COUNTRY1_cb.Text = "越南"
+        f.存檔_bt.PerformClick()
+        Dim 表頭 = 測試環境.查詢("SELECT 客戶, 型體名稱 FROM 樣品訂單控制表 WHERE SO = @P1", SO)
+        Assert.That(表頭.Rows(0).ItemArray, [Is].EqualTo({"O'Neil", "KID'S RUNNER"}))
+    End Sub
+
+    <Test>
     Public Sub 必填欄空白或未選單時拒絕()
         開啟()
         f.新增_bt.PerformClick()
@@ -172,6 +183,19 @@ Public Class 樣品單控制表測試
         f.刪除3_bt.PerformClick()
         Assert.That(筆數("SELECT SO FROM 樣品訂單控制表 WHERE SO = @P1 UNION ALL SELECT SO FROM 樣品訂單清單 WHERE SO = @P1 UNION ALL SELECT SO FROM 樣品訂單部件表 WHERE SO = @P1", SO), [Is].EqualTo(0))
         Assert.That(f.樣品單_dgv.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells("SO").Value.ToString = SO), [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub 刪除名稱含底線的部件不刪其他部件()
+        Dim SO = 準備樣品單()
+        Dim 流水號 = "SL9" & SO.Substring(3) & "01"
+        測試環境.執行("INSERT INTO 樣品訂單部件表 (SO, 項次, 部件, 材料名稱, 材料說明, 備註, 廠商, 版次, 流水號) VALUES (@P1, N'3', N'B.中底_A', N'', N'', N'', N'', N'V01', @P2), (@P1, N'4', N'B.中底XA', N'', N'', N'', N'', N'V01', @P2)", SO, 流水號)
+        開啟並選(SO)
+        點選列(f.明細3_dgv, "部件", "B.中底_A")
+        對話框.回答("OK")
+        f.刪除1_bt.PerformClick()
+        Assert.That(欄值(f.明細3_dgv, "部件"), Does.Contain("B.中底XA").And.Not.Contain("B.中底_A"))
+        Assert.That(筆數("SELECT 部件 FROM 樣品訂單部件表 WHERE SO = @P1", SO), [Is].EqualTo(5))
     End Sub
 
     <Test>
