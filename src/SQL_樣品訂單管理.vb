@@ -1,8 +1,8 @@
 Module SQL_樣品訂單管理
-    Private Function SQL_Q(ByVal s As String) As String
+    Private Function SqlText(ByVal s As String) As String
         Return s.Replace("'", "''")
     End Function
-    Private Function SQL_L(ByVal s As String) As String
+    Private Function SqlLikeText(ByVal s As String) As String
         Return s.Replace("'", "''").Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]")
     End Function
 #Region "樣品單資料庫除錯_1"
@@ -42,23 +42,23 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_樣品清單()
         Call ConnOpen()
-        SQL1 = "SELECT 項次, 顏色, 架號, 借出者, 數量, SIZE, KEEP, 流水號, 版次 FROM 樣品訂單清單 WHERE (SO LIKE N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "') ORDER BY 項次"
+        SQL1 = "SELECT 項次, 顏色, 架號, 借出者, 數量, SIZE, KEEP, 流水號, 版次 FROM 樣品訂單清單 WHERE (SO LIKE N'" & SqlText(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SqlText(樣品單控制表.版次_tb.Text) & "') ORDER BY 項次"
         Call CmdSet_For_DGV()
     End Sub
     Friend Sub SQL_樣品訂單清單2()
         Call ConnOpen()
-        SQL1 = "SELECT 樣品訂單清單.項次, 樣品訂單部件表.部件, 樣品訂單部件表.材料名稱, 樣品訂單部件表.材料說明 AS 顏色, 樣品訂單部件表.廠商, 樣品訂單部件表.備註, 樣品訂單部件表.版次, 樣品訂單部件表.流水號, 樣品訂單部件表.項次 AS 排列 FROM 樣品訂單部件表 INNER JOIN 樣品訂單清單 ON 樣品訂單部件表.流水號 = 樣品訂單清單.流水號 WHERE (樣品訂單部件表.SO LIKE N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "') AND (樣品訂單部件表.版次 LIKE N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "') 
+        SQL1 = "SELECT 樣品訂單清單.項次, 樣品訂單部件表.部件, 樣品訂單部件表.材料名稱, 樣品訂單部件表.材料說明 AS 顏色, 樣品訂單部件表.廠商, 樣品訂單部件表.備註, 樣品訂單部件表.版次, 樣品訂單部件表.流水號, 樣品訂單部件表.項次 AS 排列 FROM 樣品訂單部件表 INNER JOIN 樣品訂單清單 ON 樣品訂單部件表.流水號 = 樣品訂單清單.流水號 WHERE (樣品訂單部件表.SO LIKE N'" & SqlText(樣品單控制表.SO_tb.Text) & "') AND (樣品訂單部件表.版次 LIKE N'" & SqlText(樣品單控制表.版次_tb.Text) & "') 
                 ORDER BY   樣品訂單部件表.流水號, 樣品訂單部件表.項次, 樣品訂單部件表.部件"
         Call CmdSet_For_DGV()
     End Sub
     Friend Sub SQL_樣品訂單清單3()
         Call ConnOpen()
-        SQL1 = "SELECT 部件 FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "') AND (版次 LIKE N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "') GROUP BY 部件"
+        SQL1 = "SELECT 部件 FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SqlText(樣品單控制表.SO_tb.Text) & "') AND (版次 LIKE N'" & SqlText(樣品單控制表.版次_tb.Text) & "') GROUP BY 部件"
         Call CmdSet_For_DGV()
     End Sub
     Friend Sub SQL_樣品訂單清單4()
         Call ConnOpen()
-        SQL1 = "SELECT 項次, 備註 FROM 樣品訂單清單 WHERE (SO LIKE N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "') ORDER BY 項次"
+        SQL1 = "SELECT 項次, 備註 FROM 樣品訂單清單 WHERE (SO LIKE N'" & SqlText(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SqlText(樣品單控制表.版次_tb.Text) & "') ORDER BY 項次"
         Call CmdSet_For_DGV()
     End Sub
     Friend Sub SQL_國家清單()
@@ -78,17 +78,17 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_型體控制表清單()
         Call ConnOpen()
-        SQL1 = "SELECT 型體號碼 FROM 型體控制表 WHERE 客戶簡稱 LIKE N'" & SQL_Q(樣品單控制表.CUST_cb.Text) & "' ORDER BY 型體號碼"
+        SQL1 = "SELECT 型體號碼 FROM 型體控制表 WHERE 客戶簡稱 LIKE N'" & SqlText(樣品單控制表.CUST_cb.Text) & "' ORDER BY 型體號碼"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_型體控制表清單1()
         Call ConnOpen()
-        SQL1 = "SELECT 型體名稱 FROM 型體控制表 WHERE 型體號碼 LIKE N'" & SQL_Q(樣品單控制表.STYLE_cb.Text) & "' ORDER BY 型體名稱"
+        SQL1 = "SELECT 型體名稱 FROM 型體控制表 WHERE 型體號碼 LIKE N'" & SqlText(樣品單控制表.STYLE_cb.Text) & "' ORDER BY 型體名稱"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_部件清單1()
         Call ConnOpen()
-        SQL1 = "SELECT 部件 FROM 部件清單 WHERE 部件 LIKE N'" & SQL_Q(樣品單控制表.新增_cb.Text) & "%' AND 樣品單用選擇 LIKE '1' ORDER BY 部件"
+        SQL1 = "SELECT 部件 FROM 部件清單 WHERE 部件 LIKE N'" & SqlText(樣品單控制表.新增_cb.Text) & "%' AND 樣品單用選擇 LIKE '1' ORDER BY 部件"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_工廠控制表()
@@ -149,7 +149,7 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_模具開發控制表2()
         Call ConnOpen()
-        SQL1 = "SELECT CN FROM 模具開發控制表 WHERE 模具編號 LIKE N'" & SQL_Q(樣品單控制表.模具編號_cb.Text) & "'"
+        SQL1 = "SELECT CN FROM 模具開發控制表 WHERE 模具編號 LIKE N'" & SqlText(樣品單控制表.模具編號_cb.Text) & "'"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_下拉清單顏色()
@@ -164,44 +164,44 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_刪除樣品訂單控制表()
         Call ConnOpen()
-        SQL1 = "DELETE FROM 樣品訂單控制表 WHERE (SO LIKE N'" & SQL_L(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SQL_L(樣品單控制表.版次_tb.Text) & "')"
+        SQL1 = "DELETE FROM 樣品訂單控制表 WHERE (SO LIKE N'" & SqlLikeText(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SqlLikeText(樣品單控制表.版次_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_刪除樣品訂單清單()
         Call ConnOpen()
-        SQL1 = "DELETE FROM 樣品訂單清單 WHERE (SO LIKE N'" & SQL_L(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SQL_L(樣品單控制表.版次_tb.Text) & "')"
+        SQL1 = "DELETE FROM 樣品訂單清單 WHERE (SO LIKE N'" & SqlLikeText(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SqlLikeText(樣品單控制表.版次_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_刪除樣品訂單部件表1()
         Call ConnOpen()
-        SQL1 = "DELETE FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SQL_L(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SQL_L(樣品單控制表.版次_tb.Text) & "')"
+        SQL1 = "DELETE FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SqlLikeText(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SqlLikeText(樣品單控制表.版次_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_第一筆圖片()
         Call ConnOpen()
-        SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & SQL_Q(PA7) & "' AND 形體號 LIKE N'" & SQL_Q(PA8) & "' AND 形體名 LIKE N'" & SQL_Q(PA9) & "' AND 類別 LIKE N'設計圖'"
+        SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & SqlText(PA7) & "' AND 形體號 LIKE N'" & SqlText(PA8) & "' AND 形體名 LIKE N'" & SqlText(PA9) & "' AND 類別 LIKE N'設計圖'"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_第一筆圖片1()
         Call ConnOpen()
-        SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & SQL_Q(PA7) & "' AND 形體號 LIKE N'" & SQL_Q(PA8) & "'"
+        SQL1 = "SELECT TOP(1) 圖片 FROM 鞋型圖片資料庫 WHERE 客戶 LIKE N'" & SqlText(PA7) & "' AND 形體號 LIKE N'" & SqlText(PA8) & "'"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_圖片()
         Call ConnOpen()
-        SQL1 = "SELECT 圖片 FROM 鞋樣素描圖控制表 WHERE 型體編號 LIKE N'" & SQL_Q(PA8) & "'"
+        SQL1 = "SELECT 圖片 FROM 鞋樣素描圖控制表 WHERE 型體編號 LIKE N'" & SqlText(PA8) & "'"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_修改樣品訂單清單()
         Call ConnOpen()
         SQL1 = "UPDATE 樣品訂單清單 SET 顏色 = N'" & PA & "',架號 = N'" & PA1 & "',數量 = N'" & PA2 & "',SIZE = N'" & PA3 & "',KEEP = N'" & PA4 & "', 借出者 = N'" & PA5 & "',備註 = N'" & PA6 & "' 
-                    WHERE (SO LIKE N'" & SQL_L(樣品單控制表.SO_tb.Text) & "' AND 項次 LIKE N'" & PA10 & "' AND 版次 LIKE N'" & PA11 & "')"
+                    WHERE (SO LIKE N'" & SqlLikeText(樣品單控制表.SO_tb.Text) & "' AND 項次 LIKE N'" & PA10 & "' AND 版次 LIKE N'" & PA11 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_修改樣品訂單部件表()
         Call ConnOpen()
         SQL1 = "UPDATE 樣品訂單部件表 SET  材料名稱 = N'" & PA & "', 材料說明 = N'" & PA1 & "', 
-                                           備註 = N'" & PA2 & "', 廠商 = N'" & PA3 & "', 項次 = N'" & PA4 & "' WHERE (SO LIKE N'" & SQL_L(樣品單控制表.SO_tb.Text) & "' AND 流水號 LIKE N'" & PA5 & "' AND 版次 LIKE N'" & SQL_L(樣品單控制表.版次_tb.Text) & "'  AND 部件 LIKE N'" & PA6 & "')"
+                                           備註 = N'" & PA2 & "', 廠商 = N'" & PA3 & "', 項次 = N'" & PA4 & "' WHERE (SO LIKE N'" & SqlLikeText(樣品單控制表.SO_tb.Text) & "' AND 流水號 LIKE N'" & PA5 & "' AND 版次 LIKE N'" & SqlLikeText(樣品單控制表.版次_tb.Text) & "'  AND 部件 LIKE N'" & PA6 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_最後一筆流水號2()
@@ -211,47 +211,47 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_最後一筆項次()
         Call ConnOpen()
-        SQL1 = "SELECT TOP(1) 項次 FROM 樣品訂單清單 WHERE SO LIKE N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "' AND (版次 LIKE N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "') ORDER BY 項次 DESC"
+        SQL1 = "SELECT TOP(1) 項次 FROM 樣品訂單清單 WHERE SO LIKE N'" & SqlText(樣品單控制表.SO_tb.Text) & "' AND (版次 LIKE N'" & SqlText(樣品單控制表.版次_tb.Text) & "') ORDER BY 項次 DESC"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_新增樣品訂單清單()
         Call ConnOpen()
-        SQL1 = "INSERT INTO 樣品訂單清單 (SO, 項次, 架號, 數量, SIZE, KEEP, 顏色, 流水號, 版次, 借出者, 備註) VALUES (N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "', N'" & 新項次 & "', N'', N'0', N'', N'', N'', N'" & 新流水號1 & "', N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "', N'', N'" & 樣品備註 & "')"
+        SQL1 = "INSERT INTO 樣品訂單清單 (SO, 項次, 架號, 數量, SIZE, KEEP, 顏色, 流水號, 版次, 借出者, 備註) VALUES (N'" & SqlText(樣品單控制表.SO_tb.Text) & "', N'" & 新項次 & "', N'', N'0', N'', N'', N'', N'" & 新流水號1 & "', N'" & SqlText(樣品單控制表.版次_tb.Text) & "', N'', N'" & 樣品備註 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_新增樣品訂單部件表()
         Call ConnOpen()
-        SQL1 = "INSERT INTO 樣品訂單部件表 (SO, 項次, 部件, 材料名稱, 材料說明, 備註, 廠商, 版次, 流水號) VALUES (N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "', N'', N'" & PA & "', N'', N'', N'', N'', N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "', N'" & 新流水號1 & "')"
+        SQL1 = "INSERT INTO 樣品訂單部件表 (SO, 項次, 部件, 材料名稱, 材料說明, 備註, 廠商, 版次, 流水號) VALUES (N'" & SqlText(樣品單控制表.SO_tb.Text) & "', N'', N'" & PA & "', N'', N'', N'', N'', N'" & SqlText(樣品單控制表.版次_tb.Text) & "', N'" & 新流水號1 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_刪除樣品訂單清單1()
         Call ConnOpen()
-        SQL1 = "DELETE FROM 樣品訂單清單 WHERE (SO LIKE N'" & SQL_L(樣品單控制表.SO_tb.Text) & "' AND 項次 LIKE N'" & SQL_L(樣品單控制表.選擇第_tb.Text) & "' AND (版次 LIKE N'" & SQL_L(樣品單控制表.版次_tb.Text) & "'))"
+        SQL1 = "DELETE FROM 樣品訂單清單 WHERE (SO LIKE N'" & SqlLikeText(樣品單控制表.SO_tb.Text) & "' AND 項次 LIKE N'" & SqlLikeText(樣品單控制表.選擇第_tb.Text) & "' AND (版次 LIKE N'" & SqlLikeText(樣品單控制表.版次_tb.Text) & "'))"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_刪除樣品訂單部件表2()
         Call ConnOpen()
-        SQL1 = "DELETE FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SQL_L(樣品單控制表.SO_tb.Text) & "' AND 流水號 LIKE N'" & SQL_L(樣品單控制表.項_tb.Text) & "' AND (版次 LIKE N'" & SQL_L(樣品單控制表.版次_tb.Text) & "'))"
+        SQL1 = "DELETE FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SqlLikeText(樣品單控制表.SO_tb.Text) & "' AND 流水號 LIKE N'" & SqlLikeText(樣品單控制表.項_tb.Text) & "' AND (版次 LIKE N'" & SqlLikeText(樣品單控制表.版次_tb.Text) & "'))"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_修改樣品訂單清單1()
         Call ConnOpen()
-        SQL1 = "UPDATE 樣品訂單清單 SET 項次 = N'" & 新項次 & "' WHERE (SO LIKE N'" & SQL_L(樣品單控制表.SO_tb.Text) & "' AND 項次 LIKE N'" & PA2 & "' AND 版次 LIKE N'" & PA3 & "')"
+        SQL1 = "UPDATE 樣品訂單清單 SET 項次 = N'" & 新項次 & "' WHERE (SO LIKE N'" & SqlLikeText(樣品單控制表.SO_tb.Text) & "' AND 項次 LIKE N'" & PA2 & "' AND 版次 LIKE N'" & PA3 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_查詢部件()
         Call ConnOpen()
-        SQL1 = "SELECT 部件 FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "' AND 部件 LIKE N'" & SQL_Q(樣品單控制表.新增1_cb.Text) & "') GROUP BY 部件"
+        SQL1 = "SELECT 部件 FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SqlText(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SqlText(樣品單控制表.版次_tb.Text) & "' AND 部件 LIKE N'" & SqlText(樣品單控制表.新增1_cb.Text) & "') GROUP BY 部件"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_新增樣品訂單部件表3()
         Call ConnOpen()
-        SQL1 = "INSERT INTO 樣品訂單部件表 (SO, 部件, 材料名稱, 材料說明, 備註, 廠商, 版次, 流水號) VALUES (N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "', N'" & SQL_Q(樣品單控制表.新增1_cb.Text) & "', N'', N'', N'', N'', N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "', N'" & PA & "')"
+        SQL1 = "INSERT INTO 樣品訂單部件表 (SO, 部件, 材料名稱, 材料說明, 備註, 廠商, 版次, 流水號) VALUES (N'" & SqlText(樣品單控制表.SO_tb.Text) & "', N'" & SqlText(樣品單控制表.新增1_cb.Text) & "', N'', N'', N'', N'', N'" & SqlText(樣品單控制表.版次_tb.Text) & "', N'" & PA & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_刪除樣品訂單部件表3()
         Call ConnOpen()
-        SQL1 = "DELETE FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SQL_L(樣品單控制表.SO_tb.Text) & "' AND 部件 LIKE N'" & SQL_L(樣品單控制表.選擇_tb.Text) & "' AND 版次 LIKE N'" & SQL_L(樣品單控制表.版次_tb.Text) & "')"
+        SQL1 = "DELETE FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SqlLikeText(樣品單控制表.SO_tb.Text) & "' AND 部件 LIKE N'" & SqlLikeText(樣品單控制表.選擇_tb.Text) & "' AND 版次 LIKE N'" & SqlLikeText(樣品單控制表.版次_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_最後一筆SO號()
@@ -261,40 +261,40 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_新增樣品訂單控制表()
         Call ConnOpen()
-        SQL1 = "INSERT INTO 樣品訂單控制表 (SO, 季節, 客戶, 型體號碼, 型體名稱, 國家, 狀態, ISS_DATE, ETA, 數量, 制單人, 制單時間, 版次, 工廠, REQ, C_N, 中底, 楦頭編號, 模具編號) VALUES (N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "', N'" & SQL_Q(樣品單控制表.SEASON_cb.Text) & "', N'" & SQL_Q(樣品單控制表.CUST_cb.Text) & "', N'" & SQL_Q(樣品單控制表.STYLE_cb.Text) & "', N'" & SQL_Q(樣品單控制表.STYLEname_cb.Text) & "', N'" & SQL_Q(樣品單控制表.COUNTRY1_cb.Text) & "', N'" & SQL_Q(樣品單控制表.PURPOSE_cb.Text) & "', N'" & DTP1 & "', N'" & DTP2 & "', N'" & SQL_Q(樣品單控制表.QTY_tb.Text) & "', N'" & gUserName & "', N'" & DTP3 & "', N'V01', N'" & SQL_Q(樣品單控制表.FACTORY_tb.Text) & "', N'" & SQL_Q(樣品單控制表.REQBY_tb.Text) & "', N'" & SQL_Q(樣品單控制表.中皮_cb.Text) & "', N'" & SQL_Q(樣品單控制表.中底_cb.Text) & "', N'" & SQL_Q(樣品單控制表.楦頭編號_cb.Text) & "', N'" & SQL_Q(樣品單控制表.模具編號_cb.Text) & "')"
+        SQL1 = "INSERT INTO 樣品訂單控制表 (SO, 季節, 客戶, 型體號碼, 型體名稱, 國家, 狀態, ISS_DATE, ETA, 數量, 制單人, 制單時間, 版次, 工廠, REQ, C_N, 中底, 楦頭編號, 模具編號) VALUES (N'" & SqlText(樣品單控制表.SO_tb.Text) & "', N'" & SqlText(樣品單控制表.SEASON_cb.Text) & "', N'" & SqlText(樣品單控制表.CUST_cb.Text) & "', N'" & SqlText(樣品單控制表.STYLE_cb.Text) & "', N'" & SqlText(樣品單控制表.STYLEname_cb.Text) & "', N'" & SqlText(樣品單控制表.COUNTRY1_cb.Text) & "', N'" & SqlText(樣品單控制表.PURPOSE_cb.Text) & "', N'" & DTP1 & "', N'" & DTP2 & "', N'" & SqlText(樣品單控制表.QTY_tb.Text) & "', N'" & gUserName & "', N'" & DTP3 & "', N'V01', N'" & SqlText(樣品單控制表.FACTORY_tb.Text) & "', N'" & SqlText(樣品單控制表.REQBY_tb.Text) & "', N'" & SqlText(樣品單控制表.中皮_cb.Text) & "', N'" & SqlText(樣品單控制表.中底_cb.Text) & "', N'" & SqlText(樣品單控制表.楦頭編號_cb.Text) & "', N'" & SqlText(樣品單控制表.模具編號_cb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_新增樣品訂單清單3()
         Call ConnOpen()
-        SQL1 = "INSERT INTO 樣品訂單清單 (SO, 項次, 架號, 數量, SIZE, KEEP, 顏色, 流水號, 版次, 借出者, 備註) VALUES (N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "', N'01', N'', N'0', N'', N'', N'', N'" & 新流水號1 & "', N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "', N'', N'" & 樣品備註 & "')"
+        SQL1 = "INSERT INTO 樣品訂單清單 (SO, 項次, 架號, 數量, SIZE, KEEP, 顏色, 流水號, 版次, 借出者, 備註) VALUES (N'" & SqlText(樣品單控制表.SO_tb.Text) & "', N'01', N'', N'0', N'', N'', N'', N'" & 新流水號1 & "', N'" & SqlText(樣品單控制表.版次_tb.Text) & "', N'', N'" & 樣品備註 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_新增樣品訂單清單1()
         Call ConnOpen()
-        SQL1 = "INSERT INTO 樣品訂單清單 (SO, 項次, 架號, 數量, SIZE, KEEP, 顏色, 流水號, 版次, 借出者, 備註) VALUES (N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "', N'" & PA6 & "', N'" & PA1 & "', N'" & PA2 & "', N'" & PA3 & "', N'" & PA4 & "', N'" & PA5 & "', N'" & 新流水號1 & "', N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "', N'', N'" & 樣品備註 & "')"
+        SQL1 = "INSERT INTO 樣品訂單清單 (SO, 項次, 架號, 數量, SIZE, KEEP, 顏色, 流水號, 版次, 借出者, 備註) VALUES (N'" & SqlText(樣品單控制表.SO_tb.Text) & "', N'" & PA6 & "', N'" & PA1 & "', N'" & PA2 & "', N'" & PA3 & "', N'" & PA4 & "', N'" & PA5 & "', N'" & 新流水號1 & "', N'" & SqlText(樣品單控制表.版次_tb.Text) & "', N'', N'" & 樣品備註 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_新增樣品訂單部件表1()
         Call ConnOpen()
-        SQL1 = "INSERT INTO  樣品訂單部件表 (SO, 部件, 材料名稱, 材料說明, 備註, 廠商, 版次, 流水號) VALUES (N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "', N'" & PA7 & "',
-                                             N'" & PA8 & "', N'" & PA9 & "', N'" & PA10 & "', N'" & PA11 & "', N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "', N'" & PA & "')"
+        SQL1 = "INSERT INTO  樣品訂單部件表 (SO, 部件, 材料名稱, 材料說明, 備註, 廠商, 版次, 流水號) VALUES (N'" & SqlText(樣品單控制表.SO_tb.Text) & "', N'" & PA7 & "',
+                                             N'" & PA8 & "', N'" & PA9 & "', N'" & PA10 & "', N'" & PA11 & "', N'" & SqlText(樣品單控制表.版次_tb.Text) & "', N'" & PA & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_查詢最後一筆版次()
         Call ConnOpen()
-        SQL1 = "SELECT TOP (1) 版次 FROM 樣品訂單控制表 WHERE (SO LIKE N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "') ORDER BY   版次 DESC"
+        SQL1 = "SELECT TOP (1) 版次 FROM 樣品訂單控制表 WHERE (SO LIKE N'" & SqlText(樣品單控制表.SO_tb.Text) & "') ORDER BY   版次 DESC"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_版本更新()
         Call ConnOpen()
-        SQL1 = "SELECT 版次 FROM 樣品訂單控制表 WHERE (SO LIKE N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SQL_Q(樣品單控制表.版次_tb.Text) & "') ORDER BY  版次 DESC"
+        SQL1 = "SELECT 版次 FROM 樣品訂單控制表 WHERE (SO LIKE N'" & SqlText(樣品單控制表.SO_tb.Text) & "' AND 版次 LIKE N'" & SqlText(樣品單控制表.版次_tb.Text) & "') ORDER BY  版次 DESC"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_更改樣品訂單控制表()
         Call ConnOpen()
-        SQL1 = "UPDATE 樣品訂單控制表 SET 季節 = N'" & SQL_Q(樣品單控制表.SEASON_cb.Text) & "', 客戶 = N'" & SQL_Q(樣品單控制表.CUST_cb.Text) & "', 型體號碼 = N'" & SQL_Q(樣品單控制表.STYLE_cb.Text) & "', 型體名稱 = N'" & SQL_Q(樣品單控制表.STYLEname_cb.Text) & "', 國家 = N'" & SQL_Q(樣品單控制表.COUNTRY1_cb.Text) & "', 狀態 = N'" & SQL_Q(樣品單控制表.PURPOSE_cb.Text) & "', ISS_DATE = N'" & DTP1 & "', ETA = N'" & DTP2 & "', 數量 = N'" & SQL_Q(樣品單控制表.QTY_tb.Text) & "', 工廠 = N'" & SQL_Q(樣品單控制表.FACTORY_tb.Text) & "', REQ = N'" & SQL_Q(樣品單控制表.REQBY_tb.Text) & "', C_N = N'" & SQL_Q(樣品單控制表.中皮_cb.Text) & "', 中底 = N'" & SQL_Q(樣品單控制表.中底_cb.Text) & "' , 楦頭編號 = N'" & SQL_Q(樣品單控制表.楦頭編號_cb.Text) & "' , 
-                   模具編號 = N'" & SQL_Q(樣品單控制表.模具編號_cb.Text) & "' 
-                   WHERE SO LIKE N'" & SQL_L(樣品單控制表.SO_tb.Text) & "' AND 版次  LIKE N'" & SQL_L(樣品單控制表.版次_tb.Text) & "'"
+        SQL1 = "UPDATE 樣品訂單控制表 SET 季節 = N'" & SqlText(樣品單控制表.SEASON_cb.Text) & "', 客戶 = N'" & SqlText(樣品單控制表.CUST_cb.Text) & "', 型體號碼 = N'" & SqlText(樣品單控制表.STYLE_cb.Text) & "', 型體名稱 = N'" & SqlText(樣品單控制表.STYLEname_cb.Text) & "', 國家 = N'" & SqlText(樣品單控制表.COUNTRY1_cb.Text) & "', 狀態 = N'" & SqlText(樣品單控制表.PURPOSE_cb.Text) & "', ISS_DATE = N'" & DTP1 & "', ETA = N'" & DTP2 & "', 數量 = N'" & SqlText(樣品單控制表.QTY_tb.Text) & "', 工廠 = N'" & SqlText(樣品單控制表.FACTORY_tb.Text) & "', REQ = N'" & SqlText(樣品單控制表.REQBY_tb.Text) & "', C_N = N'" & SqlText(樣品單控制表.中皮_cb.Text) & "', 中底 = N'" & SqlText(樣品單控制表.中底_cb.Text) & "' , 楦頭編號 = N'" & SqlText(樣品單控制表.楦頭編號_cb.Text) & "' , 
+                   模具編號 = N'" & SqlText(樣品單控制表.模具編號_cb.Text) & "' 
+                   WHERE SO LIKE N'" & SqlLikeText(樣品單控制表.SO_tb.Text) & "' AND 版次  LIKE N'" & SqlLikeText(樣品單控制表.版次_tb.Text) & "'"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_最後一筆PAO()
@@ -314,7 +314,7 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_新增預告訂單控制表()
         Call ConnOpen()
-        SQL1 = "INSERT INTO 預告訂單控制表 (PAO, SO, 季節, 客戶, BUYER, 工廠, 型體號碼, 型體名稱, 總數量, ETD, ISSUE_DATE, FOB, ConstructionName, PS, 制單人, 制單時間, 版次) VALUES (N'" & 新流水號4 & "', N'" & SQL_Q(樣品單控制表.SO_tb.Text) & "', N'" & SQL_Q(樣品單控制表.SEASON_cb.Text) & "', N'', N'" & SQL_Q(樣品單控制表.CUST_cb.Text) & "', N'" & SQL_Q(樣品單控制表.FACTORY_tb.Text) & "', N'" & SQL_Q(樣品單控制表.STYLE_cb.Text) & "', N'" & SQL_Q(樣品單控制表.STYLEname_cb.Text) & "', N'0', N'" & DTP4 & "', N'" & DTP5 & "', N'" & SQL_Q(樣品單控制表.COUNTRY_cb.Text) & "', N'', N'', N'" & gUserName & "', N'" & DTP3 & "', N'V01')"
+        SQL1 = "INSERT INTO 預告訂單控制表 (PAO, SO, 季節, 客戶, BUYER, 工廠, 型體號碼, 型體名稱, 總數量, ETD, ISSUE_DATE, FOB, ConstructionName, PS, 制單人, 制單時間, 版次) VALUES (N'" & 新流水號4 & "', N'" & SqlText(樣品單控制表.SO_tb.Text) & "', N'" & SqlText(樣品單控制表.SEASON_cb.Text) & "', N'', N'" & SqlText(樣品單控制表.CUST_cb.Text) & "', N'" & SqlText(樣品單控制表.FACTORY_tb.Text) & "', N'" & SqlText(樣品單控制表.STYLE_cb.Text) & "', N'" & SqlText(樣品單控制表.STYLEname_cb.Text) & "', N'0', N'" & DTP4 & "', N'" & DTP5 & "', N'" & SqlText(樣品單控制表.COUNTRY_cb.Text) & "', N'', N'', N'" & gUserName & "', N'" & DTP3 & "', N'V01')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_新增預告訂單清單()
@@ -331,12 +331,12 @@ Module SQL_樣品訂單管理
 
     Friend Sub SQL_中皮下拉選單()
         Call ConnOpen()
-        SQL1 = "SELECT 中皮, 結構 FROM 中皮結構 WHERE 底台 LIKE N'" & SQL_Q(樣品單控制表.中皮_cb.Text) & "'"
+        SQL1 = "SELECT 中皮, 結構 FROM 中皮結構 WHERE 底台 LIKE N'" & SqlText(樣品單控制表.中皮_cb.Text) & "'"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_做法()
         Call ConnOpen()
-        SQL1 = "SELECT 做法 FROM 中底做法 WHERE 中底 LIKE N'" & SQL_Q(樣品單控制表.中底_cb.Text) & "'"
+        SQL1 = "SELECT 做法 FROM 中底做法 WHERE 中底 LIKE N'" & SqlText(樣品單控制表.中底_cb.Text) & "'"
         Call CmdSet_For_dr()
     End Sub
 #End Region
@@ -600,7 +600,7 @@ Module SQL_樣品訂單管理
                        INVOICE樣品單.UNIT AS [UNIT], INVOICE樣品單.PAIRS * INVOICE樣品單.UNIT AS [TTL], INVOICE樣品單.對應流水號
                 FROM 樣品訂單控制表 INNER JOIN 樣品訂單清單 ON 樣品訂單控制表.SO = 樣品訂單清單.SO AND 樣品訂單控制表.版次 = 樣品訂單清單.版次 RIGHT OUTER JOIN INVOICE樣品單 ON 
                      樣品訂單清單.流水號 = INVOICE樣品單.對應流水號
-                WHERE (INVOICE樣品單.UPS LIKE N'" & SQL_Q(樣品INVOICE.UPS_tb.Text) & "')
+                WHERE (INVOICE樣品單.UPS LIKE N'" & SqlText(樣品INVOICE.UPS_tb.Text) & "')
                 ORDER BY   [Styie Number], Colorway"
         Call CmdSet_For_DGV()
     End Sub
@@ -643,17 +643,17 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_刪除INVOICE樣品單()
         Call ConnOpen()
-        SQL1 = "DELETE FROM INVOICE樣品單 WHERE (UPS = N'" & SQL_Q(樣品INVOICE.UPS_tb.Text) & "')"
+        SQL1 = "DELETE FROM INVOICE樣品單 WHERE (UPS = N'" & SqlText(樣品INVOICE.UPS_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_INVOICE用客戶資料()
         Call ConnOpen()
-        SQL1 = "SELECT  TEL FROM INVOICE用客戶資料 WHERE ATTN LIKE N'" & SQL_Q(樣品INVOICE.ATTN_cb.Text) & "' ORDER BY ATTN"
+        SQL1 = "SELECT  TEL FROM INVOICE用客戶資料 WHERE ATTN LIKE N'" & SqlText(樣品INVOICE.ATTN_cb.Text) & "' ORDER BY ATTN"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_最後一筆UPS()
         Call ConnOpen()
-        SQL1 = "SELECT TOP(1) UPS FROM INVOICE樣品單 WHERE UPS LIKE N'" & SQL_Q(樣品INVOICE.UPS_tb.Text) & "'  ORDER BY ATTN"
+        SQL1 = "SELECT TOP(1) UPS FROM INVOICE樣品單 WHERE UPS LIKE N'" & SqlText(樣品INVOICE.UPS_tb.Text) & "'  ORDER BY ATTN"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_讀取寄出()
@@ -668,50 +668,50 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_讀取INVOICE樣品單()
         Call ConnOpen()
-        SQL1 = "SELECT  UPS FROM INVOICE樣品單 WHERE UPS LIKE N'" & SQL_Q(樣品INVOICE.UPS_tb.Text) & "' AND 對應流水號 LIKE N'" & SQL_Q(樣品INVOICE.流水號_tb.Text) & "' ORDER BY ATTN"
+        SQL1 = "SELECT  UPS FROM INVOICE樣品單 WHERE UPS LIKE N'" & SqlText(樣品INVOICE.UPS_tb.Text) & "' AND 對應流水號 LIKE N'" & SqlText(樣品INVOICE.流水號_tb.Text) & "' ORDER BY ATTN"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_新增INVOICE樣品單()
         Call ConnOpen()
         SQL1 = "INSERT INTO INVOICE樣品單 (UPS, ATTN, DATE, CARTON, G_S_F, PAIRS, UNIT, 對應流水號, HTS_CODE, 狀態) 
-                            VALUES (N'" & SQL_Q(樣品INVOICE.UPS_tb.Text) & "', N'" & SQL_Q(樣品INVOICE.ATTN_cb.Text) & "', N'" & DTP & "', N'" & SQL_Q(樣品INVOICE.Custon_cb.Text) & "', N'" & SQL_Q(樣品INVOICE.GenderSizeFoot_cb.Text) & "', N'" & SQL_Q(樣品INVOICE.本次寄出數_tb.Text) & "', N'2', N'" & SQL_Q(樣品INVOICE.流水號_tb.Text) & "', N'" & GGHH & "', N'" & 樣品進度表分類4 & "')"
+                            VALUES (N'" & SqlText(樣品INVOICE.UPS_tb.Text) & "', N'" & SqlText(樣品INVOICE.ATTN_cb.Text) & "', N'" & DTP & "', N'" & SqlText(樣品INVOICE.Custon_cb.Text) & "', N'" & SqlText(樣品INVOICE.GenderSizeFoot_cb.Text) & "', N'" & SqlText(樣品INVOICE.本次寄出數_tb.Text) & "', N'2', N'" & SqlText(樣品INVOICE.流水號_tb.Text) & "', N'" & GGHH & "', N'" & 樣品進度表分類4 & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_刪除INVOICE樣品單1()
         Call ConnOpen()
-        SQL1 = "DELETE FROM INVOICE樣品單 WHERE (UPS = N'" & SQL_Q(樣品INVOICE.UPS_tb.Text) & "') AND (對應流水號 = N'" & SQL_Q(樣品INVOICE.流水號_tb.Text) & "')"
+        SQL1 = "DELETE FROM INVOICE樣品單 WHERE (UPS = N'" & SqlText(樣品INVOICE.UPS_tb.Text) & "') AND (對應流水號 = N'" & SqlText(樣品INVOICE.流水號_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_讀取寄出1()
         Call ConnOpen()
-        SQL1 = "SELECT 寄出 FROM 樣品訂單清單 WHERE 流水號 LIKE N'" & SQL_Q(樣品INVOICE.流水號_tb.Text) & "'"
+        SQL1 = "SELECT 寄出 FROM 樣品訂單清單 WHERE 流水號 LIKE N'" & SqlText(樣品INVOICE.流水號_tb.Text) & "'"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_修改樣品訂單清單6()
         Call ConnOpen()
-        SQL1 = "UPDATE 樣品訂單清單 SET  寄出 = N'" & KKOO & "' WHERE (流水號 LIKE N'" & SQL_L(樣品INVOICE.流水號_tb.Text) & "')"
+        SQL1 = "UPDATE 樣品訂單清單 SET  寄出 = N'" & KKOO & "' WHERE (流水號 LIKE N'" & SqlLikeText(樣品INVOICE.流水號_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 #End Region
     Friend Sub SQL_刪除樣品訂單部件表4()
         Call ConnOpen()
-        SQL1 = "DELETE FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SQL_L(樣品單資料庫除錯_1.so_tb.Text) & "' AND 流水號 LIKE N'" & SQL_L(樣品單資料庫除錯_1.流水號_tb.Text) & "')"
+        SQL1 = "DELETE FROM 樣品訂單部件表 WHERE (SO LIKE N'" & SqlLikeText(樣品單資料庫除錯_1.so_tb.Text) & "' AND 流水號 LIKE N'" & SqlLikeText(樣品單資料庫除錯_1.流水號_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 #Region "列印樣品貼標"
     Friend Sub SQL_標籤1清單()
         Call ConnOpen()
-        SQL1 = "SELECT SO, 季節, 客戶, 型體號碼, 型體名稱, 國家, 狀態, ISS_DATE, ETA, 數量, 制單人, LEFT(制單時間, 10) AS 制單時間, 版次, 工廠, REQ FROM 樣品訂單控制表 WHERE SO LIKE N'" & SQL_Q(列印用SQL) & "' AND 版次 LIKE N'" & SQL_Q(列印用SQL2) & "' ORDER BY SO DESC, 版次 DESC"
+        SQL1 = "SELECT SO, 季節, 客戶, 型體號碼, 型體名稱, 國家, 狀態, ISS_DATE, ETA, 數量, 制單人, LEFT(制單時間, 10) AS 制單時間, 版次, 工廠, REQ FROM 樣品訂單控制表 WHERE SO LIKE N'" & SqlText(列印用SQL) & "' AND 版次 LIKE N'" & SqlText(列印用SQL2) & "' ORDER BY SO DESC, 版次 DESC"
         Call CmdSet_For_DGV()
     End Sub
     Friend Sub SQL_標籤2清單()
         Call ConnOpen()
-        SQL1 = "SELECT METOO選擇按鈕.選擇, 樣品訂單部件表.材料名稱, 樣品訂單部件表.材料說明 FROM 樣品訂單部件表 INNER JOIN 部件清單 ON 樣品訂單部件表.部件 = 部件清單.部件 LEFT OUTER JOIN METOO選擇按鈕 ON 樣品訂單部件表.部件 = METOO選擇按鈕.對應 WHERE (SO LIKE N'" & SQL_Q(列印用SQL) & "') AND (版次 LIKE N'" & SQL_Q(列印用SQL2) & "') AND (流水號 LIKE N'" & 列印_樣品貼標.流水號_tb.Text & "') AND (部件清單.貼標對應名稱 LIKE N'" & 列印_樣品貼標.大項_cb.Text & "') ORDER BY   樣品訂單部件表.項次, 樣品訂單部件表.部件"
+        SQL1 = "SELECT METOO選擇按鈕.選擇, 樣品訂單部件表.材料名稱, 樣品訂單部件表.材料說明 FROM 樣品訂單部件表 INNER JOIN 部件清單 ON 樣品訂單部件表.部件 = 部件清單.部件 LEFT OUTER JOIN METOO選擇按鈕 ON 樣品訂單部件表.部件 = METOO選擇按鈕.對應 WHERE (SO LIKE N'" & SqlText(列印用SQL) & "') AND (版次 LIKE N'" & SqlText(列印用SQL2) & "') AND (流水號 LIKE N'" & 列印_樣品貼標.流水號_tb.Text & "') AND (部件清單.貼標對應名稱 LIKE N'" & 列印_樣品貼標.大項_cb.Text & "') ORDER BY   樣品訂單部件表.項次, 樣品訂單部件表.部件"
         Call CmdSet_For_DGV()
     End Sub
     Friend Sub SQL_顏色下拉清單()
         Call ConnOpen()
-        SQL1 = "SELECT 顏色 FROM 樣品訂單清單 WHERE (SO LIKE N'" & SQL_Q(列印用SQL) & "' AND 版次 LIKE N'" & SQL_Q(列印用SQL2) & "') ORDER BY 項次"
+        SQL1 = "SELECT 顏色 FROM 樣品訂單清單 WHERE (SO LIKE N'" & SqlText(列印用SQL) & "' AND 版次 LIKE N'" & SqlText(列印用SQL2) & "') ORDER BY 項次"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_貼標對應名稱下拉()
@@ -721,7 +721,7 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_樣品訂單清單連動()
         Call ConnOpen()
-        SQL1 = "SELECT SIZE, 流水號 FROM 樣品訂單清單 WHERE (SO LIKE N'" & SQL_Q(列印用SQL) & "' AND 版次 LIKE N'" & SQL_Q(列印用SQL2) & "' AND 顏色 LIKE N'" & 列印_樣品貼標.Color_cb.Text & "') ORDER BY 項次"
+        SQL1 = "SELECT SIZE, 流水號 FROM 樣品訂單清單 WHERE (SO LIKE N'" & SqlText(列印用SQL) & "' AND 版次 LIKE N'" & SqlText(列印用SQL2) & "' AND 顏色 LIKE N'" & 列印_樣品貼標.Color_cb.Text & "') ORDER BY 項次"
         Call CmdSet_For_dr()
     End Sub
 #End Region
