@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 
-''' <summary>Operations shared by the screen tests: unique codes, clicking grid rows, calling controls' event methods, dropping files, steps inside a ShowDialog window, test pictures, the Excel stand-in's workbook, errors that reach the message loop.</summary>
+''' <summary>Operations shared by the screen tests: unique codes, clicking grid rows, calling controls' event methods, dropping files, steps inside a ShowDialog window, downloads through the save dialog, test pictures, the Excel stand-in's workbook, errors that reach the message loop.</summary>
 Public Module 畫面操作
     ''' <summary>The prefix and 8 random digits: the screens number by Val of the digits after a prefix, and hex letters (D, E) read as an exponent there.</summary>
     Public Function 唯一(前綴 As String) As String
@@ -68,6 +68,16 @@ Public Module 畫面操作
                                                    清單.Button2.PerformClick()
                                                End Sub)
     End Sub
+
+    ''' <summary>Presses a download button with the save dialog cancelled, which must write nothing (檔名 in the working folder), then again with OK; returns the path the dialog gave, whose file name is 檔名.</summary>
+    Public Function 下載存檔(按鈕 As Button, 對話 As SaveFileDialog, 檔名 As String) As String
+        按鈕.PerformClick()
+        Assert.That(File.Exists(Path.Combine(Environment.CurrentDirectory, 檔名)), [Is].False)
+        對話框.回答("OK")
+        按鈕.PerformClick()
+        Assert.That(Path.GetFileName(對話.FileName), [Is].EqualTo(檔名))
+        Return 對話.FileName
+    End Function
 
     ''' <summary>The bytes of a small PNG picture.</summary>
     Public Function 圖檔(Optional 顏色 As Color = Nothing) As Byte()

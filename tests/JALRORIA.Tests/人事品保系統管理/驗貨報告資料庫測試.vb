@@ -44,13 +44,7 @@ Public Class 驗貨報告資料庫測試
     Public Sub 下載報告圖片()
         Dim f = 開啟()
         點選列(f.主表單_dgv, "驗貨報告編號", 編號)
-        Dim 檔 = Path.Combine(Environment.CurrentDirectory, "驗貨報告-24Q3-" & 單 & "-跑鞋.jpg")
-        f.下載圖片_bt.PerformClick()
-        Assert.IsFalse(File.Exists(檔))
-        對話框.回答("OK")
-        f.下載圖片_bt.PerformClick()
-        Assert.AreEqual(Path.GetFileName(檔), Path.GetFileName(f.SaveFileDialog1.FileName))
-        檔 = f.SaveFileDialog1.FileName
+        Dim 檔 = 下載存檔(f.下載圖片_bt, f.SaveFileDialog1, "驗貨報告-24Q3-" & 單 & "-跑鞋.jpg")
         Try
             Assert.AreEqual(圖檔(Color.Blue), File.ReadAllBytes(檔))
             Assert.That(對話框.訊息, Has.Member("下載完成"))

@@ -42,13 +42,7 @@ Public Class 鞋型圖片資料庫測試
     Public Sub 顯示並下載圖片()
         點選列(畫面.主表單_dgv, "圖片編號", "PN90000101")
         Assert.That(畫面.PictureBox1.Image, [Is].Not.Null)
-        Dim 檔案 = Path.Combine(Environment.CurrentDirectory, "H5庫客 - 彩圖 - 休閒 - H5-200 - 黑.jpg")
-        畫面.下載圖片_bt.PerformClick()
-        Assert.That(File.Exists(檔案), [Is].False)
-        對話框.回答("OK")
-        畫面.下載圖片_bt.PerformClick()
-        Assert.That(Path.GetFileName(畫面.SaveFileDialog1.FileName), [Is].EqualTo(Path.GetFileName(檔案)))
-        檔案 = 畫面.SaveFileDialog1.FileName
+        Dim 檔案 = 下載存檔(畫面.下載圖片_bt, 畫面.SaveFileDialog1, "H5庫客 - 彩圖 - 休閒 - H5-200 - 黑.jpg")
         Assert.That(File.ReadAllBytes(檔案), [Is].EqualTo(圖檔(Color.Black)))
         File.Delete(檔案)
     End Sub
