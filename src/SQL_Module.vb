@@ -11,6 +11,11 @@ Module SQL_Module
     Public ConString As String
     Public ConString2 As String
 
+    ''' <summary>Text for a SQL string literal: each ' is doubled.</summary>
+    Friend Function SqlText(ByVal value As String) As String
+        Return Replace(value, "'", "''")
+    End Function
+
     ''' <summary>Opens the main database connection; reuses it when already open, and switches back to the main database when it is open on the picture database.</summary>
     Public Sub ConnOpen()
         連線開啟(ConString)

@@ -109,7 +109,7 @@ Module SQL_人事系統管理
     Friend Sub SQL_人事請假新增()
         ConnOpen()
         SQL1 = "INSERT INTO 人事請假單 (員工編號, 日期, 請假類別, 事由, 是否生效) 
-                VALUES ( N'" & 人事請假申請.員工編號_tb.Text.Replace("'", "''") & "',N'" & 人事請假申請.請假_tb.Text.Replace("'", "''") & "',N'" & 人事請假申請.請假_cb.Text.Replace("'", "''") & "',N'" & 人事請假申請.事由_tb.Text.Replace("'", "''") & "','申請中')"
+                VALUES ( N'" & SqlText(人事請假申請.員工編號_tb.Text) & "',N'" & SqlText(人事請假申請.請假_tb.Text) & "',N'" & SqlText(人事請假申請.請假_cb.Text) & "',N'" & SqlText(人事請假申請.事由_tb.Text) & "','申請中')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_假單核准()
@@ -229,17 +229,17 @@ Module SQL_人事系統管理
     End Sub
     Friend Sub SQL_新增人事資料表()
         ConnOpen()
-        SQL1 = "INSERT INTO 人事資料表 (員工編號, 系統登入姓名, 姓名, 入職日期, 離職日期, 人事表圖片) SELECT N'" & 人員入職資料表.員工編號_tb.Text.Replace("'", "''") & "',N'" & 人員入職資料表.登入姓名_tb.Text.Replace("'", "''") & "',N'" & 人員入職資料表.姓名_tb.Text.Replace("'", "''") & "','" & DTP & "','在職', BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(14) & "\" & System.IO.Path.GetFileName(人員入職資料表.檔案名稱_tb.Text).Replace("'", "''") & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+        SQL1 = "INSERT INTO 人事資料表 (員工編號, 系統登入姓名, 姓名, 入職日期, 離職日期, 人事表圖片) SELECT N'" & SqlText(人員入職資料表.員工編號_tb.Text) & "',N'" & SqlText(人員入職資料表.登入姓名_tb.Text) & "',N'" & SqlText(人員入職資料表.姓名_tb.Text) & "','" & DTP & "','在職', BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(14) & "\" & SqlText(System.IO.Path.GetFileName(人員入職資料表.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_更改使用者權限管理表()
         ConnOpen()
-        SQL1 = "UPDATE 使用者權限管理表 SET  員工編號 = '" & 人員入職資料表.員工編號_tb.Text.Replace("'", "''") & "' WHERE (姓名 = '" & 人員入職資料表.登入姓名_tb.Text.Replace("'", "''") & "')"
+        SQL1 = "UPDATE 使用者權限管理表 SET  員工編號 = '" & SqlText(人員入職資料表.員工編號_tb.Text) & "' WHERE (姓名 = '" & SqlText(人員入職資料表.登入姓名_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_修改人事資料表()
         ConnOpen()
-        SQL1 = "UPDATE 人事資料表 SET  人事表圖片 = BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(14) & "\" & System.IO.Path.GetFileName(人員入職資料表.檔案名稱_tb.Text).Replace("'", "''") & "', SINGLE_BLOB) AS EMPLOYEEPICTURE WHERE (員工編號 = '" & 人員入職資料表.員工編號_tb.Text.Replace("'", "''") & "')"
+        SQL1 = "UPDATE 人事資料表 SET  人事表圖片 = BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(14) & "\" & SqlText(System.IO.Path.GetFileName(人員入職資料表.檔案名稱_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE WHERE (員工編號 = '" & SqlText(人員入職資料表.員工編號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_使用者權限管理表()
@@ -249,7 +249,7 @@ Module SQL_人事系統管理
     End Sub
     Friend Sub SQL_修改使用者權限管理表()
         ConnOpen()
-        SQL1 = "UPDATE 使用者權限管理表 SET ID卡號 = N'" & 人員ID卡系統配置設定.ID卡號_tb.Text.Replace("'", "''") & "' WHERE (帳號 = N'" & 人員ID卡系統配置設定.帳號_tb.Text.Replace("'", "''") & "') AND (姓名 = N'" & 人員ID卡系統配置設定.姓名_tb.Text.Replace("'", "''") & "')"
+        SQL1 = "UPDATE 使用者權限管理表 SET ID卡號 = N'" & SqlText(人員ID卡系統配置設定.ID卡號_tb.Text) & "' WHERE (帳號 = N'" & SqlText(人員ID卡系統配置設定.帳號_tb.Text) & "') AND (姓名 = N'" & SqlText(人員ID卡系統配置設定.姓名_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_人員清單()
@@ -285,7 +285,7 @@ Module SQL_人事系統管理
     End Sub
     Friend Sub SQL_刪除人員行政物料領用紀錄表()
         ConnOpen()
-        SQL1 = "DELETE FROM 人員行政物料領用紀錄表 WHERE (流水號 = '" & 人員行政物料領用記錄表.選擇資料流水號_tb.Text.Replace("'", "''") & "')"
+        SQL1 = "DELETE FROM 人員行政物料領用紀錄表 WHERE (流水號 = '" & SqlText(人員行政物料領用記錄表.選擇資料流水號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_更改人員行政物料領用紀錄表()

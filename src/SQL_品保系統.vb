@@ -5,10 +5,6 @@ Module SQL_品保系統
     ''' Doubling single quotes only makes a value fit inside a '...' literal. In LIKE, % and _ in
     ''' the value still act as wildcards, so "A_1" also matches "AB1".
     ''' </summary>
-    Private Function SqlText(value As String) As String
-        Return Replace(value, "'", "''")
-    End Function
-
     ''' <summary>
     ''' Doubling ] lets a value sit inside [...] as an identifier, such as a database name.
     ''' </summary>

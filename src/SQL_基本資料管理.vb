@@ -1,8 +1,4 @@
 Partial Module SQL_基本資料管理
-    Private Function SqlText(ByVal value As String) As String
-        Return Replace(value, "'", "''")
-    End Function
-
     Friend Sub SQL_FACTORY_資料管理清單()
         ConnOpen()
         SQL1 = "SELECT 工廠 AS Factory_Code, 供應商資料 AS Vendor_Name, 供應商地址 AS Ship_From_Name_Ship_From_Address FROM 工廠控制表"

@@ -1,9 +1,5 @@
 Module SQL_成本管理系統
     '單引號轉義
-    Private Function SqlText(value As String) As String
-        Return Replace(value, "'", "''")
-    End Function
-
     '刷新訂單資料
     Sub SQL_成本資料庫管理表單()
         ConnOpen()

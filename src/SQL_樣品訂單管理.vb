@@ -1,9 +1,6 @@
 Module SQL_樣品訂單管理
-    Private Function SqlText(ByVal s As String) As String
-        Return s.Replace("'", "''")
-    End Function
     Private Function SqlLikeText(ByVal s As String) As String
-        Return s.Replace("'", "''").Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]")
+        Return SqlText(s).Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]")
     End Function
 #Region "樣品單資料庫除錯_1"
     Friend Sub SQL_除錯清單()

@@ -93,16 +93,16 @@ Module SQL_財務管理系統
                 "',N'" & 登入人部門 &
                 "',N'" & gUserName &
                 "',N'" & DTP &
-                "',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'" & SqlStr(零用金支付申請.帳本編號_cb.Text) & "')"
+                "',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'" & SqlText(零用金支付申請.帳本編號_cb.Text) & "')"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_修改零用金支付明細()
         ConnOpen()
-        SQL1 = "UPDATE 零用金支付明細 SET  用途 = N'" & SqlStr(PA2) &
-                "', 金額 = N'" & SqlStr(PA3) &
-                "', 備註 = N'" & SqlStr(PA4) &
-                "' WHERE (流水號 LIKE N'" & SqlStr(零用金支付申請.零用金單號_tb.Text) & "' AND 項次 LIKE N'" & SqlStr(PA5) & "')"
+        SQL1 = "UPDATE 零用金支付明細 SET  用途 = N'" & SqlText(PA2) &
+                "', 金額 = N'" & SqlText(PA3) &
+                "', 備註 = N'" & SqlText(PA4) &
+                "' WHERE (流水號 LIKE N'" & SqlText(零用金支付申請.零用金單號_tb.Text) & "' AND 項次 LIKE N'" & SqlText(PA5) & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -120,7 +120,7 @@ Module SQL_財務管理系統
 
     Friend Sub SQL_刪除零用金支付明細()
         ConnOpen()
-        SQL1 = "DELETE FROM 零用金支付明細 WHERE (流水號 = N'" & SqlStr(零用金支付申請.零用金單號_tb.Text) & "' AND 項次 = N'" & SqlStr(零用金支付申請.選擇_tb.Text) & "')"
+        SQL1 = "DELETE FROM 零用金支付明細 WHERE (流水號 = N'" & SqlText(零用金支付申請.零用金單號_tb.Text) & "' AND 項次 = N'" & SqlText(零用金支付申請.選擇_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -133,13 +133,13 @@ Module SQL_財務管理系統
 
     Friend Sub SQL_刪除零用金支付表()
         ConnOpen()
-        SQL1 = "DELETE FROM 零用金支付表 WHERE (流水號 = N'" & SqlStr(零用金支付申請.零用金單號_tb.Text) & "')"
+        SQL1 = "DELETE FROM 零用金支付表 WHERE (流水號 = N'" & SqlText(零用金支付申請.零用金單號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_刪除零用金支付明細1()
         ConnOpen()
-        SQL1 = "DELETE FROM 零用金支付明細 WHERE (流水號 = N'" & SqlStr(零用金支付申請.零用金單號_tb.Text) & "')"
+        SQL1 = "DELETE FROM 零用金支付明細 WHERE (流水號 = N'" & SqlText(零用金支付申請.零用金單號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -155,25 +155,25 @@ Module SQL_財務管理系統
 
     Friend Sub SQL_簽名檔管理2()
         ConnOpen()
-        SQL1 = "SELECT 簽名檔圖片 FROM 簽名檔管理 WHERE 圖片流水號 = N'" & SqlStr(零用金支付核准.圖片編碼_tb.Text) & "'"
+        SQL1 = "SELECT 簽名檔圖片 FROM 簽名檔管理 WHERE 圖片流水號 = N'" & SqlText(零用金支付核准.圖片編碼_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_零用金支付表()
         ConnOpen()
-        SQL1 = "SELECT 簽名編碼 FROM 零用金支付表 WHERE 簽名編碼 = N'" & SqlStr(零用金支付核准.驗證碼_tb.Text) & "'"
+        SQL1 = "SELECT 簽名編碼 FROM 零用金支付表 WHERE 簽名編碼 = N'" & SqlText(零用金支付核准.驗證碼_tb.Text) & "'"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_修改零用金支付表()
         ConnOpen()
-        SQL1 = "UPDATE 零用金支付表 SET 核准人 = N'" & gUserName & "', 核准日期 = N'" & DTP & "', 核准圖檔 = N'" & SqlStr(零用金支付核准.圖片編碼_tb.Text) & "', 簽名編碼 = N'" & SqlStr(零用金支付核准.驗證碼_tb.Text) & "' WHERE (流水號 = N'" & SqlStr(零用金支付核准.零用金單號_tb.Text) & "')"
+        SQL1 = "UPDATE 零用金支付表 SET 核准人 = N'" & gUserName & "', 核准日期 = N'" & DTP & "', 核准圖檔 = N'" & SqlText(零用金支付核准.圖片編碼_tb.Text) & "', 簽名編碼 = N'" & SqlText(零用金支付核准.驗證碼_tb.Text) & "' WHERE (流水號 = N'" & SqlText(零用金支付核准.零用金單號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_修改零用金支付表2()
         ConnOpen()
-        SQL1 = "UPDATE 零用金支付表 SET 核准人 = N'作廢-" & gUserName & "', 核准日期 = N'" & DTP & "' WHERE (流水號 = N'" & SqlStr(零用金支付核准.零用金單號_tb.Text) & "')"
+        SQL1 = "UPDATE 零用金支付表 SET 核准人 = N'作廢-" & gUserName & "', 核准日期 = N'" & DTP & "' WHERE (流水號 = N'" & SqlText(零用金支付核准.零用金單號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -185,7 +185,7 @@ Module SQL_財務管理系統
 
     Friend Sub SQL_修改零用金支付表1()
         ConnOpen()
-        SQL1 = "UPDATE 零用金支付表 SET 審核人 = N'作廢-" & gUserName & "', 審核日期 = N'" & DTP & "', 備註 = N'" & SqlStr(PA) & "' WHERE (流水號 = N'" & SqlStr(零用金支付審核.零用金單號_tb.Text) & "')"
+        SQL1 = "UPDATE 零用金支付表 SET 審核人 = N'作廢-" & gUserName & "', 審核日期 = N'" & DTP & "', 備註 = N'" & SqlText(PA) & "' WHERE (流水號 = N'" & SqlText(零用金支付審核.零用金單號_tb.Text) & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -310,9 +310,5 @@ Module SQL_財務管理系統
         SQL1 = "UPDATE 零用金支付明細 SET 現金 = '" & PA2 & "', 備用金 = '" & PA3 & "', 公帳 = '" & PA4 & "' WHERE 流水號 LIKE N'" & PA & "' AND 項次  LIKE N'" & PA1 & "'"
         CmdSet_For_dr()
     End Sub
-
-    Private Function SqlStr(ByVal s As Object) As String
-        Return Replace(Convert.ToString(s), "'", "''")
-    End Function
 
 End Module
