@@ -1,12 +1,10 @@
 Module SQL_連線狀態模組
-    Private BgWorker1 As New System.ComponentModel.BackgroundWorker
+    Private WithEvents BgWorker1 As New System.ComponentModel.BackgroundWorker
     Private bConnect As Boolean
     Private ServerIP As String
     Private ConnTimeout As Integer
 
     Public Function ConnectTest(ByVal varServerIP As String, Optional ByVal varTimeout As Decimal = 3) As Boolean
-        RemoveHandler BgWorker1.DoWork, AddressOf BgWorker1_DoWork
-        AddHandler BgWorker1.DoWork, AddressOf BgWorker1_DoWork
         If BgWorker1.IsBusy Then
             '存在
             BgWorker1.CancelAsync()
@@ -46,7 +44,7 @@ Module SQL_連線狀態模組
             MsgBox(ex.Message)
         End Try
     End Function
-    Private Sub BgWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub BgWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BgWorker1.DoWork
         ConnectMSSQLServer()
     End Sub
     Private Function ConnectMSSQLServer() As Boolean
