@@ -105,8 +105,7 @@ Partial Public Class 量產訂單明細表
             圖 = New Byte() {}
             圖 = dr("圖片")
             MS = New MemoryStream(圖)
-            If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
-            PictureBox2.Image = Image.FromStream(MS)
+            換圖(PictureBox2, Image.FromStream(MS))
 
         Loop
         conn.Close()
