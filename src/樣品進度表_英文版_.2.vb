@@ -66,12 +66,6 @@ Partial Public Class 樣品進度表_英文版_
                                 ElseIf .Rows(T).Cells("材料名稱").Value.ToString = "" And .Rows(T).Cells("材料說明").Value.ToString = "" And .Rows(T).Cells("備註").Value.ToString = "" And .Rows(T).Cells("廠商").Value.ToString <> "" Then
                                     進度表_dgv.Rows(I).Cells("UPPER").Value = n & "、" & .Rows(T).Cells("部件").Value & " - " & .Rows(T).Cells("廠商").Value
                                 End If
-                                ' n advances only when a branch wrote something. A part whose
-                                ' four fields are all empty uses no number, and the next match
-                                ' still takes the first-entry branch.
-                                If .Rows(T).Cells("材料名稱").Value.ToString <> "" Or .Rows(T).Cells("材料說明").Value.ToString <> "" Or .Rows(T).Cells("備註").Value.ToString <> "" Or .Rows(T).Cells("廠商").Value.ToString <> "" Then
-                                    n = n + 1
-                                End If
                             Else
                                 ' Every entry after the first is appended after " ", a CRLF and "
                                 ' ". The cell therefore needs to display multi-line text. Example:
@@ -108,11 +102,12 @@ Partial Public Class 樣品進度表_英文版_
                                 ElseIf .Rows(T).Cells("材料名稱").Value.ToString = "" And .Rows(T).Cells("材料說明").Value.ToString = "" And .Rows(T).Cells("備註").Value.ToString = "" And .Rows(T).Cells("廠商").Value.ToString <> "" Then
                                     進度表_dgv.Rows(I).Cells("UPPER").Value = 進度表_dgv.Rows(I).Cells("UPPER").Value & " " & vbCrLf & " " & n & "、" & .Rows(T).Cells("部件").Value & " - " & .Rows(T).Cells("廠商").Value
                                 End If
-                                ' Same numbering rule as the first entry: n advances only when
-                                ' something was appended.
-                                If .Rows(T).Cells("材料名稱").Value.ToString <> "" Or .Rows(T).Cells("材料說明").Value.ToString <> "" Or .Rows(T).Cells("備註").Value.ToString <> "" Or .Rows(T).Cells("廠商").Value.ToString <> "" Then
-                                    n = n + 1
-                                End If
+                            End If
+                            ' n advances only when a branch wrote something. A part whose
+                            ' four fields are all empty uses no number, and the next match
+                            ' still takes the first-entry branch.
+                            If .Rows(T).Cells("材料名稱").Value.ToString <> "" Or .Rows(T).Cells("材料說明").Value.ToString <> "" Or .Rows(T).Cells("備註").Value.ToString <> "" Or .Rows(T).Cells("廠商").Value.ToString <> "" Then
+                                n = n + 1
                             End If
                         End If
                     Next

@@ -69,10 +69,6 @@ Partial Public Class 樣品進度表_英文版_
                         ElseIf 部件D_dgv.Rows(k).Cells("材料名稱").Value.ToString = "" And 部件D_dgv.Rows(k).Cells("材料說明").Value.ToString = "" And 部件D_dgv.Rows(k).Cells("備註").Value.ToString = "" And 部件D_dgv.Rows(k).Cells("廠商").Value.ToString <> "" Then
                             進度表_dgv.Rows(i).Cells("SOCK LINING").Value = CStr(j) & "、" & 部件D_dgv.Rows(k).Cells("部件").Value & " - " & 部件D_dgv.Rows(k).Cells("廠商").Value
                         End If
-                        ' j counts only matching part rows that wrote text. A row whose four fields
-                        ' are all blank matches no branch, writes nothing and takes no number, so
-                        ' the next row is still the first.
-                        If 部件D_dgv.Rows(k).Cells("材料名稱").Value.ToString <> "" Or 部件D_dgv.Rows(k).Cells("材料說明").Value.ToString <> "" Or 部件D_dgv.Rows(k).Cells("備註").Value.ToString <> "" Or 部件D_dgv.Rows(k).Cells("廠商").Value.ToString <> "" Then j += 1
                     Else
 
                         ' This block mirrors the first-part block branch for branch. The only
@@ -117,10 +113,11 @@ Partial Public Class 樣品進度表_英文版_
                         ElseIf 部件D_dgv.Rows(k).Cells("材料名稱").Value.ToString = "" And 部件D_dgv.Rows(k).Cells("材料說明").Value.ToString = "" And 部件D_dgv.Rows(k).Cells("備註").Value.ToString = "" And 部件D_dgv.Rows(k).Cells("廠商").Value.ToString <> "" Then
                             進度表_dgv.Rows(i).Cells("SOCK LINING").Value = 進度表_dgv.Rows(i).Cells("SOCK LINING").Value & " " & vbCrLf & " " & j & "、" & 部件D_dgv.Rows(k).Cells("部件").Value & " - " & 部件D_dgv.Rows(k).Cells("廠商").Value
                         End If
-                        ' Same counting rule as the first part: the number rises only when text was
-                        ' added.
-                        If 部件D_dgv.Rows(k).Cells("材料名稱").Value.ToString <> "" Or 部件D_dgv.Rows(k).Cells("材料說明").Value.ToString <> "" Or 部件D_dgv.Rows(k).Cells("備註").Value.ToString <> "" Or 部件D_dgv.Rows(k).Cells("廠商").Value.ToString <> "" Then j += 1
                     End If
+                    ' j counts only matching part rows that wrote text. A row whose four fields
+                    ' are all blank matches no branch, writes nothing and takes no number, so
+                    ' the next row is still the first.
+                    If 部件D_dgv.Rows(k).Cells("材料名稱").Value.ToString <> "" Or 部件D_dgv.Rows(k).Cells("材料說明").Value.ToString <> "" Or 部件D_dgv.Rows(k).Cells("備註").Value.ToString <> "" Or 部件D_dgv.Rows(k).Cells("廠商").Value.ToString <> "" Then j += 1
                 End If
             Next
             ' Put the progress bar on the JALRORIA form back to 0 once each sheet row is finished.
