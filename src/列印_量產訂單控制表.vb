@@ -125,6 +125,8 @@ Public Class 列印_量產訂單控制表
         End If
         If CheckBox8.Checked Then
             xlSheet.Cells(3, c) = "PRS"
+            ' P, G, H, J, R and A keep the columns of these fields for the formats below. They are
+            ' set with the headers, so a sheet with no rows still records its own columns.
             P = c
             Q = c
             c = c + 1
@@ -327,34 +329,26 @@ Public Class 列印_量產訂單控制表
             End If
             If CheckBox8.Checked Then
                 xlSheet.Cells(i + 4, c) = DataGridView1.Rows(i).Cells("訂單數量").Value
-                ' P, G, H, J, R and A are also set with the headers above, so a sheet with no
-                ' rows still records its own columns.
-                P = c
                 c = c + 1
             End If
             If CheckBox9.Checked Then
                 xlSheet.Cells(i + 4, c) = DataGridView1.Rows(i).Cells("工廠交期").Value
-                G = c
                 c = c + 1
             End If
             If CheckBox10.Checked Then
                 xlSheet.Cells(i + 4, c) = DataGridView1.Rows(i).Cells("交期開始").Value
-                H = c
                 c = c + 1
             End If
             If CheckBox11.Checked Then
                 xlSheet.Cells(i + 4, c) = DataGridView1.Rows(i).Cells("交期結束").Value
-                J = c
                 c = c + 1
             End If
             If CheckBox12.Checked Then
                 xlSheet.Cells(i + 4, c) = DataGridView1.Rows(i).Cells("單價").Value
-                R = c
                 c = c + 1
             End If
             If CheckBox13.Checked Then
                 xlSheet.Cells(i + 4, c) = DataGridView1.Rows(i).Cells("總金額").Value
-                A = c
                 c = c + 1
             End If
             If CheckBox14.Checked Then
