@@ -53,4 +53,22 @@ Module SQL_Module
         cmd.CommandText = SQL1
         da.SelectCommand = cmd
     End Sub
+
+    ''' <summary>CmdSet_For_dr with the values as the parameters @P1, @P2 … of SQL1, each as the text that joining it into SQL1 gave; cmd keeps none after the run.</summary>
+    Public Sub CmdSet_For_dr(ParamArray 值() As Object)
+        cmd.Parameters.Clear()
+        For i = 0 To 值.Length - 1 : cmd.Parameters.AddWithValue("@P" & (i + 1), "" & 值(i)) : Next
+        Try
+            CmdSet_For_dr()
+        Finally
+            cmd.Parameters.Clear()
+        End Try
+    End Sub
+
+    ''' <summary>CmdSet_For_DGV with the values as the parameters @P1, @P2 … of SQL1, on a command of its own, so that the shared cmd keeps none.</summary>
+    Public Sub CmdSet_For_DGV(ParamArray 值() As Object)
+        CmdSet_For_DGV()
+        da.SelectCommand = New SqlClient.SqlCommand(SQL1, conn)
+        For i = 0 To 值.Length - 1 : da.SelectCommand.Parameters.AddWithValue("@P" & (i + 1), "" & 值(i)) : Next
+    End Sub
 End Module
