@@ -311,7 +311,7 @@ Module SQL_樣品訂單管理
     End Sub
     Friend Sub SQL_新增預告訂單控制表()
         Call ConnOpen()
-        SQL1 = "INSERT INTO 預告訂單控制表 (PAO, SO, 季節, 客戶, BUYER, 工廠, 型體號碼, 型體名稱, 總數量, ETD, ISSUE_DATE, FOB, ConstructionName, PS, 制單人, 制單時間, 版次) VALUES (N'" & 新流水號4 & "', N'" & SqlText(樣品單控制表.SO_tb.Text) & "', N'" & SqlText(樣品單控制表.SEASON_cb.Text) & "', N'', N'" & SqlText(樣品單控制表.CUST_cb.Text) & "', N'" & SqlText(樣品單控制表.FACTORY_tb.Text) & "', N'" & SqlText(樣品單控制表.STYLE_cb.Text) & "', N'" & SqlText(樣品單控制表.STYLEname_cb.Text) & "', N'0', N'" & DTP4 & "', N'" & DTP5 & "', N'" & SqlText(樣品單控制表.COUNTRY_cb.Text) & "', N'', N'', N'" & gUserName & "', N'" & DTP3 & "', N'V01')"
+        SQL1 = "INSERT INTO 預告訂單控制表 (PAO, SO, 季節, 客戶, BUYER, 工廠, 型體號碼, 型體名稱, 總數量, ETD, ISSUE_DATE, FOB, ConstructionName, PS, 制單人, 制單時間, 版次) VALUES (N'" & 新流水號4 & "', N'" & SqlText(樣品單控制表.SO_tb.Text) & "', N'" & SqlText(樣品單控制表.SEASON_cb.Text) & "', N'" & SqlText(樣品單控制表.CUST_cb.Text) & "', N'', N'" & SqlText(樣品單控制表.FACTORY_tb.Text) & "', N'" & SqlText(樣品單控制表.STYLE_cb.Text) & "', N'" & SqlText(樣品單控制表.STYLEname_cb.Text) & "', N'0', N'" & DTP4 & "', N'" & DTP5 & "', N'" & SqlText(樣品單控制表.COUNTRY_cb.Text) & "', N'', N'', N'" & gUserName & "', N'" & DTP3 & "', N'V01')"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_新增預告訂單清單()

@@ -225,10 +225,10 @@ Public Class 樣品單控制表測試
         Assert.That(f.GroupBox1.Visible, [Is].True)
         f.COUNTRY_cb.Text = "HONG KONG"
         f.確定轉制訂單_bt.PerformClick()
-        Dim 預告 = 測試環境.查詢("SELECT PAO, BUYER, FOB FROM 預告訂單控制表 WHERE SO = @P1", SO).Rows(0)
+        Dim 預告 = 測試環境.查詢("SELECT PAO, 客戶, FOB FROM 預告訂單控制表 WHERE SO = @P1", SO).Rows(0)
         Dim PAO = 預告("PAO").ToString
         Assert.That(PAO, Does.StartWith("PA").And.EndWith(Strings.Right(CStr(Now.Year), 2)))
-        Assert.That({預告("BUYER"), 預告("FOB")}, [Is].EqualTo({"客戶甲", "HONG KONG"}))
+        Assert.That({預告("客戶"), 預告("FOB")}, [Is].EqualTo({"客戶甲", "HONG KONG"}))
         Assert.That(筆數("SELECT 顏色 FROM 預告訂單清單 WHERE PAO = @P1", PAO), [Is].EqualTo(2))
         Assert.That(筆數("SELECT 部件 FROM 預告訂單部件表 WHERE PAO = @P1", PAO), [Is].EqualTo(4))
     End Sub
