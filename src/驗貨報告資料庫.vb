@@ -187,6 +187,7 @@ Public Class 驗貨報告資料庫
         MsgBox("下載完成")
     End Sub
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles 順時鐘90度旋轉_bt.Click
+        If Me.PictureBox1.Image Is Nothing Then Exit Sub
 
         ' RotateFlip changes the stored image in place, so later rotations, flips and drags start
         ' from the result.
@@ -197,6 +198,7 @@ Public Class 驗貨報告資料庫
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles 逆時鐘90度旋轉_bt.Click
+        If Me.PictureBox1.Image Is Nothing Then Exit Sub
 
         Me.PictureBox1.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
         Me.PictureBox1.Refresh()
@@ -205,6 +207,7 @@ Public Class 驗貨報告資料庫
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles 水平翻轉_bt.Click
+        If Me.PictureBox1.Image Is Nothing Then Exit Sub
 
         Me.PictureBox1.Image.RotateFlip(RotateFlipType.RotateNoneFlipX)
         Me.PictureBox1.Refresh()
@@ -213,6 +216,7 @@ Public Class 驗貨報告資料庫
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles 垂直翻轉_bt.Click
+        If Me.PictureBox1.Image Is Nothing Then Exit Sub
 
         ' Rotate180FlipX gives the same result as a vertical flip (RotateNoneFlipY).
         Me.PictureBox1.Image.RotateFlip(RotateFlipType.Rotate180FlipX)
@@ -222,6 +226,7 @@ Public Class 驗貨報告資料庫
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles 放大_bt.Click
+        If Me.PictureBox1.Image Is Nothing Then Exit Sub
 
         Dim img As Image = Me.PictureBox1.Image
         Dim g As Graphics = Me.PictureBox1.CreateGraphics()
@@ -263,6 +268,7 @@ Public Class 驗貨報告資料庫
     ''' draws at (0, 0).
     ''' </summary>
     Private Sub Picturemove(ByVal sender As Object, ByVal e As MouseEventArgs)
+        If Me.PictureBox1.Image Is Nothing Then Exit Sub
         Dim image As New Bitmap(Me.PictureBox1.Image)
         Dim g As Graphics = Me.PictureBox1.CreateGraphics
         g.Clear(Me.PictureBox1.BackColor)

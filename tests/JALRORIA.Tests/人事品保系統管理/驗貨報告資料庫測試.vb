@@ -33,6 +33,16 @@ Public Class 驗貨報告資料庫測試
     End Sub
 
     <Test>
+    Public Sub 未顯示圖片時旋轉翻轉放大與拖曳都不出錯()
+        Dim f = 開啟()
+        Assert.IsNull(f.PictureBox1.Image)
+        For Each 鈕 In {f.順時鐘90度旋轉_bt, f.逆時鐘90度旋轉_bt, f.水平翻轉_bt, f.垂直翻轉_bt, f.放大_bt}
+            鈕.PerformClick()
+        Next
+        呼叫(f.PictureBox1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+    End Sub
+
+    <Test>
     Public Sub 搜尋報告()
         Dim f = 開啟()
         對話框.回答(單)
