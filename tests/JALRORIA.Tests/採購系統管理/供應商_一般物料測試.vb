@@ -55,6 +55,26 @@ Public Class 供應商_一般物料測試
     End Sub
 
     <Test>
+    Public Sub 名稱含單引號的供應商可新增_搜尋與修改()
+        測試環境.執行("INSERT INTO 供應商清單_一般物料 (供應商編碼, 廠商) VALUES (N'GS79999', N'編號基準')")
+        Dim 簡稱 = "O'Neil " & 唯一("K")
+        Dim f = 開啟()
+        f.供應商簡稱_tb.Text = 簡稱 : f.公司名_tb.Text = "O'Neil 文具行" : f.聯繫人1_tb.Text = "D'Angelo"
+        f.新增_bt.PerformClick()
+        Dim 編號 = f.供應商編號_tb.Text
+        Dim 列 = 供應商(編號).Rows(0)
+        Assert.AreEqual({簡稱, "O'Neil 文具行", "D'Angelo"}, {列("廠商"), 列("公司名"), 列("聯繫人1")})
+        對話框.回答(簡稱)
+        f.搜尋_bt.PerformClick()
+        Assert.AreEqual({編號}, 欄值(f.主表單_dgv, "供應商編碼"))
+        點選列(f.主表單_dgv, "供應商編碼", 編號)
+        f.公司地址_tb.Text = "King's Road 1"
+        f.修改_bt.PerformClick()
+        列 = 供應商(編號).Rows(0)
+        Assert.AreEqual({簡稱, "King's Road 1"}, {列("廠商"), 列("公司地址")})
+    End Sub
+
+    <Test>
     Public Sub 刪除供應商_取消則保留()
         Dim 編號 = 既有供應商("將刪除")
         Dim f = 開啟()
