@@ -88,6 +88,28 @@ Public Class 供應商管理_製鞋樣品測試
     End Sub
 
     <Test>
+    Public Sub 名稱含單引號的供應商可新增_搜尋_修改與刪除()
+        測試環境.執行("INSERT INTO 供應商清單 (供應商編碼, 廠商, 停用) VALUES (N'SU79999', N'編號基準廠', 0)")
+        Dim 簡稱 = "O'Neil " & 唯一("K")
+        Dim f = 開啟()
+        f.供應商簡稱_tb.Text = 簡稱 : f.公司名_tb.Text = "O'Neil 鞋材" : f.公司地址_tb.Text = "King's Road 1"
+        f.新增_bt.PerformClick()
+        Dim 編號 = f.供應商編號_tb.Text
+        Dim 列 = 供應商(簡稱).Rows(0)
+        Assert.AreEqual({編號, "O'Neil 鞋材", "King's Road 1"}, {列("供應商編碼"), 列("公司名"), 列("公司地址")})
+        對話框.回答(簡稱)
+        f.搜尋_bt.PerformClick()
+        Assert.AreEqual({編號}, 欄值(f.主表單_dgv, "供應商編碼"))
+        點選列(f.主表單_dgv, "供應商編碼", 編號)
+        f.聯繫人1_tb.Text = "D'Angelo"
+        f.修改_bt.PerformClick()
+        Assert.AreEqual("D'Angelo", 供應商(簡稱).Rows(0)("聯繫人1"))
+        對話框.回答("OK")
+        f.刪除_bt.PerformClick()
+        Assert.AreEqual(0, 供應商(簡稱).Rows.Count)
+    End Sub
+
+    <Test>
     Public Sub 列印供應商資料表到Excel()
         Dim 簡稱 = 唯一("印廠")
         Dim 編號 = 既有供應商(簡稱, "印刷公司", "配件廠")
