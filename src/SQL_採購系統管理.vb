@@ -386,15 +386,15 @@ Module SQL_採購系統管理
                            樣品物料調料單抬頭.制表人, 樣品物料調料單抬頭.核准簽名, 樣品物料調料單抬頭.供應商編號
                     FROM 樣品物料調料單抬頭 INNER JOIN
                          供應商清單 ON 樣品物料調料單抬頭.供應商編號 = 供應商清單.供應商編碼
-                    WHERE (樣品物料調料單抬頭.核准簽名 LIKE '') AND ((樣品物料調料單抬頭.調料單號 LIKE N'%" & PA & "%') OR (供應商清單.廠商 LIKE N'%" & PA & "%') OR 
-                          (樣品物料調料單抬頭.客戶 LIKE N'%" & PA & "%') OR 
-                          (樣品物料調料單抬頭.SHOW年 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.SHOW月 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.日期 LIKE N'%" & PA & "%') OR 
-                          (樣品物料調料單抬頭.發件人 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.收件人 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.制表人 LIKE N'%" & PA & "%')) 
+                    WHERE (樣品物料調料單抬頭.核准簽名 LIKE '') AND ((樣品物料調料單抬頭.調料單號 LIKE @P1) OR (供應商清單.廠商 LIKE @P1) OR 
+                          (樣品物料調料單抬頭.客戶 LIKE @P1) OR 
+                          (樣品物料調料單抬頭.SHOW年 LIKE @P1) OR (樣品物料調料單抬頭.SHOW月 LIKE @P1) OR (樣品物料調料單抬頭.日期 LIKE @P1) OR 
+                          (樣品物料調料單抬頭.發件人 LIKE @P1) OR (樣品物料調料單抬頭.收件人 LIKE @P1) OR (樣品物料調料單抬頭.制表人 LIKE @P1)) 
                     ORDER BY 樣品物料調料單抬頭.SHOW年, 樣品物料調料單抬頭.SHOW月"
 
         End If
 
-        CmdSet_For_DGV()
+        CmdSet_For_DGV("%" & PA & "%")
 
     End Sub
     '明細
@@ -476,17 +476,17 @@ Module SQL_採購系統管理
 
         ConnOpen()
 
-        SQL1 = "UPDATE 樣品物料調料單抬頭 SET  日期 = N'" & DTP & "', 發件人 = N'" & 樣品物料調料單申請.發件人_cb.Text & "', 收件人 = N'" & 樣品物料調料單申請.提取人_cb.Text & "', 客戶 = N'" & 樣品物料調料單申請.for_cb.Text & "', 制表人 = N'" & gUserName & "', 供應商編號 = N'" & 樣品物料調料單申請.供應商編碼_cb.Text & "', SHOW年 = N'" & 樣品物料調料單申請.年份_cb.Text & "', SHOW月 = N'" & 樣品物料調料單申請.月份_cb.Text & "' WHERE (調料單號 LIKE N'" & 樣品物料調料單申請.樣品物料調料單單號_tb.Text & "')"
-        CmdSet_For_dr()
+        SQL1 = "UPDATE 樣品物料調料單抬頭 SET  日期 = @P1, 發件人 = @P2, 收件人 = @P3, 客戶 = @P4, 制表人 = @P5, 供應商編號 = @P6, SHOW年 = @P7, SHOW月 = @P8 WHERE (調料單號 LIKE @P9)"
+        CmdSet_For_dr(DTP, 樣品物料調料單申請.發件人_cb.Text, 樣品物料調料單申請.提取人_cb.Text, 樣品物料調料單申請.for_cb.Text, gUserName, 樣品物料調料單申請.供應商編碼_cb.Text, 樣品物料調料單申請.年份_cb.Text, 樣品物料調料單申請.月份_cb.Text, 樣品物料調料單申請.樣品物料調料單單號_tb.Text)
 
     End Sub
     Sub SQL_修改樣品物料調料單明細()
 
         ConnOpen()
 
-        SQL1 = "UPDATE 樣品物料調料單明細 SET  名稱 = N'" & PA5 & "', 規格 = N'" & PA6 & "', 顏色 = N'" & PA7 & "', 單位 = N'" & PA8 & "', 數量 = N'" & PA9 & "', 單價 = N'" & PA10 & "', 備註 = N'" & PA11 & "' WHERE (調料單號 LIKE N'" & 樣品物料調料單申請.樣品物料調料單單號_tb.Text & "' AND 項次 LIKE N'" & PA12 & "')"
+        SQL1 = "UPDATE 樣品物料調料單明細 SET  名稱 = @P1, 規格 = @P2, 顏色 = @P3, 單位 = @P4, 數量 = @P5, 單價 = @P6, 備註 = @P7 WHERE (調料單號 = @P8 AND 項次 = @P9)"
 
-        CmdSet_For_dr()
+        CmdSet_For_dr(PA5, PA6, PA7, PA8, PA9, PA10, PA11, 樣品物料調料單申請.樣品物料調料單單號_tb.Text, PA12)
 
     End Sub
 

@@ -87,6 +87,25 @@ Public Class 樣品物料調料單申請測試
     End Sub
 
     <Test>
+    Public Sub 含單引號的關鍵字搜尋_抬頭與明細含單引號照常存檔()
+        Dim 單號 = 調料單("", 調料供應商("面料廠"))
+        Dim 客 = "O'Neil " & 唯一("K")
+        測試環境.執行("UPDATE 樣品物料調料單抬頭 SET 客戶 = @P2 WHERE 調料單號 = @P1", 單號, 客)
+        Dim f = 開啟()
+        對話框.回答(客)
+        f.搜尋_bt.PerformClick()
+        Assert.AreEqual({單號}, 欄值(f.清單_dgv, "調料單號"))
+        點選列(f.清單_dgv, "調料單號", 單號)
+        f.修改_bt.PerformClick()
+        f.提取人_cb.Text = "D'Angelo"
+        f.明細_dgv.Rows(0).Cells("備註").Value = "King's 急件"
+        f.修改存檔_bt.PerformClick()
+        Dim 頭 = 調料單抬頭(單號).Rows(0)
+        Assert.AreEqual({客, "D'Angelo"}, {頭("客戶"), 頭("收件人")})
+        Assert.AreEqual("King's 急件", 調料單明細(單號).Rows(0)("備註"))
+    End Sub
+
+    <Test>
     Public Sub 刪除調料單_取消則保留()
         Dim 單號 = 調料單("", 調料供應商("配件廠"))
         Dim f = 開啟()
