@@ -631,9 +631,9 @@ Module SQL_採購系統管理
 
         ConnOpen()
 
-        SQL1 = "SELECT 驗證碼 FROM 樣品物料調料單抬頭 WHERE 驗證碼 LIKE N'" & 樣品物料調料單核準.驗證碼_tb.Text & "'"
+        SQL1 = "SELECT 驗證碼 FROM 樣品物料調料單抬頭 WHERE 驗證碼 = @P1"
 
-        CmdSet_For_dr()
+        CmdSet_For_dr(樣品物料調料單核準.驗證碼_tb.Text)
 
     End Sub
     '聯繫人
