@@ -282,9 +282,9 @@ Module SQL_採購系統管理
         ConnOpen()
 
 
-        SQL1 = "INSERT INTO 零用金支付明細 (流水號, 用途, 金額, 備註, 項次) VALUES (N'" & WWW & "',N'" & PA & "',N'" & PA1 & "',N'" & PA2 & "',N'" & PA3 & "')"
+        SQL1 = "INSERT INTO 零用金支付明細 (流水號, 用途, 金額, 備註, 項次) VALUES (@P1,@P2,@P3,@P4,@P5)"
 
-        CmdSet_For_dr()
+        CmdSet_For_dr(WWW, PA, PA1, PA2, PA3)
 
     End Sub
     '一般物料請購單標記是否轉請款,零用金單號並記錄流水號

@@ -52,4 +52,19 @@ Public Class 一般物料請購單一覽表測試
         零用金.帳本名稱_cb.Text = 帳名
         Assert.That(欄值(零用金.一級未審核_dgv, "流水號"), Has.Member(零用金單號))
     End Sub
+
+    <Test>
+    Public Sub 品名與用途含單引號的請購單照常轉成零用金支付單()
+        Dim 帳本 = 唯一("B")
+        測試環境.執行("INSERT INTO 財務帳本編號 (編號, 帳本名稱) VALUES (@P1, @P2)", 帳本, 唯一("帳"))
+        Dim 單號 = 請購單("總經理")
+        測試環境.執行("UPDATE 一般物料請購單明細表 SET 品名 = @P2, 用途 = @P3 WHERE 請購單號 = @P1 AND 項次 = N'01'", 單號, "O'Neil 筆", "King's 文具")
+        Dim f = 開啟()
+        點選列(f.已審核_dgv, "請購單號", 單號)
+        f.帳本編號_cb.Text = 帳本
+        f.轉請款_bt.PerformClick()
+        Dim 零用金單號 = 請購單控制表(單號).Rows(0)("零用金單號").ToString
+        Dim 支付 = 測試環境.查詢("SELECT 用途, 備註 FROM 零用金支付明細 WHERE 流水號 = @P1 ORDER BY 項次", 零用金單號)
+        Assert.AreEqual({"O'Neil 筆:King's 文具", "紙:影印"}, 支付.Rows.Cast(Of DataRow).Select(Function(r) r("用途") & ":" & r("備註")))
+    End Sub
 End Class
