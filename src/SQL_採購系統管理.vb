@@ -139,12 +139,12 @@ Module SQL_採購系統管理
 
         ConnOpen()
 
-        SQL1 = "UPDATE 一般物料請購單明細表 SET  品名 = N'" & PA & "', 規格 = N'" & PA1 & "', 
-                                                 備註 = N'" & PA2 & "', 數量 = N'" & PA3 & "', 
-                                                 單價 = N'" & PA4 & "', 用途 = N'" & PA5 & "' 
-                   WHERE (請購單號 LIKE N'" & 一般物料請購單申請.一般物料請購單號_tb.Text & "' AND 項次 LIKE N'" & PA6 & "')"
+        SQL1 = "UPDATE 一般物料請購單明細表 SET  品名 = @P1, 規格 = @P2, 
+                                                 備註 = @P3, 數量 = @P4, 
+                                                 單價 = @P5, 用途 = @P6 
+                   WHERE (請購單號 LIKE @P7 AND 項次 LIKE @P8)"
 
-        CmdSet_For_dr()
+        CmdSet_For_dr(PA, PA1, PA2, PA3, PA4, PA5, 一般物料請購單申請.一般物料請購單號_tb.Text, PA6)
 
     End Sub
     '新增時查詢最後一行項次

@@ -69,6 +69,17 @@ Public Class 一般物料請購單申請測試
     End Sub
 
     <Test>
+    Public Sub 品名與用途含單引號照常存檔()
+        Dim 單號 = 請購單("")
+        Dim f = 開啟()
+        點選列(f.未審核_dgv, "請購單號", 單號)
+        f.修改_bt.PerformClick()
+        f.明細_dgv.Rows(0).Cells("品名").Value = "O'Neil 筆" : f.明細_dgv.Rows(0).Cells("用途").Value = "King's 文具"
+        f.修改存檔_bt.PerformClick()
+        Assert.AreEqual({"O'Neil 筆", "King's 文具"}, {請購單明細(單號).Rows(0)("品名"), 請購單明細(單號).Rows(0)("用途")})
+    End Sub
+
+    <Test>
     Public Sub 刪除整張請購單_取消則保留()
         Dim 單號 = 請購單("")
         Dim f = 開啟()
