@@ -117,16 +117,16 @@ Module SQL_製鞋系統管理
         Else
             SQL1 = "SELECT  資料流水號, 楦頭編號, 日期, 組別與尺碼, 後卡編號, 前卡編號, 楦底板編號, 涼鞋腳床, 活動中底編號, 鞋墊厚度, 中皮軟墊厚度, 後楦體寬度, 楦後跟高度, 鞋頭翹度, 鞋頭厚度, 第四趾圍,
                     第五指圍, 著地奌圍度, 腰圍, 腳背圍, 長跟周長, 楦底長度, 前掌寬度1, 前掌寬度2, 著地點寬度, 跟座寬度, 備註, 意見, 男鞋女鞋, 楦頭圖號碼, 鞋圖號碼, 楦頭名, 級放基準碼數, 楦頭直量長度 
-                    FROM 楦頭規格控制表 WHERE 楦頭編號 LIKE N'%" & PA & "%' ORDER BY 楦頭編號"
+                    FROM 楦頭規格控制表 WHERE 楦頭編號 LIKE @P1 ORDER BY 楦頭編號"
         End If
 
-        CmdSet_For_DGV()
+        CmdSet_For_DGV("%" & PA & "%")
     End Sub
 
     Friend Sub SQL_楦頭規格表清單()
         ConnOpen()
-        SQL1 = "SELECT 資料流水號, Size, 楦頭直量長度, 楦底板長度, 楦底掌寬度, 掌圍, 腰圍, 背圍 FROM 楦頭規格表清單 WHERE (資料流水號 LIKE N'" & 楦頭規格表.楦頭編號_tb.Text & "') ORDER BY   Size"
-        CmdSet_For_DGV()
+        SQL1 = "SELECT 資料流水號, Size, 楦頭直量長度, 楦底板長度, 楦底掌寬度, 掌圍, 腰圍, 背圍 FROM 楦頭規格表清單 WHERE (資料流水號 LIKE @P1) ORDER BY   Size"
+        CmdSet_For_DGV(楦頭規格表.楦頭編號_tb.Text)
     End Sub
 
     Friend Sub SQL_讀取楦頭圖片()
@@ -151,9 +151,9 @@ Module SQL_製鞋系統管理
         If PA = "" Then
             SQL1 = "SELECT 楦頭編號 FROM 楦頭圖片庫 WHERE (楦頭編號 NOT LIKE N'ML001') AND (楦頭編號 NOT LIKE N'ML002') AND (楦頭編號 NOT LIKE N'ML003') AND (楦頭編號 NOT LIKE N'WL001') AND (楦頭編號 NOT LIKE N'WL002') AND (楦頭編號 NOT LIKE N'WL003') ORDER BY 楦頭圖片編號"
         Else
-            SQL1 = "SELECT 楦頭編號 FROM 楦頭圖片庫 WHERE (楦頭編號 LIKE N'" & PA & "%') AND (楦頭編號 NOT LIKE N'ML001') AND (楦頭編號 NOT LIKE N'ML002') AND (楦頭編號 NOT LIKE N'ML003') AND (楦頭編號 NOT LIKE N'WL001') AND (楦頭編號 NOT LIKE N'WL002') AND (楦頭編號 NOT LIKE N'WL003') ORDER BY 楦頭圖片編號"
+            SQL1 = "SELECT 楦頭編號 FROM 楦頭圖片庫 WHERE (楦頭編號 LIKE @P1) AND (楦頭編號 NOT LIKE N'ML001') AND (楦頭編號 NOT LIKE N'ML002') AND (楦頭編號 NOT LIKE N'ML003') AND (楦頭編號 NOT LIKE N'WL001') AND (楦頭編號 NOT LIKE N'WL002') AND (楦頭編號 NOT LIKE N'WL003') ORDER BY 楦頭圖片編號"
         End If
-        CmdSet_For_dr()
+        CmdSet_For_dr(PA & "%")
     End Sub
     Friend Sub SQL_讀取下拉2()
         ConnOpen()
@@ -161,9 +161,9 @@ Module SQL_製鞋系統管理
             SQL1 = "SELECT 形體號, 形體名, 顏色, 圖片編號 FROM 鞋型圖片資料庫 WHERE (類別 LIKE N'%彩圖%') ORDER BY 形體號"
         Else
             SQL1 = "SELECT 形體號, 形體名, 顏色, 圖片編號 FROM 鞋型圖片資料庫 
-                    WHERE ((客戶 LIKE N'%" & PA & "%') OR (形體號 LIKE N'%" & PA & "%') OR (形體名 LIKE N'%" & PA & "%') OR (顏色 LIKE N'%" & PA & "%')) ORDER BY 形體號"
+                    WHERE ((客戶 LIKE @P1) OR (形體號 LIKE @P1) OR (形體名 LIKE @P1) OR (顏色 LIKE @P1)) ORDER BY 形體號"
         End If
-        CmdSet_For_dr()
+        CmdSet_For_dr("%" & PA & "%")
     End Sub
     Friend Sub SQL_讀取下拉5()
         ConnOpen()

@@ -75,6 +75,19 @@ Public Class 楦頭規格表測試
         Assert.That(楦頭們, [Is].EqualTo({"QX-771"}))
     End Sub
 
+    ''' <summary>A search word and a last (資料流水號 and 楦頭編號) with an apostrophe: the last is found and its size list loads.</summary>
+    <Test>
+    Public Sub 查詢含撇號的楦頭()
+        建立楦頭("LA0000'013", "QO'N-013")
+        測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA0000''013', N'9.0')")
+        對話框.回答("O'N")
+        開啟()
+        畫面.楦頭規格清單_bt.PerformClick()
+        Assert.That(欄值(畫面.楦頭_dgv, "楦頭編號"), [Is].EqualTo({"QO'N-013"}))
+        點選列(畫面.楦頭_dgv, "楦頭編號", "QO'N-013")
+        Assert.That(欄值(畫面.尺寸_dgv, "Size"), [Is].EqualTo({"9.0"}))
+    End Sub
+
     <Test>
     Public Sub 修改規格與尺寸清單並選用圖片()
         建立楦頭("LA00000021", "HM-021")
