@@ -173,21 +173,21 @@ Module SQL_製鞋系統管理
 
     Friend Sub SQL_刪除楦頭規格控制表()
         ConnOpen()
-        SQL1 = "DELETE FROM 楦頭規格控制表 WHERE (資料流水號 = '" & 楦頭規格表.楦頭編號_tb.Text & "')"
-        CmdSet_For_dr()
+        SQL1 = "DELETE FROM 楦頭規格控制表 WHERE (資料流水號 = @P1)"
+        CmdSet_For_dr(楦頭規格表.楦頭編號_tb.Text)
     End Sub
 
 
     Friend Sub SQL_刪除楦頭規格表清單()
         ConnOpen()
-        SQL1 = "DELETE FROM 楦頭規格表清單 WHERE (資料流水號 = '" & 楦頭規格表.楦頭編號_tb.Text & "')"
-        CmdSet_For_dr()
+        SQL1 = "DELETE FROM 楦頭規格表清單 WHERE (資料流水號 = @P1)"
+        CmdSet_For_dr(楦頭規格表.楦頭編號_tb.Text)
     End Sub
 
     Friend Sub SQL_刪除楦頭圖片庫()
         ConnOpen()
-        SQL1 = "DELETE FROM 楦頭圖片庫 WHERE (楦頭編號 = '" & 楦頭規格表.楦頭_tb.Text & "')"
-        CmdSet_For_dr()
+        SQL1 = "DELETE FROM 楦頭圖片庫 WHERE (楦頭編號 = @P1)"
+        CmdSet_For_dr(楦頭規格表.楦頭_tb.Text)
     End Sub
 
     Friend Sub SQL_讀取圖片3()
