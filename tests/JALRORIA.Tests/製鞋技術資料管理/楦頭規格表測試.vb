@@ -115,6 +115,19 @@ Public Class 楦頭規格表測試
     End Sub
 
     <Test>
+    Public Sub 備註與意見含撇號可存檔()
+        建立楦頭("LA00000022", "HM-022")
+        開啟()
+        點選列(畫面.楦頭_dgv, "楦頭編號", "HM-022")
+        畫面.修改楦頭規格表_bt.PerformClick()
+        畫面.備註_tb.Text = "O'Neil's last"
+        畫面.意見_tb.Text = "don't widen"
+        畫面.儲存修改_bt.PerformClick()
+        Dim 列 = 測試環境.查詢("SELECT 備註, 意見 FROM 楦頭規格控制表 WHERE 資料流水號 = N'LA00000022'").Rows(0)
+        Assert.That({列(0), 列(1)}, [Is].EqualTo({"O'Neil's last", "don't widen"}))
+    End Sub
+
+    <Test>
     Public Sub 刪除楦頭規格表連同尺寸與圖片()
         建立楦頭("LA00000031", "HD-031")
         測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA00000031', N'8.0')")
