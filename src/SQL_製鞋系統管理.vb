@@ -315,8 +315,8 @@ Module SQL_製鞋系統管理
 
     Friend Sub SQL_圖片導入()
         ConnOpen()
-        SQL1 = "SELECT 圖片 FROM 模具開發控制表 WHERE 模具開發單號 LIKE N'" & 模具開發控制表.模具開發單編碼_tb.Text & "'"
-        CmdSet_For_dr()
+        SQL1 = "SELECT 圖片 FROM 模具開發控制表 WHERE 模具開發單號 LIKE @P1"
+        CmdSet_For_dr(模具開發控制表.模具開發單編碼_tb.Text)
     End Sub
     Friend Sub SQL_最後一筆模具開發單號()
         ConnOpen()
@@ -326,39 +326,39 @@ Module SQL_製鞋系統管理
 
     Friend Sub SQL_模具開發控制表()
         ConnOpen()
-        SQL1 = "SELECT 模具開發單號 FROM 模具開發控制表 WHERE 楦頭編號 LIKE N'" & 模具開發控制表.楦頭編號_cb.Text & "' AND 模具編號 LIKE N'" & 模具開發控制表.模具編號_tb.Text & "'"
-        CmdSet_For_dr()
+        SQL1 = "SELECT 模具開發單號 FROM 模具開發控制表 WHERE 楦頭編號 LIKE @P1 AND 模具編號 LIKE @P2"
+        CmdSet_For_dr(模具開發控制表.楦頭編號_cb.Text, 模具開發控制表.模具編號_tb.Text)
     End Sub
     Friend Sub SQL_查詢最後一筆模具開發單號()
         ConnOpen()
-        SQL1 = "SELECT TOP (1) 模具開發單號 FROM 模具開發控制表 WHERE 模具開發單號 LIKE N'" & 模具開發控制表.模具開發單編碼_tb.Text & "'"
-        CmdSet_For_dr()
+        SQL1 = "SELECT TOP (1) 模具開發單號 FROM 模具開發控制表 WHERE 模具開發單號 LIKE @P1"
+        CmdSet_For_dr(模具開發控制表.模具開發單編碼_tb.Text)
     End Sub
     Friend Sub SQL_新增模具開發控制表()
         ConnOpen()
         SQL1 = "INSERT INTO 模具開發控制表 (模具開發單號, 模具廠, 結構, 材質, 楦頭編號, 模具編號, 參考原樣鞋編號, 品牌, 大底廠, 尺寸, 季節, 備註1, 制表, 制表日期, CN, 圖片) 
-                            SELECT N'" & 模具開發控制表.模具開發單編碼_tb.Text & "',N'" & 模具開發控制表.模具廠_cb.Text & "',N'" & 模具開發控制表.結構_cb.Text & "',N'" & 模具開發控制表.材質_cb.Text & "',N'" & 模具開發控制表.楦頭編號_cb.Text & "',N'" & 模具開發控制表.模具編號_tb.Text & "',
-                                   N'" & 模具開發控制表.參考漾鞋編號_tb.Text & "',N'" & 模具開發控制表.品牌_cb.Text & "',N'" & 模具開發控制表.大底廠_cb.Text & "',N'" & 模具開發控制表.尺寸_tb.Text & "',N'" & 模具開發控制表.季節_cb.Text & "',N'" & 模具開發控制表.備註_tb.Text & "',
-                                   N'" & gUserName & "',N'" & DTP & "', N'" & 模具開發控制表.CN_tb.Text & "', 
+                            SELECT @P1,@P2,@P3,@P4,@P5,@P6,
+                                   @P7,@P8,@P9,@P10,@P11,@P12,
+                                   @P13,@P14, @P15, 
                                    BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(13) & "\" & System.IO.Path.GetFileName(模具開發控制表.檔案名稱_tb.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
 
-        CmdSet_For_dr()
+        CmdSet_For_dr(模具開發控制表.模具開發單編碼_tb.Text, 模具開發控制表.模具廠_cb.Text, 模具開發控制表.結構_cb.Text, 模具開發控制表.材質_cb.Text, 模具開發控制表.楦頭編號_cb.Text, 模具開發控制表.模具編號_tb.Text, 模具開發控制表.參考漾鞋編號_tb.Text, 模具開發控制表.品牌_cb.Text, 模具開發控制表.大底廠_cb.Text, 模具開發控制表.尺寸_tb.Text, 模具開發控制表.季節_cb.Text, 模具開發控制表.備註_tb.Text, gUserName, DTP, 模具開發控制表.CN_tb.Text)
     End Sub
 
     Friend Sub SQL_修改模具開發控制表()
         ConnOpen()
-        SQL1 = "UPDATE 模具開發控制表 SET 模具廠 = N'" & 模具開發控制表.模具廠_cb.Text & "', 結構 = N'" & 模具開發控制表.結構_cb.Text & "', 材質 = N'" & 模具開發控制表.材質_cb.Text & "', 楦頭編號 = N'" & 模具開發控制表.楦頭編號_cb.Text & "', 模具編號 = N'" & 模具開發控制表.模具編號_tb.Text & "', 參考原樣鞋編號 = N'" & 模具開發控制表.參考漾鞋編號_tb.Text & "', 品牌 = N'" & 模具開發控制表.品牌_cb.Text & "', 大底廠 = N'" & 模具開發控制表.大底廠_cb.Text & "', 尺寸 = N'" & 模具開發控制表.尺寸_tb.Text & "', 季節 = N'" & 模具開發控制表.季節_cb.Text & "', 備註1 = N'" & 模具開發控制表.備註_tb.Text & "', 制表 = N'" & gUserName & "', 制表日期 = N'" & DTP & "', CN = N'" & 模具開發控制表.CN_tb.Text & "' 
-               WHERE 模具開發單號 LIKE N'" & 模具開發控制表.模具開發單編碼_tb.Text & "'"
-        CmdSet_For_dr()
+        SQL1 = "UPDATE 模具開發控制表 SET 模具廠 = @P1, 結構 = @P2, 材質 = @P3, 楦頭編號 = @P4, 模具編號 = @P5, 參考原樣鞋編號 = @P6, 品牌 = @P7, 大底廠 = @P8, 尺寸 = @P9, 季節 = @P10, 備註1 = @P11, 制表 = @P12, 制表日期 = @P13, CN = @P14 
+               WHERE 模具開發單號 = @P15"
+        CmdSet_For_dr(模具開發控制表.模具廠_cb.Text, 模具開發控制表.結構_cb.Text, 模具開發控制表.材質_cb.Text, 模具開發控制表.楦頭編號_cb.Text, 模具開發控制表.模具編號_tb.Text, 模具開發控制表.參考漾鞋編號_tb.Text, 模具開發控制表.品牌_cb.Text, 模具開發控制表.大底廠_cb.Text, 模具開發控制表.尺寸_tb.Text, 模具開發控制表.季節_cb.Text, 模具開發控制表.備註_tb.Text, gUserName, DTP, 模具開發控制表.CN_tb.Text, 模具開發控制表.模具開發單編碼_tb.Text)
     End Sub
 
     Friend Sub SQL_修改模具開發控制表1()
 
         ConnOpen()
-        SQL1 = "UPDATE 模具開發控制表 SET 制表 = N'" & gUserName & "', 制表日期 = N'" & DTP & "', 
+        SQL1 = "UPDATE 模具開發控制表 SET 制表 = @P1, 制表日期 = @P2, 
                            圖片 = BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP實體位置 & AA(13) & "\" & System.IO.Path.GetFileName(模具開發控制表.檔案名稱_tb.Text) & "', SINGLE_BLOB) AS 
-                    EMPLOYEEPICTURE WHERE (模具開發單號 = '" & 模具開發控制表.模具開發單編碼_tb.Text & "')"
-        CmdSet_For_dr()
+                    EMPLOYEEPICTURE WHERE (模具開發單號 = @P3)"
+        CmdSet_For_dr(gUserName, DTP, 模具開發控制表.模具開發單編碼_tb.Text)
     End Sub
     Friend Sub SQL_楦頭規格控制表()
         ConnOpen()
