@@ -622,43 +622,43 @@ Module SQL_製鞋系統管理
         If PA = "" Then
             SQL1 = "SELECT 客戶簡稱 FROM 客戶控制表 ORDER BY 客戶簡稱"
         Else
-            SQL1 = "SELECT 客戶簡稱 FROM 客戶控制表 WHERE (客戶簡稱 LIKE N'%" & PA & "%') ORDER BY 客戶簡稱"
+            SQL1 = "SELECT 客戶簡稱 FROM 客戶控制表 WHERE (客戶簡稱 LIKE @P1) ORDER BY 客戶簡稱"
         End If
 
-        CmdSet_For_DGV()
+        CmdSet_For_DGV("%" & PA & "%")
     End Sub
     Friend Sub SOL_清單1()
         ConnOpen()
         If PA = "" Then
-            SQL1 = "SELECT 客戶簡稱 AS 項次, 型體號碼, 型體名稱 FROM 型體控制表 WHERE (客戶簡稱 LIKE N'" & 型體控制表.客戶簡稱_tb.Text & "') ORDER BY 客戶簡稱"
+            SQL1 = "SELECT 客戶簡稱 AS 項次, 型體號碼, 型體名稱 FROM 型體控制表 WHERE (客戶簡稱 LIKE @P1) ORDER BY 客戶簡稱"
         Else
-            SQL1 = "SELECT 客戶簡稱 AS 項次, 型體號碼, 型體名稱 FROM 型體控制表 WHERE (客戶簡稱 LIKE N'" & 型體控制表.客戶簡稱_tb.Text & "') AND (型體號碼 LIKE N'%" & PA & "%' OR 型體名稱 LIKE N'%" & PA & "%') ORDER BY 型體號碼 DESC"
+            SQL1 = "SELECT 客戶簡稱 AS 項次, 型體號碼, 型體名稱 FROM 型體控制表 WHERE (客戶簡稱 LIKE @P1) AND (型體號碼 LIKE @P2 OR 型體名稱 LIKE @P2) ORDER BY 型體號碼 DESC"
         End If
 
-        CmdSet_For_DGV()
+        CmdSet_For_DGV(型體控制表.客戶簡稱_tb.Text, "%" & PA & "%")
     End Sub
 
     Friend Sub SQL_查詢資料重複()
         ConnOpen()
-        SQL1 = "SELECT 客戶簡稱, 型體號碼, 型體名稱 FROM 型體控制表 WHERE 客戶簡稱 LIKE N'" & 型體控制表.客戶簡稱_tb.Text & "' AND 型體號碼 LIKE N'" & 型體控制表.型體號碼_tb.Text & "' AND 型體名稱 LIKE N'" & 型體控制表.型體名稱_tb.Text & "'"
+        SQL1 = "SELECT 客戶簡稱, 型體號碼, 型體名稱 FROM 型體控制表 WHERE 客戶簡稱 LIKE @P1 AND 型體號碼 LIKE @P2 AND 型體名稱 LIKE @P3"
 
-        CmdSet_For_dr()
+        CmdSet_For_dr(型體控制表.客戶簡稱_tb.Text, 型體控制表.型體號碼_tb.Text, 型體控制表.型體名稱_tb.Text)
     End Sub
 
     Friend Sub SQL_新增型體控制表()
         ConnOpen()
-        SQL1 = "INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (N'" & 型體控制表.客戶簡稱_tb.Text & "', N'" & 型體控制表.型體號碼_tb.Text & "', N'" & 型體控制表.型體名稱_tb.Text & "')"
-        CmdSet_For_dr()
+        SQL1 = "INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (@P1, @P2, @P3)"
+        CmdSet_For_dr(型體控制表.客戶簡稱_tb.Text, 型體控制表.型體號碼_tb.Text, 型體控制表.型體名稱_tb.Text)
     End Sub
     Friend Sub SQL_更改型體控制表()
         ConnOpen()
-        SQL1 = "UPDATE 型體控制表 SET 型體號碼 = N'" & 型體控制表.型體號碼_tb.Text & "', 型體名稱 = N'" & 型體控制表.型體名稱_tb.Text & "' WHERE 客戶簡稱 LIKE N'" & 型體控制表.客戶簡稱_tb.Text & "' AND 型體號碼 LIKE N'" & 型體控制表.TextBox4.Text & "' AND 型體名稱 LIKE N'" & 型體控制表.TextBox5.Text & "'"
-        CmdSet_For_dr()
+        SQL1 = "UPDATE 型體控制表 SET 型體號碼 = @P1, 型體名稱 = @P2 WHERE 客戶簡稱 = @P3 AND 型體號碼 = @P4 AND 型體名稱 = @P5"
+        CmdSet_For_dr(型體控制表.型體號碼_tb.Text, 型體控制表.型體名稱_tb.Text, 型體控制表.客戶簡稱_tb.Text, 型體控制表.TextBox4.Text, 型體控制表.TextBox5.Text)
     End Sub
     Friend Sub SQL_刪除型體控制表()
         ConnOpen()
-        SQL1 = "DELETE FROM 型體控制表 WHERE 客戶簡稱 LIKE N'" & 型體控制表.客戶簡稱_tb.Text & "' AND 型體號碼 LIKE N'" & 型體控制表.型體號碼_tb.Text & "' AND 型體名稱 LIKE N'" & 型體控制表.型體名稱_tb.Text & "'"
-        CmdSet_For_dr()
+        SQL1 = "DELETE FROM 型體控制表 WHERE 客戶簡稱 = @P1 AND 型體號碼 = @P2 AND 型體名稱 = @P3"
+        CmdSet_For_dr(型體控制表.客戶簡稱_tb.Text, 型體控制表.型體號碼_tb.Text, 型體控制表.型體名稱_tb.Text)
     End Sub
 #End Region
 

@@ -60,6 +60,32 @@ Public Class 型體控制表測試
     End Sub
 
     <Test>
+    Public Sub 新增與修改含撇號的型體名稱()
+        在畫面中(Sub(畫面)
+                 畫面.型體號碼_tb.Text = "H5-340"
+                 畫面.型體名稱_tb.Text = "O'Neil"
+                 畫面.新增_bt.PerformClick()
+                 點選列(畫面.清單2_dgv, "型體號碼", "H5-340")
+                 畫面.型體名稱_tb.Text = "O'Neil's Runner"
+                 畫面.修改_bt.PerformClick()
+             End Sub)
+        Assert.That(型體名稱("H5-340"), [Is].EqualTo({"O'Neil's Runner"}))
+    End Sub
+
+    ''' <summary>The underscore in the deleted style's number matches no other style.</summary>
+    <Test>
+    Public Sub 刪除型體只刪選中的型體號碼()
+        測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (N'H5型客', N'H5-35_', N'同名'), (N'H5型客', N'H5-351', N'同名')")
+        在畫面中(Sub(畫面)
+                 點選列(畫面.清單2_dgv, "型體號碼", "H5-35_")
+                 對話框.回答("OK")
+                 畫面.刪除_bt.PerformClick()
+             End Sub)
+        Assert.That(型體名稱("H5-35_"), [Is].Empty)
+        Assert.That(型體名稱("H5-351"), [Is].EqualTo({"同名"}))
+    End Sub
+
+    <Test>
     Public Sub 搜尋客戶與型體()
         測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (N'H5型客', N'H5-331', N'甲'), (N'H5型客', N'H5-332', N'乙')")
         在畫面中(Sub(畫面)
