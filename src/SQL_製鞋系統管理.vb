@@ -57,43 +57,43 @@ Module SQL_製鞋系統管理
 
     Friend Sub SQL_鞋樣素描2()
         ConnOpen()
-        SQL1 = "SELECT 型體名稱, 型體編號, 鞋樣素描圖編號, 楦頭編號, 模具編號, 品牌 FROM 鞋樣素描圖控制表 WHERE 型體編號 LIKE '" & 製鞋技術資料庫狀態.編號_tb.Text & "' AND 型體名稱 LIKE '" & 製鞋技術資料庫狀態.名稱_tb.Text & "'"
-        CmdSet_For_DGV()
+        SQL1 = "SELECT 型體名稱, 型體編號, 鞋樣素描圖編號, 楦頭編號, 模具編號, 品牌 FROM 鞋樣素描圖控制表 WHERE 型體編號 LIKE @P1 AND 型體名稱 LIKE @P2"
+        CmdSet_For_DGV(製鞋技術資料庫狀態.編號_tb.Text, 製鞋技術資料庫狀態.名稱_tb.Text)
     End Sub
 
     Friend Sub SQL_鞋型圖片()
         ConnOpen()
         SQL1 = "SELECT 客戶, 形體號, 形體名, 顏色, 類別, 入圖者, 圖片編號 FROM 鞋型圖片資料庫 
-                WHERE 客戶 LIKE '" & 製鞋技術資料庫狀態.客戶_tb.Text & "' AND 形體號 LIKE '" & 製鞋技術資料庫狀態.編號_tb.Text & "' AND 形體名 LIKE '" & 製鞋技術資料庫狀態.名稱_tb.Text & "'"
-        CmdSet_For_DGV()
+                WHERE 客戶 LIKE @P1 AND 形體號 LIKE @P2 AND 形體名 LIKE @P3"
+        CmdSet_For_DGV(製鞋技術資料庫狀態.客戶_tb.Text, 製鞋技術資料庫狀態.編號_tb.Text, 製鞋技術資料庫狀態.名稱_tb.Text)
     End Sub
     Friend Sub SQL_樣品訂單1()
         ConnOpen()
         SQL1 = "SELECT 型體號碼, 型體名稱, SO, 季節, 型體號碼, 型體名稱, 制單人, 版次 FROM  樣品訂單控制表 
-                WHERE  型體號碼 LIKE '" & 製鞋技術資料庫狀態.編號_tb.Text & "' AND 型體名稱 LIKE '" & 製鞋技術資料庫狀態.名稱_tb.Text & "'"
-        CmdSet_For_DGV()
+                WHERE  型體號碼 LIKE @P1 AND 型體名稱 LIKE @P2"
+        CmdSet_For_DGV(製鞋技術資料庫狀態.編號_tb.Text, 製鞋技術資料庫狀態.名稱_tb.Text)
     End Sub
 
 
     Friend Sub SQL_量產控制()
         ConnOpen()
         SQL1 = "SELECT 型體號碼, GOODBOX, 訂單流水號, 年份季度, 客戶訂單號, 型體號碼, GOODBOX AS 形體名稱, APMA確認 AS 顏色 FROM 訂單控制表
-                WHERE (型體號碼 LIKE '" & 製鞋技術資料庫狀態.編號_tb.Text & "') AND (GOODBOX LIKE '" & 製鞋技術資料庫狀態.名稱_tb.Text & "')"
-        CmdSet_For_DGV()
+                WHERE (型體號碼 LIKE @P1) AND (GOODBOX LIKE @P2)"
+        CmdSet_For_DGV(製鞋技術資料庫狀態.編號_tb.Text, 製鞋技術資料庫狀態.名稱_tb.Text)
     End Sub
 
 
     Friend Sub SQL_量產明細()
         ConnOpen()
         SQL1 = "SELECT ItemNumber, ProductName, 訂單流水號, 客戶訂單號, Color AS 顏色, 資料流水號 FROM 訂單明細表 
-                WHERE  ItemNumber LIKE '" & 製鞋技術資料庫狀態.編號_tb.Text & "' AND ProductName LIKE '" & 製鞋技術資料庫狀態.名稱_tb.Text & "'"
-        CmdSet_For_DGV()
+                WHERE  ItemNumber LIKE @P1 AND ProductName LIKE @P2"
+        CmdSet_For_DGV(製鞋技術資料庫狀態.編號_tb.Text, 製鞋技術資料庫狀態.名稱_tb.Text)
     End Sub
 
     Friend Sub SQL_出貨明細()
         ConnOpen()
-        SQL1 = "SELECT 形體號, 貨款流水號, 資料流水號, 訂單流水號, 年份季度, 客戶訂單號 FROM 貨款匯入出款明細表 WHERE 形體號 LIKE '" & 製鞋技術資料庫狀態.名稱_tb.Text & "'"
-        CmdSet_For_DGV()
+        SQL1 = "SELECT 形體號, 貨款流水號, 資料流水號, 訂單流水號, 年份季度, 客戶訂單號 FROM 貨款匯入出款明細表 WHERE 形體號 LIKE @P1"
+        CmdSet_For_DGV(製鞋技術資料庫狀態.名稱_tb.Text)
     End Sub
 
     Friend Sub SQL_楦模轉換()

@@ -10,6 +10,9 @@ Public Class 製鞋技術資料庫狀態測試
         測試環境.執行("INSERT INTO 鞋樣素描圖控制表 (鞋樣素描圖編號, 品牌, 楦頭編號, 模具編號, 型體編號, 型體名稱) VALUES (N'SS93000001', N'H5X客', N'H5X-LAST', N'H5X-M', N'H5X-S', N'比對鞋')")
         測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (N'H5X客', N'H5X-S', N'比對鞋')")
         測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 類別, 圖片編號) VALUES (N'H5X客', N'H5X-S', N'比對鞋', N'紅', N'彩圖', N'PN93000001')")
+        測試環境.執行("INSERT INTO 型體控制表 (客戶簡稱, 型體號碼, 型體名稱) VALUES (N'H5Y''s客', N'H5Y-S', N'O''Neil鞋')")
+        測試環境.執行("INSERT INTO 鞋樣素描圖控制表 (鞋樣素描圖編號, 品牌, 楦頭編號, 模具編號, 型體編號, 型體名稱) VALUES (N'SS93000002', N'H5Y''s客', N'H5Y-LAST', N'H5Y-M', N'H5Y-S', N'O''Neil鞋')")
+        測試環境.執行("INSERT INTO 鞋型圖片資料庫 (客戶, 形體號, 形體名, 顏色, 類別, 圖片編號) VALUES (N'H5Y''s客', N'H5Y-S', N'O''Neil鞋', N'藍', N'彩圖', N'PN93000002')")
     End Sub
 
     <SetUp>
@@ -44,6 +47,14 @@ Public Class 製鞋技術資料庫狀態測試
         Assert.That(欄值(畫面.鞋樣素描2_dgv, "鞋樣素描圖編號"), [Is].EqualTo({"SS93000001"}))
         Assert.That(欄值(畫面.鞋型圖片_dgv, "圖片編號"), [Is].EqualTo({"PN93000001"}))
         Assert.That(畫面.樣品訂單1_dgv.Rows.Count + 畫面.量產控制_dgv.Rows.Count + 畫面.量產明細_dgv.Rows.Count + 畫面.出貨明細_dgv.Rows.Count, [Is].EqualTo(0))
+    End Sub
+
+    ''' <summary>A customer and a style name with an apostrophe: the style's sketch and picture are listed.</summary>
+    <Test>
+    Public Sub 含撇號的型體明細()
+        點選列(畫面.型體資訊_dgv, "型體號碼", "H5Y-S")
+        Assert.That(欄值(畫面.鞋樣素描2_dgv, "鞋樣素描圖編號"), [Is].EqualTo({"SS93000002"}))
+        Assert.That(欄值(畫面.鞋型圖片_dgv, "圖片編號"), [Is].EqualTo({"PN93000002"}))
     End Sub
 
     <Test>
