@@ -680,23 +680,23 @@ Module SQL_製鞋系統管理
     End Sub
     Friend Sub SQL_讀取部件大項分類()
         ConnOpen()
-        SQL1 = "SELECT 部件類別 FROM 部件大項分類 WHERE 部件類別 LIKE N'" & 部件清單控制表.部件_cb.Text & "%' ORDER BY 部件類別"
-        CmdSet_For_dr()
+        SQL1 = "SELECT 部件類別 FROM 部件大項分類 WHERE 部件類別 LIKE @P1 ORDER BY 部件類別"
+        CmdSet_For_dr(部件清單控制表.部件_cb.Text & "%")
     End Sub
     Friend Sub SQL_查閱部件清單()
         ConnOpen()
-        SQL1 = "SELECT 部件 FROM 部件清單 WHERE 部件 LIKE N'" & 部件清單控制表.部件_cb.Text & 部件清單控制表.部件1_cb.Text & "'"
-        CmdSet_For_dr()
+        SQL1 = "SELECT 部件 FROM 部件清單 WHERE 部件 LIKE @P1"
+        CmdSet_For_dr(部件清單控制表.部件_cb.Text & 部件清單控制表.部件1_cb.Text)
     End Sub
     Friend Sub SQL_新增部件清單()
         ConnOpen()
-        SQL1 = "INSERT INTO 部件清單 (部件, 貼標對應名稱) VALUES (N'" & 部件清單控制表.部件_cb.Text & 部件清單控制表.部件1_cb.Text & "', N'" & 部件清單控制表.貼標對應名稱_cb.Text & "')"
-        CmdSet_For_dr()
+        SQL1 = "INSERT INTO 部件清單 (部件, 貼標對應名稱) VALUES (@P1, @P2)"
+        CmdSet_For_dr(部件清單控制表.部件_cb.Text & 部件清單控制表.部件1_cb.Text, 部件清單控制表.貼標對應名稱_cb.Text)
     End Sub
     Friend Sub SQL_刪除部件清單()
         ConnOpen()
-        SQL1 = "DELETE FROM 部件清單 WHERE (部件 LIKE N'" & 部件清單控制表.部件_cb.Text & 部件清單控制表.部件1_cb.Text & "')"
-        CmdSet_For_dr()
+        SQL1 = "DELETE FROM 部件清單 WHERE (部件 = @P1)"
+        CmdSet_For_dr(部件清單控制表.部件_cb.Text & 部件清單控制表.部件1_cb.Text)
     End Sub
     Friend Sub SQL_更改部件清單()
         ConnOpen()

@@ -39,6 +39,24 @@ Public Class 部件清單控制表測試
         Assert.That(測試環境.查詢("SELECT 1 FROM 部件清單 WHERE 部件 = N'F.H5待刪'").Rows.Count, [Is].EqualTo(0))
     End Sub
 
+    ''' <summary>A part name with an apostrophe is added; deleting a part named with an underscore keeps the part its name would match as a pattern.</summary>
+    <Test>
+    Public Sub 含撇號與底線的部件名稱()
+        測試環境.執行("INSERT INTO 部件清單 (部件, 貼標對應名稱, 樣品單用選擇) VALUES (N'F.H5_刪', N'OTHER', 0), (N'F.H5A刪', N'OTHER', 0)")
+        在畫面中(Sub(畫面)
+                 畫面.新增_bt.PerformClick()
+                 畫面.部件大項分類_cb.SelectedItem = "C.配件"
+                 畫面.部件1_cb.Text = "H5 O'Neil扣"
+                 畫面.貼標對應名稱_cb.SelectedItem = "BUCKLE"
+                 畫面.確認新增_bt.PerformClick()
+                 點選列(畫面.清單_dgv, "部件", "F.H5_刪")
+                 對話框.回答("OK")
+                 畫面.刪除_bt.PerformClick()
+             End Sub)
+        Assert.That(測試環境.查詢("SELECT 1 FROM 部件清單 WHERE 部件 = N'C.H5 O''Neil扣'").Rows.Count, [Is].EqualTo(1))
+        Assert.That(測試環境.查詢("SELECT 部件 FROM 部件清單 WHERE 部件 LIKE N'F.H5%刪'").Rows.Cast(Of DataRow).Select(Function(r) r(0)), [Is].EqualTo({"F.H5A刪"}))
+    End Sub
+
     <Test>
     Public Sub 全選全不選後儲存()
         測試環境.執行("INSERT INTO 部件清單 (部件, 貼標對應名稱) VALUES (N'A.H5鞋舌', N'UPPER')")
