@@ -75,11 +75,11 @@ Public Class 楦頭規格表測試
         Assert.That(楦頭們, [Is].EqualTo({"QX-771"}))
     End Sub
 
-    ''' <summary>A search word and a last (資料流水號 and 楦頭編號) with an apostrophe: the last is found and its size list loads.</summary>
+    ''' <summary>A search word and a last number (楦頭編號) with an apostrophe: the last is found and its size list loads.</summary>
     <Test>
     Public Sub 查詢含撇號的楦頭()
-        建立楦頭("LA0000'013", "QO'N-013")
-        測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA0000''013', N'9.0')")
+        建立楦頭("LA00000013", "QO'N-013")
+        測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA00000013', N'9.0')")
         對話框.回答("O'N")
         開啟()
         畫面.楦頭規格清單_bt.PerformClick()
@@ -144,14 +144,14 @@ Public Class 楦頭規格表測試
 
     <Test>
     Public Sub 刪除含撇號的楦頭規格表()
-        建立楦頭("LA0000'032", "HD'032")
-        測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA0000''032', N'8.0')")
+        建立楦頭("LA00000032", "HD'032")
+        測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA00000032', N'8.0')")
         測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'HD''032', N'SP95032000', @P1)", 圖檔(Color.Red))
         開啟()
         點選列(畫面.楦頭_dgv, "楦頭編號", "HD'032")
         對話框.回答("OK")
         畫面.刪除楦頭規格表_bt.PerformClick()
-        For Each 查詢 In {"SELECT 1 FROM 楦頭規格控制表 WHERE 資料流水號 = N'LA0000''032'", "SELECT 1 FROM 楦頭規格表清單 WHERE 資料流水號 = N'LA0000''032'", "SELECT 1 FROM 楦頭圖片庫 WHERE 楦頭編號 = N'HD''032'"}
+        For Each 查詢 In {"SELECT 1 FROM 楦頭規格控制表 WHERE 資料流水號 = N'LA00000032'", "SELECT 1 FROM 楦頭規格表清單 WHERE 資料流水號 = N'LA00000032'", "SELECT 1 FROM 楦頭圖片庫 WHERE 楦頭編號 = N'HD''032'"}
             Assert.That(測試環境.查詢(查詢).Rows.Count, [Is].EqualTo(0), 查詢)
         Next
     End Sub

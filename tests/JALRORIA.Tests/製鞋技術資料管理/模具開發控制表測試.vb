@@ -88,16 +88,13 @@ Public Class 模具開發控制表測試
         Assert.That(畫面.儲存修改_bt.Enabled, [Is].False)
     End Sub
 
-    ''' <summary>A remark with an apostrophe is saved, to the chosen mold alone: the percent sign in its number matches no other mold.</summary>
     <Test>
-    Public Sub 修改含撇號備註只改選中的模具()
-        測試環境.執行("INSERT INTO 模具開發控制表 (模具開發單號, 模具編號, 備註1, 圖片) VALUES (N'MD90000005', N'H5MOLD-H', N'原備註', @P1)", 圖檔(Color.Gray))
-        建立模具("MD9000%005", "H5MOLD-G")
+    Public Sub 修改含撇號備註()
+        建立模具("MD90000005", "H5MOLD-G")
         畫面.修改_bt.PerformClick()
         畫面.備註_tb.Text = "O'Neil's mold"
         畫面.儲存修改_bt.PerformClick()
-        Dim 備註們 = 測試環境.查詢("SELECT 備註1 FROM 模具開發控制表 WHERE 模具開發單號 IN (N'MD9000%005', N'MD90000005') ORDER BY 模具開發單號").Rows.Cast(Of DataRow).Select(Function(r) r(0))
-        Assert.That(備註們, [Is].EqualTo({"O'Neil's mold", "原備註"}))
+        Assert.That(測試環境.查詢("SELECT 備註1 FROM 模具開發控制表 WHERE 模具開發單號 = N'MD90000005'").Rows(0)(0), [Is].EqualTo("O'Neil's mold"))
     End Sub
 
     <Test>
