@@ -563,20 +563,20 @@ Module SQL_製鞋系統管理
     '刪除資料
     Friend Sub SQL_刪除MINI_WALL_控制表()
         ConnOpen()
-        SQL1 = "DELETE FROM MINI_WALL_控制表 WHERE (MW編號 LIKE N'" & 形體總表MINI_WALL.MiniWall編號_tb.Text & "')"
-        CmdSet_For_dr()
+        SQL1 = "DELETE FROM MINI_WALL_控制表 WHERE (MW編號 = @P1)"
+        CmdSet_For_dr(形體總表MINI_WALL.MiniWall編號_tb.Text)
     End Sub
 
     Friend Sub SQL_MINI_WALL_明細表()
         ConnOpen()
-        SQL1 = "DELETE FROM MINI_WALL_明細表  WHERE (MW編號 LIKE N'" & 形體總表MINI_WALL.MiniWall編號_tb.Text & "')"
-        CmdSet_For_dr()
+        SQL1 = "DELETE FROM MINI_WALL_明細表  WHERE (MW編號 = @P1)"
+        CmdSet_For_dr(形體總表MINI_WALL.MiniWall編號_tb.Text)
     End Sub
 
     Friend Sub SQL_MINI_WALL_草圖明細()
         ConnOpen()
-        SQL1 = "DELETE FROM MINI_WALL_草圖明細 WHERE (MW編號 LIKE N'" & 形體總表MINI_WALL.MiniWall編號_tb.Text & "')"
-        CmdSet_For_dr()
+        SQL1 = "DELETE FROM MINI_WALL_草圖明細 WHERE (MW編號 = @P1)"
+        CmdSet_For_dr(形體總表MINI_WALL.MiniWall編號_tb.Text)
     End Sub
 
     Friend Sub SQL_刪除MINI_WALL明細表()
