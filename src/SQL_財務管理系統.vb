@@ -199,7 +199,7 @@ Module SQL_財務管理系統
                     FROM 零用金支付表 INNER JOIN
                            零用金支付明細 ON 零用金支付表.流水號 = 零用金支付明細.流水號
                     WHERE (零用金支付表.審核人 NOT LIKE N'作廢%') AND (零用金支付表.審核人 NOT LIKE N'') AND 
-                            (零用金支付表.核准人 NOT LIKE N'作廢%') AND (零用金支付表.核准人 NOT LIKE N'') AND (帳本編號 LIKE '" & 零用金支付單一覽表.帳本編號_cb.Text & "')
+                            (零用金支付表.核准人 NOT LIKE N'作廢%') AND (零用金支付表.核准人 NOT LIKE N'') AND (帳本編號 = @P1)
                     GROUP BY 零用金支付表.流水號, 零用金支付表.部門, 零用金支付表.申請人, LEFT(零用金支付表.申請日期, 10), 
                             零用金支付表.審核人, LEFT(零用金支付表.審核日期, 10), 零用金支付表.核准人, LEFT(零用金支付表.核准日期, 10), 
                             零用金支付表.核准圖檔, 零用金支付表.簽名編碼, 零用金支付明細.出納
@@ -211,14 +211,14 @@ Module SQL_財務管理系統
                            零用金支付明細.出納 AS 已出納
                     FROM 零用金支付表 INNER JOIN
                            零用金支付明細 ON 零用金支付表.流水號 = 零用金支付明細.流水號
-                    WHERE (零用金支付表.申請人 LIKE N'" & gUserName & "') AND (零用金支付表.審核人 NOT LIKE N'作廢%') AND (零用金支付表.審核人 NOT LIKE N'') AND 
-                          (零用金支付表.核准人 NOT LIKE N'作廢%') AND (零用金支付表.核准人 NOT LIKE N'') AND (帳本編號 LIKE '" & 零用金支付單一覽表.帳本編號_cb.Text & "')
+                    WHERE (零用金支付表.申請人 LIKE @P2) AND (零用金支付表.審核人 NOT LIKE N'作廢%') AND (零用金支付表.審核人 NOT LIKE N'') AND 
+                          (零用金支付表.核准人 NOT LIKE N'作廢%') AND (零用金支付表.核准人 NOT LIKE N'') AND (帳本編號 = @P1)
                     GROUP BY 零用金支付表.流水號, 零用金支付表.部門, 零用金支付表.申請人, LEFT(零用金支付表.申請日期, 10), 
                             零用金支付表.審核人, LEFT(零用金支付表.審核日期, 10), 零用金支付表.核准人, LEFT(零用金支付表.核准日期, 10), 
                             零用金支付表.核准圖檔, 零用金支付表.簽名編碼, 零用金支付明細.出納
                     ORDER BY 零用金支付表.流水號 DESC"
         End If
-        CmdSet_For_DGV()
+        CmdSet_For_DGV(零用金支付單一覽表.帳本編號_cb.Text, gUserName)
     End Sub
 
     Friend Sub SQL_簽名檔管理3()
