@@ -553,14 +553,14 @@ Module SQL_採購系統管理
                            樣品物料調料單抬頭.制表人, 樣品物料調料單抬頭.核准簽名, 樣品物料調料單抬頭.供應商編號
                     FROM 樣品物料調料單抬頭 INNER JOIN
                          供應商清單 ON 樣品物料調料單抬頭.供應商編號 = 供應商清單.供應商編碼
-                    WHERE (樣品物料調料單抬頭.核准簽名 LIKE '') AND ((樣品物料調料單抬頭.調料單號 LIKE N'%" & PA & "%') OR (供應商清單.廠商 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.客戶 LIKE N'%" & PA & "%') OR 
-                          (樣品物料調料單抬頭.SHOW年 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.SHOW月 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.日期 LIKE N'%" & PA & "%') OR 
-                          (樣品物料調料單抬頭.發件人 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.收件人 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.制表人 LIKE N'%" & PA & "%')) 
+                    WHERE (樣品物料調料單抬頭.核准簽名 LIKE '') AND ((樣品物料調料單抬頭.調料單號 LIKE @P1) OR (供應商清單.廠商 LIKE @P1) OR (樣品物料調料單抬頭.客戶 LIKE @P1) OR 
+                          (樣品物料調料單抬頭.SHOW年 LIKE @P1) OR (樣品物料調料單抬頭.SHOW月 LIKE @P1) OR (樣品物料調料單抬頭.日期 LIKE @P1) OR 
+                          (樣品物料調料單抬頭.發件人 LIKE @P1) OR (樣品物料調料單抬頭.收件人 LIKE @P1) OR (樣品物料調料單抬頭.制表人 LIKE @P1)) 
                     ORDER BY 樣品物料調料單抬頭.SHOW年, 樣品物料調料單抬頭.SHOW月"
 
         End If
 
-        CmdSet_For_DGV()
+        CmdSet_For_DGV("%" & PA & "%")
 
     End Sub
     '明細查詢
@@ -700,14 +700,14 @@ Module SQL_採購系統管理
                            樣品物料調料單抬頭.制表人, 樣品物料調料單抬頭.核准簽名, 樣品物料調料單抬頭.供應商編號, 樣品物料調料單抬頭.驗證碼
                     FROM 樣品物料調料單抬頭 INNER JOIN
                          供應商清單 ON 樣品物料調料單抬頭.供應商編號 = 供應商清單.供應商編碼
-                    WHERE (樣品物料調料單抬頭.核准簽名 NOT LIKE '') AND ((樣品物料調料單抬頭.調料單號 LIKE N'%" & PA & "%') OR (供應商清單.廠商 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.客戶 LIKE N'%" & PA & "%') OR 
-                          (樣品物料調料單抬頭.SHOW年 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.SHOW月 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.日期 LIKE N'%" & PA & "%') OR 
-                          (樣品物料調料單抬頭.發件人 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.收件人 LIKE N'%" & PA & "%') OR (樣品物料調料單抬頭.制表人 LIKE N'%" & PA & "%')) 
+                    WHERE (樣品物料調料單抬頭.核准簽名 NOT LIKE '') AND ((樣品物料調料單抬頭.調料單號 LIKE @P1) OR (供應商清單.廠商 LIKE @P1) OR (樣品物料調料單抬頭.客戶 LIKE @P1) OR 
+                          (樣品物料調料單抬頭.SHOW年 LIKE @P1) OR (樣品物料調料單抬頭.SHOW月 LIKE @P1) OR (樣品物料調料單抬頭.日期 LIKE @P1) OR 
+                          (樣品物料調料單抬頭.發件人 LIKE @P1) OR (樣品物料調料單抬頭.收件人 LIKE @P1) OR (樣品物料調料單抬頭.制表人 LIKE @P1)) 
                     ORDER BY 樣品物料調料單抬頭.SHOW年, 樣品物料調料單抬頭.SHOW月"
 
         End If
 
-        CmdSet_For_DGV()
+        CmdSet_For_DGV("%" & PA & "%")
 
     End Sub
     Sub SQL_明細清單1()
