@@ -49,10 +49,10 @@ Public MustInherit Class 採購人事測試
     End Function
 
     ''' <summary>A transfer slip (two detail lines); with 簽名 it is approved (verification code 簽名-CODE).</summary>
-    Protected Shared Function 調料單(簽名 As String, 供應商編號 As String) As String
+    Protected Shared Function 調料單(簽名 As String, 供應商編號 As String, Optional 客戶 As String = "客A") As String
         Dim 單號 = 唯一("MR-T")
-        測試環境.執行("INSERT INTO 樣品物料調料單抬頭 (調料單號, 日期, 發件人, 收件人, 客戶, 制表人, 核准簽名, 供應商編號, SHOW年, SHOW月, 驗證碼) VALUES (@P1, N'2024/05/02', N'系統管理員', N'張三', N'客A', N'系統管理員', @P2, @P3, N'2024', N'05', @P4)",
-                  單號, 簽名, 供應商編號, If(簽名 = "", "", 簽名 & "-CODE"))
+        測試環境.執行("INSERT INTO 樣品物料調料單抬頭 (調料單號, 日期, 發件人, 收件人, 客戶, 制表人, 核准簽名, 供應商編號, SHOW年, SHOW月, 驗證碼) VALUES (@P1, N'2024/05/02', N'系統管理員', N'張三', @P5, N'系統管理員', @P2, @P3, N'2024', N'05', @P4)",
+                  單號, 簽名, 供應商編號, If(簽名 = "", "", 簽名 & "-CODE"), 客戶)
         測試環境.執行("INSERT INTO 樣品物料調料單明細 (調料單號, 項次, 名稱, 規格, 顏色, 單位, 數量, 單價, 備註) VALUES (@P1, N'01', N'鞋帶', N'', N'黑', N'雙', 4, 2.5, N''), (@P1, N'02', N'鞋墊', N'', N'', N'片', 1, 8, N'')", 單號)
         Return 單號
     End Function

@@ -47,9 +47,8 @@ Public Class 樣品物料調料單核準測試
 
     <Test>
     Public Sub 搜尋含單引號的客戶()
-        Dim 單號 = 調料單("", 調料供應商("模具廠"))
         Dim 客 = "O'Neil " & 唯一("K")
-        測試環境.執行("UPDATE 樣品物料調料單抬頭 SET 客戶 = @P2 WHERE 調料單號 = @P1", 單號, 客)
+        Dim 單號 = 調料單("", 調料供應商("模具廠"), 客)
         Dim f = 開啟()
         對話框.回答(客)
         f.搜尋_bt.PerformClick()
