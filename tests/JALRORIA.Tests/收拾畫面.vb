@@ -4,7 +4,7 @@ Imports NUnit.Framework.Interfaces
 
 ''' <summary>
 ''' After each test, closes the screens still open (except the main and login screens): on Mono, opening a new child while another maximized child is open hangs,
-''' and a failed test should not leave its screens to the next test. A regional culture changed by a test is restored too.
+''' and a failed test should not leave its screens to the next test. A regional culture changed by a test is restored too, and the screens' garbage is finalized.
 ''' </summary>
 <AttributeUsage(AttributeTargets.Assembly)>
 Public NotInheritable Class 收拾畫面Attribute
@@ -35,5 +35,9 @@ Public NotInheritable Class 收拾畫面Attribute
             Threading.Thread.Sleep(20)
         Next
         Threading.Thread.CurrentThread.CurrentCulture = 文化
+        ' Mono's libgdiplus frees fonts and images on the finalizer thread and breaks when that runs while this thread draws
+        ' text ("double free or corruption"): the screens' garbage is finalized here, while this thread waits.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 End Class
