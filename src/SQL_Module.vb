@@ -54,21 +54,22 @@ Module SQL_Module
         da.SelectCommand = cmd
     End Sub
 
-    ''' <summary>CmdSet_For_dr with the values as the parameters @P1, @P2 … of SQL1, each as the text that joining it into SQL1 gave; cmd keeps none after the run.</summary>
+    ''' <summary>CmdSet_For_dr with the values as the parameters @P1, @P2 … of SQL1, on a command of its own (參數命令), so that the shared cmd keeps none.</summary>
     Public Sub CmdSet_For_dr(ParamArray 值() As Object)
-        cmd.Parameters.Clear()
-        For i = 0 To 值.Length - 1 : cmd.Parameters.AddWithValue("@P" & (i + 1), "" & 值(i)) : Next
-        Try
-            CmdSet_For_dr()
-        Finally
-            cmd.Parameters.Clear()
-        End Try
+        讀取器關閉()
+        dr = 參數命令(值).ExecuteReader()
     End Sub
 
-    ''' <summary>CmdSet_For_DGV with the values as the parameters @P1, @P2 … of SQL1, on a command of its own, so that the shared cmd keeps none.</summary>
+    ''' <summary>CmdSet_For_DGV with the values as the parameters @P1, @P2 … of SQL1, on a command of its own (參數命令), so that the shared cmd keeps none.</summary>
     Public Sub CmdSet_For_DGV(ParamArray 值() As Object)
-        CmdSet_For_DGV()
-        da.SelectCommand = New SqlClient.SqlCommand(SQL1, conn)
-        For i = 0 To 值.Length - 1 : da.SelectCommand.Parameters.AddWithValue("@P" & (i + 1), "" & 值(i)) : Next
+        讀取器關閉()
+        da.SelectCommand = 參數命令(值)
     End Sub
+
+    ''' <summary>A command on conn for SQL1 whose parameters @P1, @P2 … are the values in order, each as the text that joining it into SQL1 gave.</summary>
+    Private Function 參數命令(值() As Object) As SqlClient.SqlCommand
+        Dim 命令 As New SqlClient.SqlCommand(SQL1, conn)
+        For i = 0 To 值.Length - 1 : 命令.Parameters.AddWithValue("@P" & (i + 1), "" & 值(i)) : Next
+        Return 命令
+    End Function
 End Module
