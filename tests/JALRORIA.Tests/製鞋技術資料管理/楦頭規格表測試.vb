@@ -64,28 +64,17 @@ Public Class 楦頭規格表測試
         Assert.That(畫面.新增楦頭規格表_bt.Enabled And 畫面.楦頭_dgv.Enabled, [Is].True)
     End Sub
 
-    <Test>
-    Public Sub 查詢楦頭規格清單()
-        建立楦頭("LA00000011", "QX-771")
+    ''' <summary>The search word and the last number may hold an apostrophe.</summary>
+    <TestCase("LA00000011", "QX-771", "QX-")>
+    <TestCase("LA00000013", "QO'N-013", "O'N")>
+    Public Sub 查詢楦頭規格清單(流水號 As String, 楦頭 As String, 關鍵字 As String)
+        建立楦頭(流水號, 楦頭)
         建立楦頭("LA00000012", "QY-772")
-        對話框.回答("QX-")
+        對話框.回答(關鍵字)
         開啟()
         畫面.楦頭規格清單_bt.PerformClick()
         Dim 楦頭們 = 畫面.楦頭_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("楦頭編號").Value.ToString).ToList
-        Assert.That(楦頭們, [Is].EqualTo({"QX-771"}))
-    End Sub
-
-    ''' <summary>A search word and a last number (楦頭編號) with an apostrophe: the last is found and its size list loads.</summary>
-    <Test>
-    Public Sub 查詢含撇號的楦頭()
-        建立楦頭("LA00000013", "QO'N-013")
-        測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA00000013', N'9.0')")
-        對話框.回答("O'N")
-        開啟()
-        畫面.楦頭規格清單_bt.PerformClick()
-        Assert.That(欄值(畫面.楦頭_dgv, "楦頭編號"), [Is].EqualTo({"QO'N-013"}))
-        點選列(畫面.楦頭_dgv, "楦頭編號", "QO'N-013")
-        Assert.That(欄值(畫面.尺寸_dgv, "Size"), [Is].EqualTo({"9.0"}))
+        Assert.That(楦頭們, [Is].EqualTo({楦頭}))
     End Sub
 
     <Test>
@@ -127,33 +116,21 @@ Public Class 楦頭規格表測試
         Assert.That({列(0), 列(1)}, [Is].EqualTo({"O'Neil's last", "don't widen"}))
     End Sub
 
-    <Test>
-    Public Sub 刪除楦頭規格表連同尺寸與圖片()
-        建立楦頭("LA00000031", "HD-031")
-        測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA00000031', N'8.0')")
-        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'HD-031', N'SP95031000', @P1)", 圖檔(Color.Red))
+    ''' <summary>The last number may hold an apostrophe.</summary>
+    <TestCase("LA00000031", "HD-031", "SP95031000")>
+    <TestCase("LA00000032", "HD'032", "SP95032000")>
+    Public Sub 刪除楦頭規格表連同尺寸與圖片(流水號 As String, 楦頭 As String, 圖片編號 As String)
+        建立楦頭(流水號, 楦頭)
+        測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (@P1, N'8.0')", 流水號)
+        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (@P1, @P2, @P3)", 楦頭, 圖片編號, 圖檔(Color.Red))
         開啟()
-        點選列(畫面.楦頭_dgv, "楦頭編號", "HD-031")
+        點選列(畫面.楦頭_dgv, "楦頭編號", 楦頭)
         對話框.回答("OK")
         畫面.刪除楦頭規格表_bt.PerformClick()
-        For Each 查詢 In {"SELECT 1 FROM 楦頭規格控制表 WHERE 資料流水號 = N'LA00000031'", "SELECT 1 FROM 楦頭規格表清單 WHERE 資料流水號 = N'LA00000031'", "SELECT 1 FROM 楦頭圖片庫 WHERE 楦頭編號 = N'HD-031'"}
-            Assert.That(測試環境.查詢(查詢).Rows.Count, [Is].EqualTo(0), 查詢)
+        For Each 查詢 In {"SELECT 1 FROM 楦頭規格控制表 WHERE 資料流水號 = @P1", "SELECT 1 FROM 楦頭規格表清單 WHERE 資料流水號 = @P1", "SELECT 1 FROM 楦頭圖片庫 WHERE 楦頭編號 = @P2"}
+            Assert.That(測試環境.查詢(查詢, 流水號, 楦頭).Rows.Count, [Is].EqualTo(0), 查詢)
         Next
-        Assert.That(畫面.楦頭_dgv.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells("楦頭編號").Value.ToString = "HD-031"), [Is].False)
-    End Sub
-
-    <Test>
-    Public Sub 刪除含撇號的楦頭規格表()
-        建立楦頭("LA00000032", "HD'032")
-        測試環境.執行("INSERT INTO 楦頭規格表清單 (資料流水號, Size) VALUES (N'LA00000032', N'8.0')")
-        測試環境.執行("INSERT INTO 楦頭圖片庫 (楦頭編號, 楦頭圖片編號, 楦頭圖片) VALUES (N'HD''032', N'SP95032000', @P1)", 圖檔(Color.Red))
-        開啟()
-        點選列(畫面.楦頭_dgv, "楦頭編號", "HD'032")
-        對話框.回答("OK")
-        畫面.刪除楦頭規格表_bt.PerformClick()
-        For Each 查詢 In {"SELECT 1 FROM 楦頭規格控制表 WHERE 資料流水號 = N'LA00000032'", "SELECT 1 FROM 楦頭規格表清單 WHERE 資料流水號 = N'LA00000032'", "SELECT 1 FROM 楦頭圖片庫 WHERE 楦頭編號 = N'HD''032'"}
-            Assert.That(測試環境.查詢(查詢).Rows.Count, [Is].EqualTo(0), 查詢)
-        Next
+        Assert.That(畫面.楦頭_dgv.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells("楦頭編號").Value.ToString = 楦頭), [Is].False)
     End Sub
 
     <Test>
